@@ -1,0 +1,56 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Timer45ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Timer50ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Timer60ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Timer70ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Timer80ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Timer90ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Timer100ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiType1ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiType2ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ShotToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ShotNo1ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ShotNo2ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ShotNo3ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ShotNo4ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ShotNo5ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ShotNo6ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ShotNo7ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MouseToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MousePlayOnToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MousePlayOffToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DisplayToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ScoreHiScoreToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuuGageToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents CircleLineGageToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents OptionToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents StopToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents VersionNoToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PicSzak3 As PictureBox
+    Friend WithEvents PicSzak3_Bkf00 As PictureBox
+    Friend WithEvents PicSzak3_Bkf01 As PictureBox
+    Friend WithEvents PicSzak3_Val00 As PictureBox
+    Friend WithEvents PicSzak3_Val01 As PictureBox
+    Friend WithEvents PicSzak3_Val02 As PictureBox
+    Friend WithEvents PicSzak3_Val03 As PictureBox
+    Friend WithEvents PicSzak3_Val04 As PictureBox
+    Friend WithEvents PicSzak3_Val05 As PictureBox
+    Friend WithEvents PicSt2_Bzak0_1 As PictureBox
+    Friend WithEvents PicSt2_Bzak0_2 As PictureBox
+    Friend WithEvents PicSzak4 As PictureBox
+    Friend WithEvents PicSt2_Bzak0_0_Bkf00 As PictureBox
+    Friend WithEvents PicSt2_Bzak0_0_Bkf01 As PictureBox
+    Friend WithEvents PicSt2_Bzak0_2_Bkf00 As PictureBox
+    Friend WithEvents PicSt2_Bzak0_2_Val00 As PictureBox
+    Friend WithEvents PicSt2_Bzak0_2_Val01 As PictureBox
+    Friend WithEvents PicSt2_Bzak0_1_Val00 As PictureBox
+    Friend WithEvents PicSt2_Bzak0_2_Val02 As PictureBox
+    Friend WithEvents PicSt2_Bzak0_2_Val03 As PictureBox
+    Friend WithEvents PicSzak3_Hou0_0 As PictureBox
+    Friend WithEvents PicSzak3_Hou0_1 As PictureBox
+    Friend WithEvents PicSzak3_Hou0_2 As PictureBox
+End Class
