@@ -135,14 +135,14 @@ Partial Public Class Form1
                         ' Px + 20, and both are at y = Py + 14.
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_1.Image, _
-                            ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i), _
-                            ch_Teki1_1_Py(i) - 25 + 54 - 25 + 2.5 * ch_Teki1_1_Rt1_3(i), _
+                            CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i)), _
+                            CInt(ch_Teki1_1_Py(i) - 25 + 54 - 25 + 2.5 * ch_Teki1_1_Rt1_3(i)), _
                             50, 60 _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_1.Image, _
-                            ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i), _
-                            ch_Teki1_1_Py(i) - 25 + 54 - 25 + 2.5 * ch_Teki1_1_Rt1_3(i), _
+                            CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i)), _
+                            CInt(ch_Teki1_1_Py(i) - 25 + 54 - 25 + 2.5 * ch_Teki1_1_Rt1_3(i)), _
                             50, 60 _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
@@ -162,7 +162,7 @@ Partial Public Class Form1
                         ' Both flame centres are mirrored about Px + 15.
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_0_Bkf01.Image, _
-                            ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) + 33 + 33, _
+                            CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) + 33 + 33), _
                             ch_Teki1_1_Py(i) - 25 - 26 + 17 - 10 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 10 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
@@ -171,19 +171,19 @@ Partial Public Class Form1
                         ' at Px + 29, centres Px - 39 and Px + 69.
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSzak4.Image, _
-                            ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i), _
+                            CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26, _
                             80, 80 _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_0_Bkf01.Image, _
-                            ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 33 - 33, _
+                            CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 33 - 33), _
                             ch_Teki1_1_Py(i) - 25 - 26 + 17 - 10 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 10 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSzak4.Image, _
-                            ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i), _
+                            CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26, _
                             80, 80 _
                         )
@@ -199,7 +199,7 @@ Partial Public Class Form1
                         g4.Transform = mx4
                         g4.DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
-                            ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i) + 33, _
+                            CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i) + 33), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44 + 17 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
@@ -210,13 +210,13 @@ Partial Public Class Form1
                         g5.Transform = mx5
                         g5.DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
-                            ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i) + 33, _
+                            CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i) + 33), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44 + 17 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
-                            ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i) + 33, _
+                            CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i) + 33), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44 + 17 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
@@ -226,7 +226,7 @@ Partial Public Class Form1
                         ' 47, still mirrored about Px + 15.
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_2.Image, _
-                            ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i), _
+                            CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44, _
                             80, 160 _
                         )
@@ -241,7 +241,7 @@ Partial Public Class Form1
                         g6.Transform = mx6
                         g6.DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
-                            ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i) + 33, _
+                            CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i) + 33), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44 + 17 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
@@ -252,19 +252,19 @@ Partial Public Class Form1
                         g7.Transform = mx7
                         g7.DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
-                            ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i) + 33, _
+                            CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i) + 33), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44 + 17 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
-                            ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i) + 33, _
+                            CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i) + 33), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44 + 17 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_2.Image, _
-                            ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i), _
+                            CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44, _
                             80, 160 _
                         )
@@ -360,14 +360,14 @@ Partial Public Class Form1
                         Call Teki1_1_Kaihei2_6(i) 'âÒï˙âÒêî
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_1.Image, _
-                            ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i), _
-                            ch_Teki1_1_Py(i) - 25 + 54 - 25 + 2.5 * ch_Teki1_1_Rt1_3(i), _
+                            CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i)), _
+                            CInt(ch_Teki1_1_Py(i) - 25 + 54 - 25 + 2.5 * ch_Teki1_1_Rt1_3(i)), _
                             50, 60 _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_1.Image, _
-                            ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i), _
-                            ch_Teki1_1_Py(i) - 25 + 54 - 25 + 2.5 * ch_Teki1_1_Rt1_3(i), _
+                            CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i)), _
+                            CInt(ch_Teki1_1_Py(i) - 25 + 54 - 25 + 2.5 * ch_Teki1_1_Rt1_3(i)), _
                             50, 60 _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
@@ -384,25 +384,25 @@ Partial Public Class Form1
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_0_Bkf01.Image, _
-                            ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) + 33 + 33, _
+                            CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) + 33 + 33), _
                             ch_Teki1_1_Py(i) - 25 - 26 + 17 - 10 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 10 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSzak4.Image, _
-                            ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i), _
+                            CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26, _
                             80, 80 _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_0_Bkf01.Image, _
-                            ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 33 - 33, _
+                            CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 33 - 33), _
                             ch_Teki1_1_Py(i) - 25 - 26 + 17 - 10 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 10 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSzak4.Image, _
-                            ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i), _
+                            CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26, _
                             80, 80 _
                         )
@@ -411,13 +411,13 @@ Partial Public Class Form1
                         ' the flames on the Bzak0_2 arms.
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_2.Image, _
-                            ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i), _
+                            CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44, _
                             80, 160 _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_2.Image, _
-                            ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i), _
+                            CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44, _
                             80, 160 _
                         )
@@ -432,7 +432,7 @@ Partial Public Class Form1
                         g3.Transform = mx3
                         g3.DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
-                            ch_Teki1_1_Px(i) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(i) + 38, _
+                            CInt(ch_Teki1_1_Px(i) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(i) + 38), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
@@ -443,13 +443,13 @@ Partial Public Class Form1
                         g4.Transform = mx4
                         g4.DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
-                            ch_Teki1_1_Px(i) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(i) + 38, _
+                            CInt(ch_Teki1_1_Px(i) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(i) + 38), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
-                            ch_Teki1_1_Px(i) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(i) + 38, _
+                            CInt(ch_Teki1_1_Px(i) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(i) + 38), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
@@ -458,7 +458,7 @@ Partial Public Class Form1
                         ' + 15.
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak1_3.Image, _
-                            ch_Teki1_1_Px(i) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(i), _
+                            CInt(ch_Teki1_1_Px(i) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i), _
                             90, 200 _
                         )
@@ -469,7 +469,7 @@ Partial Public Class Form1
                         g5.Transform = mx5
                         g5.DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
-                            ch_Teki1_1_Px(i) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(i) + 38, _
+                            CInt(ch_Teki1_1_Px(i) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(i) + 38), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
@@ -480,19 +480,19 @@ Partial Public Class Form1
                         g6.Transform = mx6
                         g6.DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
-                            ch_Teki1_1_Px(i) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(i) + 38, _
+                            CInt(ch_Teki1_1_Px(i) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(i) + 38), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
-                            ch_Teki1_1_Px(i) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(i) + 38, _
+                            CInt(ch_Teki1_1_Px(i) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(i) + 38), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak1_3.Image, _
-                            ch_Teki1_1_Px(i) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(i), _
+                            CInt(ch_Teki1_1_Px(i) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i), _
                             90, 200 _
                         )
@@ -607,13 +607,13 @@ Partial Public Class Form1
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSzak3_Hou0_4.Image, _
-                            ch_Teki1_1_Px(i) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(i), _
+                            CInt(ch_Teki1_1_Px(i) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 48 - 42, _
                             80, 120 _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSzak3_Hou0_4.Image, _
-                            ch_Teki1_1_Px(i) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(i), _
+                            CInt(ch_Teki1_1_Px(i) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 48 - 42, _
                             80, 120 _
                         )
@@ -623,7 +623,7 @@ Partial Public Class Form1
                         ' top is fixed at Py - 151.
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSzak3_Hou0_5.Image, _
-                            ch_Teki1_1_Px(i) - 35 - 50 - 0.7 * ch_Teki1_1_Rt1_2(i) - 4.7 * ch_Teki1_1_Rt1_3(i), _
+                            CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.7 * ch_Teki1_1_Rt1_2(i) - 4.7 * ch_Teki1_1_Rt1_3(i)), _
                             ch_Teki1_1_Py(i) - 48 - 42 - 61, _
                             100, 200 _
                         )
@@ -638,7 +638,7 @@ Partial Public Class Form1
                         g10.Transform = mx10
                         g10.DrawImage( _
                              PicSzak3_Hou0_8.Image, _
-                             ch_Teki1_1_Px(i) - 35 - 50 - 0.7 * ch_Teki1_1_Rt1_2(i) - 4.7 * ch_Teki1_1_Rt1_3(i) + 25, _
+                             CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.7 * ch_Teki1_1_Rt1_2(i) - 4.7 * ch_Teki1_1_Rt1_3(i) + 25), _
                              ch_Teki1_1_Py(i) - 48 - 42 - 61 + 78, _
                              50, 70 _
                          )
@@ -649,14 +649,14 @@ Partial Public Class Form1
                             ' the other muzzles and turns with g10.
                             g10.DrawImage( _
                                 PicSzak3_Hou0_9.Image, _
-                                ch_Teki1_1_Px(i) - 35 - 50 - 0.7 * ch_Teki1_1_Rt1_2(i) - 4.7 * ch_Teki1_1_Rt1_3(i) + 25 + 12, _
+                                CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.7 * ch_Teki1_1_Rt1_2(i) - 4.7 * ch_Teki1_1_Rt1_3(i) + 25 + 12), _
                                 ch_Teki1_1_Py(i) - 48 - 42 - 61 + 78 + 51 - Rnd.Next(12), _
                                 26, 56 _
                             )
                         Else
                             g10.DrawImage( _
                                 PicSzak3_Hou0_9.Image, _
-                                ch_Teki1_1_Px(i) - 35 - 50 - 0.7 * ch_Teki1_1_Rt1_2(i) - 4.7 * ch_Teki1_1_Rt1_3(i) + 25 + 12, _
+                                CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.7 * ch_Teki1_1_Rt1_2(i) - 4.7 * ch_Teki1_1_Rt1_3(i) + 25 + 12), _
                                 ch_Teki1_1_Py(i) - 48 - 42 - 61 + 78 + 51, _
                                 26, 56 _
                             )
@@ -665,7 +665,7 @@ Partial Public Class Form1
 
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSzak3_Hou0_5.Image, _
-                            ch_Teki1_1_Px(i) - 35 + 50 + 0.7 * ch_Teki1_1_Rt1_2(i) + 4.7 * ch_Teki1_1_Rt1_3(i), _
+                            CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.7 * ch_Teki1_1_Rt1_2(i) + 4.7 * ch_Teki1_1_Rt1_3(i)), _
                             ch_Teki1_1_Py(i) - 48 - 42 - 61, _
                             100, 200 _
                         )
@@ -679,21 +679,21 @@ Partial Public Class Form1
                         g11.Transform = mx11
                         g11.DrawImage( _
                              PicSzak3_Hou0_8.Image, _
-                             ch_Teki1_1_Px(i) - 35 + 50 + 0.7 * ch_Teki1_1_Rt1_2(i) + 4.7 * ch_Teki1_1_Rt1_3(i) + 25, _
+                             CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.7 * ch_Teki1_1_Rt1_2(i) + 4.7 * ch_Teki1_1_Rt1_3(i) + 25), _
                              ch_Teki1_1_Py(i) - 48 - 42 - 61 + 78, _
                              50, 70 _
                          )
                         If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
                             g11.DrawImage( _
                                 PicSzak3_Hou0_9.Image, _
-                                ch_Teki1_1_Px(i) - 35 + 50 + 0.7 * ch_Teki1_1_Rt1_2(i) + 4.7 * ch_Teki1_1_Rt1_3(i) + 25 + 12, _
+                                CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.7 * ch_Teki1_1_Rt1_2(i) + 4.7 * ch_Teki1_1_Rt1_3(i) + 25 + 12), _
                                 ch_Teki1_1_Py(i) - 48 - 42 - 61 + 78 + 51 - Rnd.Next(12), _
                                 26, 56 _
                             )
                         Else
                             g11.DrawImage( _
                                 PicSzak3_Hou0_9.Image, _
-                                ch_Teki1_1_Px(i) - 35 + 50 + 0.7 * ch_Teki1_1_Rt1_2(i) + 4.7 * ch_Teki1_1_Rt1_3(i) + 25 + 12, _
+                                CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.7 * ch_Teki1_1_Rt1_2(i) + 4.7 * ch_Teki1_1_Rt1_3(i) + 25 + 12), _
                                 ch_Teki1_1_Py(i) - 48 - 42 - 61 + 78 + 51, _
                                 26, 56 _
                             )
@@ -740,7 +740,7 @@ Partial Public Class Form1
                         g13.Transform = mx13
                         g13.DrawImage( _
                              PicSzak3_Hou0_6_Bkf00.Image, _
-                             ch_Teki1_1_Px(i) - 48 - 63 - 0.7 * ch_Teki1_1_Rt1_2(i) - 1.1 * ch_Teki1_1_Rt1_3(i) + 50 - 15, _
+                             CInt(ch_Teki1_1_Px(i) - 48 - 63 - 0.7 * ch_Teki1_1_Rt1_2(i) - 1.1 * ch_Teki1_1_Rt1_3(i) + 50 - 15), _
                              ch_Teki1_1_Py(i) - 48 - 42 - 61 - 97 + 34 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                              26, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                          )
@@ -749,7 +749,7 @@ Partial Public Class Form1
                         ' the part covers the flame's base.
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSzak3_Hou0_6.Image, _
-                            ch_Teki1_1_Px(i) - 48 - 63 - 0.7 * ch_Teki1_1_Rt1_2(i) - 1.1 * ch_Teki1_1_Rt1_3(i), _
+                            CInt(ch_Teki1_1_Px(i) - 48 - 63 - 0.7 * ch_Teki1_1_Rt1_2(i) - 1.1 * ch_Teki1_1_Rt1_3(i)), _
                             ch_Teki1_1_Py(i) - 48 - 42 - 61 - 97, _
                             126, 200 _
                         )
@@ -764,13 +764,13 @@ Partial Public Class Form1
                         g14.Transform = mx14
                         g14.DrawImage( _
                              PicSzak3_Hou0_6_Bkf00.Image, _
-                             ch_Teki1_1_Px(i) - 48 + 63 + 0.7 * ch_Teki1_1_Rt1_2(i) + 1.1 * ch_Teki1_1_Rt1_3(i) + 50 + 15, _
+                             CInt(ch_Teki1_1_Px(i) - 48 + 63 + 0.7 * ch_Teki1_1_Rt1_2(i) + 1.1 * ch_Teki1_1_Rt1_3(i) + 50 + 15), _
                              ch_Teki1_1_Py(i) - 48 - 42 - 61 - 97 + 34 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                              26, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                          )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSzak3_Hou0_7.Image, _
-                            ch_Teki1_1_Px(i) - 48 + 63 + 0.7 * ch_Teki1_1_Rt1_2(i) + 1.1 * ch_Teki1_1_Rt1_3(i), _
+                            CInt(ch_Teki1_1_Px(i) - 48 + 63 + 0.7 * ch_Teki1_1_Rt1_2(i) + 1.1 * ch_Teki1_1_Rt1_3(i)), _
                             ch_Teki1_1_Py(i) - 48 - 42 - 61 - 97, _
                             126, 200 _
                         )
@@ -783,14 +783,14 @@ Partial Public Class Form1
                         Call Teki1_1_Kaihei9_10(i)
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_1.Image, _
-                            ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i), _
-                            ch_Teki1_1_Py(i) - 25 + 54 - 25 + 2.5 * ch_Teki1_1_Rt1_3(i), _
+                            CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i)), _
+                            CInt(ch_Teki1_1_Py(i) - 25 + 54 - 25 + 2.5 * ch_Teki1_1_Rt1_3(i)), _
                             50, 60 _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_1.Image, _
-                            ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i), _
-                            ch_Teki1_1_Py(i) - 25 + 54 - 25 + 2.5 * ch_Teki1_1_Rt1_3(i), _
+                            CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i)), _
+                            CInt(ch_Teki1_1_Py(i) - 25 + 54 - 25 + 2.5 * ch_Teki1_1_Rt1_3(i)), _
                             50, 60 _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
@@ -807,37 +807,37 @@ Partial Public Class Form1
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_0_Bkf01.Image, _
-                            ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) + 33 + 33, _
+                            CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) + 33 + 33), _
                             ch_Teki1_1_Py(i) - 25 - 26 + 17 - 10 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 10 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSzak4.Image, _
-                            ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i), _
+                            CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26, _
                             80, 80 _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_0_Bkf01.Image, _
-                            ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 33 - 33, _
+                            CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 33 - 33), _
                             ch_Teki1_1_Py(i) - 25 - 26 + 17 - 10 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 10 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSzak4.Image, _
-                            ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i), _
+                            CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26, _
                             80, 80 _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_2.Image, _
-                            ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i), _
+                            CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44, _
                             80, 160 _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_2.Image, _
-                            ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i), _
+                            CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44, _
                             80, 160 _
                         )
@@ -848,7 +848,7 @@ Partial Public Class Form1
                         g3.Transform = mx3
                         g3.DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
-                            ch_Teki1_1_Px(i) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(i) + 38, _
+                            CInt(ch_Teki1_1_Px(i) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(i) + 38), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
@@ -859,19 +859,19 @@ Partial Public Class Form1
                         g4.Transform = mx4
                         g4.DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
-                            ch_Teki1_1_Px(i) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(i) + 38, _
+                            CInt(ch_Teki1_1_Px(i) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(i) + 38), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
-                            ch_Teki1_1_Px(i) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(i) + 38, _
+                            CInt(ch_Teki1_1_Px(i) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(i) + 38), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak1_3.Image, _
-                            ch_Teki1_1_Px(i) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(i), _
+                            CInt(ch_Teki1_1_Px(i) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i), _
                             90, 200 _
                         )
@@ -882,7 +882,7 @@ Partial Public Class Form1
                         g5.Transform = mx5
                         g5.DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
-                            ch_Teki1_1_Px(i) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(i) + 38, _
+                            CInt(ch_Teki1_1_Px(i) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(i) + 38), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
@@ -893,26 +893,26 @@ Partial Public Class Form1
                         g6.Transform = mx6
                         g6.DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
-                            ch_Teki1_1_Px(i) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(i) + 38, _
+                            CInt(ch_Teki1_1_Px(i) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(i) + 38), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
-                            ch_Teki1_1_Px(i) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(i) + 38, _
+                            CInt(ch_Teki1_1_Px(i) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(i) + 38), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak1_3.Image, _
-                            ch_Teki1_1_Px(i) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(i), _
+                            CInt(ch_Teki1_1_Px(i) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i), _
                             90, 200 _
                         )
                         'L
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak2_4.Image, _
-                            ch_Teki1_1_Px(i) - 35 - 50 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i) - 5.9 * ch_Teki1_1_Rt1_4(i), _
+                            CInt(ch_Teki1_1_Px(i) - 35 - 50 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i) - 5.9 * ch_Teki1_1_Rt1_4(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44 - 65, _
                             100, 400 _
                         )
@@ -927,7 +927,7 @@ Partial Public Class Form1
                         g15.Transform = mx15
                         g15.DrawImage( _
                              PicSt2_Bzak2_5.Image, _
-                             ch_Teki1_1_Px(i) - 35 - 50 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i) - 5.9 * ch_Teki1_1_Rt1_4(i) + 20, _
+                             CInt(ch_Teki1_1_Px(i) - 35 - 50 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i) - 5.9 * ch_Teki1_1_Rt1_4(i) + 20), _
                              ch_Teki1_1_Py(i) - 25 - 26 - 44 - 65 + 78, _
                              60, 80 _
                          )
@@ -937,14 +937,14 @@ Partial Public Class Form1
                         If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
                             g15.DrawImage( _
                                 PicSt2_Bzak2_6.Image, _
-                                ch_Teki1_1_Px(i) - 35 - 50 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i) - 5.9 * ch_Teki1_1_Rt1_4(i) + 20 + 11, _
+                                CInt(ch_Teki1_1_Px(i) - 35 - 50 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i) - 5.9 * ch_Teki1_1_Rt1_4(i) + 20 + 11), _
                                 ch_Teki1_1_Py(i) - 25 - 26 - 44 - 65 + 78 + 63 - Rnd.Next(12), _
                                 38, 58 _
                             )
                         Else
                             g15.DrawImage( _
                                 PicSt2_Bzak2_6.Image, _
-                                ch_Teki1_1_Px(i) - 35 - 50 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i) - 5.9 * ch_Teki1_1_Rt1_4(i) + 20 + 11, _
+                                CInt(ch_Teki1_1_Px(i) - 35 - 50 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i) - 5.9 * ch_Teki1_1_Rt1_4(i) + 20 + 11), _
                                 ch_Teki1_1_Py(i) - 25 - 26 - 44 - 65 + 78 + 63, _
                                 38, 58 _
                             )
@@ -954,7 +954,7 @@ Partial Public Class Form1
                         ' terms, mirroring the left arm about Px + 15.
                         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
                             PicSt2_Bzak2_4.Image, _
-                            ch_Teki1_1_Px(i) - 35 + 50 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i) + 5.9 * ch_Teki1_1_Rt1_4(i), _
+                            CInt(ch_Teki1_1_Px(i) - 35 + 50 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i) + 5.9 * ch_Teki1_1_Rt1_4(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44 - 65, _
                             100, 400 _
                         )
@@ -967,21 +967,21 @@ Partial Public Class Form1
                         g16.Transform = mx16
                         g16.DrawImage( _
                              PicSt2_Bzak2_5.Image, _
-                             ch_Teki1_1_Px(i) - 35 + 50 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i) + 5.9 * ch_Teki1_1_Rt1_4(i) + 20, _
+                             CInt(ch_Teki1_1_Px(i) - 35 + 50 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i) + 5.9 * ch_Teki1_1_Rt1_4(i) + 20), _
                              ch_Teki1_1_Py(i) - 25 - 26 - 44 - 65 + 78, _
                              60, 80 _
                          )
                         If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
                             g16.DrawImage( _
                                 PicSt2_Bzak2_6.Image, _
-                                ch_Teki1_1_Px(i) - 35 + 50 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i) + 5.9 * ch_Teki1_1_Rt1_4(i) + 20 + 11, _
+                                CInt(ch_Teki1_1_Px(i) - 35 + 50 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i) + 5.9 * ch_Teki1_1_Rt1_4(i) + 20 + 11), _
                                 ch_Teki1_1_Py(i) - 25 - 26 - 44 - 65 + 78 + 63 - Rnd.Next(12), _
                                 38, 58 _
                             )
                         Else
                             g16.DrawImage( _
                                 PicSt2_Bzak2_6.Image, _
-                                ch_Teki1_1_Px(i) - 35 + 50 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i) + 5.9 * ch_Teki1_1_Rt1_4(i) + 20 + 11, _
+                                CInt(ch_Teki1_1_Px(i) - 35 + 50 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i) + 5.9 * ch_Teki1_1_Rt1_4(i) + 20 + 11), _
                                 ch_Teki1_1_Py(i) - 25 - 26 - 44 - 65 + 78 + 63, _
                                 38, 58 _
                             )

@@ -66,15 +66,15 @@ Partial Public Class Form1
                             ' The left and right copies mirror each other. The left one subtracts
                             ' 0.6 * Rt1_2 and the right one adds it, so they spread apart or close
                             ' in symmetrically. With Rt1_2 = 10 each moves 6 px outward.
-                            Gh1.DrawImage(PicSt4_Szak5_Hou0_0.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.6 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 + 45, 50, 80)
+                            Gh1.DrawImage(PicSt4_Szak5_Hou0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 45, 50, 80)
                             Gh2 = Graphics.FromImage(CanvasWork)
-                            Gh2.DrawImage(PicSt4_Szak5_Hou0_0.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.6 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 + 45, 50, 80)
+                            Gh2.DrawImage(PicSt4_Szak5_Hou0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 45, 50, 80)
                             Gh3 = Graphics.FromImage(CanvasWork)
                             ' The upper pair moves by Rt1_3 instead of Rt1_2, so it can shift
                             ' independently of the lower pair.
-                            Gh3.DrawImage(PicSt4_Szak5_Hou0_1.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.6 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 25 - 52, 50, 80)
+                            Gh3.DrawImage(PicSt4_Szak5_Hou0_1.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 25 - 52, 50, 80)
                             Gh4 = Graphics.FromImage(CanvasWork)
-                            Gh4.DrawImage(PicSt4_Szak5_Hou0_1.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.6 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 25 - 52, 50, 80)
+                            Gh4.DrawImage(PicSt4_Szak5_Hou0_1.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 25 - 52, 50, 80)
                             ' Slots 4-9 and 10-12 differ only in the sign of the turret rotation:
                             ' -1.5 * Rt1_10 here and +1.5 * Rt1_10 for 10-12. The two groups
                             ' therefore turn opposite ways for the same value.
@@ -132,22 +132,22 @@ Partial Public Class Form1
                             matrix_1.RotateAt(1.5 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 31 - 46 - 0.6 * ch_Teki1_1_Rt1_2(i) + 92, ch_Teki1_1_Py(i) - 25 + 40 + 29 - 50 + 5 * ch_Teki1_1_Rt1_3(i)))
                             Gh_1 = Graphics.FromImage(CanvasWork)
                             Gh_1.Transform = matrix_1
-                            Gh_1.DrawImage(PicSt4_Szak5_Robo0_2.Image, ch_Teki1_1_Px(i) - 31 - 46 - 0.6 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 + 40 + 29 - 50 + 5 * ch_Teki1_1_Rt1_3(i), 92, 106)
+                            Gh_1.DrawImage(PicSt4_Szak5_Robo0_2.Image, CInt(ch_Teki1_1_Px(i) - 31 - 46 - 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 40 + 29 - 50 + 5 * ch_Teki1_1_Rt1_3(i), 92, 106)
 
                             Dim Gh_12 As Graphics
                             Dim matrix_13 As New System.Drawing.Drawing2D.Matrix
                             matrix_13.RotateAt(1.4 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 31 + 46 + 0.6 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 + 40 + 29 - 50 + 5 * ch_Teki1_1_Rt1_3(i)))
                             Gh_12 = Graphics.FromImage(CanvasWork)
                             Gh_12.Transform = matrix_13
-                            Gh_12.DrawImage(PicSt4_Szak5_Robo0_3.Image, ch_Teki1_1_Px(i) - 31 + 46 + 0.6 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 + 40 + 29 - 50 + 5 * ch_Teki1_1_Rt1_3(i), 92, 106)
+                            Gh_12.DrawImage(PicSt4_Szak5_Robo0_3.Image, CInt(ch_Teki1_1_Px(i) - 31 + 46 + 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 40 + 29 - 50 + 5 * ch_Teki1_1_Rt1_3(i), 92, 106)
 
                             Dim Gh_2, Gh_3 As Graphics
                             ' These parts use fresh Graphics objects, so they stay upright while
                             ' the neighbouring pieces swing.
                             Gh_2 = Graphics.FromImage(CanvasWork)
-                            Gh_2.DrawImage(PicSt4_Szak5_Robo0_1.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.7 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 + 40 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 50, 70)
+                            Gh_2.DrawImage(PicSt4_Szak5_Robo0_1.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.7 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 40 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 50, 70)
                             Gh_3 = Graphics.FromImage(CanvasWork)
-                            Gh_3.DrawImage(PicSt4_Szak5_Robo0_1.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.7 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 + 40 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 50, 70)
+                            Gh_3.DrawImage(PicSt4_Szak5_Robo0_1.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.7 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 40 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 50, 70)
 
                             Dim Gh_5 As Graphics
                             Dim matrix_2 As New System.Drawing.Drawing2D.Matrix
@@ -173,9 +173,9 @@ Partial Public Class Form1
                             Gh_8 = Graphics.FromImage(CanvasWork)
                             ' Offsets stack from the inside out: Rt1_2 sets the base travel and
                             ' 0.7 * Rt1_3 adds the next joint's travel on top.
-                            Gh_8.DrawImage(PicSt4_Szak5_Robo0_8.Image, ch_Teki1_1_Px(i) - 31 - 46 - ch_Teki1_1_Rt1_2(i) - 0.7 * ch_Teki1_1_Rt1_3(i) - 63, ch_Teki1_1_Py(i) - 25 - 22 - 43 + 72, 92, 106)
+                            Gh_8.DrawImage(PicSt4_Szak5_Robo0_8.Image, CInt(ch_Teki1_1_Px(i) - 31 - 46 - ch_Teki1_1_Rt1_2(i) - 0.7 * ch_Teki1_1_Rt1_3(i) - 63), ch_Teki1_1_Py(i) - 25 - 22 - 43 + 72, 92, 106)
                             Gh_9 = Graphics.FromImage(CanvasWork)
-                            Gh_9.DrawImage(PicSt4_Szak5_Robo0_9.Image, ch_Teki1_1_Px(i) - 31 + 46 + ch_Teki1_1_Rt1_2(i) + 0.7 * ch_Teki1_1_Rt1_3(i) + 63, ch_Teki1_1_Py(i) - 25 - 22 - 43 + 72, 92, 106)
+                            Gh_9.DrawImage(PicSt4_Szak5_Robo0_9.Image, CInt(ch_Teki1_1_Px(i) - 31 + 46 + ch_Teki1_1_Rt1_2(i) + 0.7 * ch_Teki1_1_Rt1_3(i) + 63), ch_Teki1_1_Py(i) - 25 - 22 - 43 + 72, 92, 106)
 
                             Dim Gh_10_1 As Graphics
                             Dim matrix_10_1 As New System.Drawing.Drawing2D.Matrix
@@ -184,14 +184,14 @@ Partial Public Class Form1
                             matrix_10_1.RotateAt(1.5 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 10 - 25 - ch_Teki1_1_Rt1_2(i) - 0.7 * ch_Teki1_1_Rt1_3(i) - 108 + 25, ch_Teki1_1_Py(i) - 25 - 22 - 43 + 72 + 43))
                             Gh_10_1 = Graphics.FromImage(CanvasWork)
                             Gh_10_1.Transform = matrix_10_1
-                            Gh_10_1.DrawImage(PicSt4_Szak5_Robo0_10.Image, ch_Teki1_1_Px(i) - 10 - 25 - ch_Teki1_1_Rt1_2(i) - 0.7 * ch_Teki1_1_Rt1_3(i) - 108, ch_Teki1_1_Py(i) - 25 - 22 - 43 + 72 + 43, 50, 200)
+                            Gh_10_1.DrawImage(PicSt4_Szak5_Robo0_10.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - ch_Teki1_1_Rt1_2(i) - 0.7 * ch_Teki1_1_Rt1_3(i) - 108), ch_Teki1_1_Py(i) - 25 - 22 - 43 + 72 + 43, 50, 200)
 
                             Dim Gh_10_2 As Graphics
                             Dim matrix_10_2 As New System.Drawing.Drawing2D.Matrix
                             matrix_10_2.RotateAt(1.5 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 10 + 25 + ch_Teki1_1_Rt1_2(i) + 0.7 * ch_Teki1_1_Rt1_3(i) + 108 + 25, ch_Teki1_1_Py(i) - 25 - 22 - 43 + 72 + 43))
                             Gh_10_2 = Graphics.FromImage(CanvasWork)
                             Gh_10_2.Transform = matrix_10_2
-                            Gh_10_2.DrawImage(PicSt4_Szak5_Robo0_10.Image, ch_Teki1_1_Px(i) - 10 + 25 + ch_Teki1_1_Rt1_2(i) + 0.7 * ch_Teki1_1_Rt1_3(i) + 108, ch_Teki1_1_Py(i) - 25 - 22 - 43 + 72 + 43, 50, 200)
+                            Gh_10_2.DrawImage(PicSt4_Szak5_Robo0_10.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + ch_Teki1_1_Rt1_2(i) + 0.7 * ch_Teki1_1_Rt1_3(i) + 108), ch_Teki1_1_Py(i) - 25 - 22 - 43 + 72 + 43, 50, 200)
 
                             Dim Gh_4_1 As Graphics
                             Dim matrix_4_1 As New System.Drawing.Drawing2D.Matrix
@@ -201,14 +201,14 @@ Partial Public Class Form1
                             matrix_4_1.RotateAt(-1.2 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 105 - 120 - ch_Teki1_1_Rt1_2(i) - 0.7 * ch_Teki1_1_Rt1_3(i) + 240, ch_Teki1_1_Py(i) - 25 - 22 - 43 + 50))
                             Gh_4_1 = Graphics.FromImage(CanvasWork)
                             Gh_4_1.Transform = matrix_4_1
-                            Gh_4_1.DrawImage(PicSt4_Szak5_Robo0_4.Image, ch_Teki1_1_Px(i) - 105 - 120 - ch_Teki1_1_Rt1_2(i) - 0.7 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 25 - 22 - 43, 240, 100)
+                            Gh_4_1.DrawImage(PicSt4_Szak5_Robo0_4.Image, CInt(ch_Teki1_1_Px(i) - 105 - 120 - ch_Teki1_1_Rt1_2(i) - 0.7 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 25 - 22 - 43, 240, 100)
 
                             Dim Gh_4_2 As Graphics
                             Dim matrix_4_2 As New System.Drawing.Drawing2D.Matrix
                             matrix_4_2.RotateAt(-1.2 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 105 + 120 + ch_Teki1_1_Rt1_2(i) + 0.7 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 25 - 22 - 43 + 50))
                             Gh_4_2 = Graphics.FromImage(CanvasWork)
                             Gh_4_2.Transform = matrix_4_2
-                            Gh_4_2.DrawImage(PicSt4_Szak5_Robo0_5.Image, ch_Teki1_1_Px(i) - 105 + 120 + ch_Teki1_1_Rt1_2(i) + 0.7 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 25 - 22 - 43, 240, 100)
+                            Gh_4_2.DrawImage(PicSt4_Szak5_Robo0_5.Image, CInt(ch_Teki1_1_Px(i) - 105 + 120 + ch_Teki1_1_Rt1_2(i) + 0.7 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 25 - 22 - 43, 240, 100)
 
                             Dim Gh_6_1 As Graphics
                             Dim matrix_6_1 As New System.Drawing.Drawing2D.Matrix
@@ -230,16 +230,16 @@ Partial Public Class Form1
                             ' BkfCnt1_1) left of the part's centre line, so it widens evenly about
                             ' that line. Its height is 16 * BkfCnt1_1 and its bottom stays 22 px
                             ' below the part's top. With BkfCnt1_1 = 2 it is 18.8 by 32 px.
-                            Gh_7_1.DrawImage(PicSt4_Szak5_Robo0_7_Bkf00.Image, ch_Teki1_1_Px(i) - 35 - 50 - ch_Teki1_1_Rt1_2(i) - 0.7 * ch_Teki1_1_Rt1_3(i) - 0.8 * ch_Teki1_1_Rt1_4(i) + 3 + 47 - 4.7 * ch_Teki1_1_BkfCnt1_1(i), ch_Teki1_1_Py(i) - 25 - 22 - 43 - 50 + 22 - 16 * ch_Teki1_1_BkfCnt1_1(i), 9.4 * ch_Teki1_1_BkfCnt1_1(i), 16 * ch_Teki1_1_BkfCnt1_1(i))
-                            Gh_7_1.DrawImage(PicSt4_Szak5_Robo0_7.Image, ch_Teki1_1_Px(i) - 35 - 50 - ch_Teki1_1_Rt1_2(i) - 0.7 * ch_Teki1_1_Rt1_3(i) - 0.8 * ch_Teki1_1_Rt1_4(i), ch_Teki1_1_Py(i) - 25 - 22 - 43 - 50, 100, 240)
+                            Gh_7_1.DrawImage(PicSt4_Szak5_Robo0_7_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 35 - 50 - ch_Teki1_1_Rt1_2(i) - 0.7 * ch_Teki1_1_Rt1_3(i) - 0.8 * ch_Teki1_1_Rt1_4(i) + 3 + 47 - 4.7 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 25 - 22 - 43 - 50 + 22 - 16 * ch_Teki1_1_BkfCnt1_1(i), CInt(9.4 * ch_Teki1_1_BkfCnt1_1(i)), 16 * ch_Teki1_1_BkfCnt1_1(i))
+                            Gh_7_1.DrawImage(PicSt4_Szak5_Robo0_7.Image, CInt(ch_Teki1_1_Px(i) - 35 - 50 - ch_Teki1_1_Rt1_2(i) - 0.7 * ch_Teki1_1_Rt1_3(i) - 0.8 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 25 - 22 - 43 - 50, 100, 240)
 
                             Dim Gh_7_2 As Graphics
                             Dim matrix_7_2 As New System.Drawing.Drawing2D.Matrix
                             matrix_7_2.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 35 + 50 + ch_Teki1_1_Rt1_2(i) + 0.7 * ch_Teki1_1_Rt1_3(i) + 0.8 * ch_Teki1_1_Rt1_4(i) + 50, ch_Teki1_1_Py(i) - 25 - 22 - 43 - 50 + 101))
                             Gh_7_2 = Graphics.FromImage(CanvasWork)
                             Gh_7_2.Transform = matrix_7_2
-                            Gh_7_2.DrawImage(PicSt4_Szak5_Robo0_7_Bkf00.Image, ch_Teki1_1_Px(i) - 35 + 50 + ch_Teki1_1_Rt1_2(i) + 0.7 * ch_Teki1_1_Rt1_3(i) + 0.8 * ch_Teki1_1_Rt1_4(i) + 3 + 47 - 4.7 * ch_Teki1_1_BkfCnt1_1(i), ch_Teki1_1_Py(i) - 25 - 22 - 43 - 50 + 22 - 16 * ch_Teki1_1_BkfCnt1_1(i), 9.4 * ch_Teki1_1_BkfCnt1_1(i), 16 * ch_Teki1_1_BkfCnt1_1(i))
-                            Gh_7_2.DrawImage(PicSt4_Szak5_Robo0_7.Image, ch_Teki1_1_Px(i) - 35 + 50 + ch_Teki1_1_Rt1_2(i) + 0.7 * ch_Teki1_1_Rt1_3(i) + 0.8 * ch_Teki1_1_Rt1_4(i), ch_Teki1_1_Py(i) - 25 - 22 - 43 - 50, 100, 240)
+                            Gh_7_2.DrawImage(PicSt4_Szak5_Robo0_7_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 35 + 50 + ch_Teki1_1_Rt1_2(i) + 0.7 * ch_Teki1_1_Rt1_3(i) + 0.8 * ch_Teki1_1_Rt1_4(i) + 3 + 47 - 4.7 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 25 - 22 - 43 - 50 + 22 - 16 * ch_Teki1_1_BkfCnt1_1(i), CInt(9.4 * ch_Teki1_1_BkfCnt1_1(i)), 16 * ch_Teki1_1_BkfCnt1_1(i))
+                            Gh_7_2.DrawImage(PicSt4_Szak5_Robo0_7.Image, CInt(ch_Teki1_1_Px(i) - 35 + 50 + ch_Teki1_1_Rt1_2(i) + 0.7 * ch_Teki1_1_Rt1_3(i) + 0.8 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 25 - 22 - 43 - 50, 100, 240)
 
 
                         End If
@@ -295,14 +295,14 @@ Partial Public Class Form1
                             Teki1_1_Kaihei9_10(i)
                             Dim Gh_17, Gh_18, Gh_19, Gh_20, Gh_21, Gh_22, Gh_23, Gh_24, Gh_25 As Graphics
                             Gh_17 = Graphics.FromImage(CanvasWork)
-                            Gh_17.DrawImage(PicSt4_Szak7_Hou0_7.Image, ch_Teki1_1_Px(i) - 22 - 37 - 0.8 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 48 - 26 - 39, 74, 68)
+                            Gh_17.DrawImage(PicSt4_Szak7_Hou0_7.Image, CInt(ch_Teki1_1_Px(i) - 22 - 37 - 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 48 - 26 - 39, 74, 68)
                             Gh_18 = Graphics.FromImage(CanvasWork)
-                            Gh_18.DrawImage(PicSt4_Szak7_Hou0_7.Image, ch_Teki1_1_Px(i) - 22 + 37 + 0.8 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 48 - 26 - 39, 74, 68)
+                            Gh_18.DrawImage(PicSt4_Szak7_Hou0_7.Image, CInt(ch_Teki1_1_Px(i) - 22 + 37 + 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 48 - 26 - 39, 74, 68)
 
                             Gh_19 = Graphics.FromImage(CanvasWork)
-                            Gh_19.DrawImage(PicSt4_Szak7_Hou0_3.Image, ch_Teki1_1_Px(i) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 48 + 42, 70, 160)
+                            Gh_19.DrawImage(PicSt4_Szak7_Hou0_3.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 48 + 42, 70, 160)
                             Gh_20 = Graphics.FromImage(CanvasWork)
-                            Gh_20.DrawImage(PicSt4_Szak7_Hou0_3.Image, ch_Teki1_1_Px(i) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 48 + 42, 70, 160)
+                            Gh_20.DrawImage(PicSt4_Szak7_Hou0_3.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 48 + 42, 70, 160)
 
                             Gh_21 = Graphics.FromImage(CanvasWork)
                             ' This flame and base are drawn without a transform, unlike slots
@@ -316,23 +316,23 @@ Partial Public Class Form1
                             ' 38, minus half its 7.6 * BkfCnt1_1 width). Its bottom is fixed 32 px
                             ' below that part's top. It is drawn before the part, so the part
                             ' covers its base.
-                            Gh_23.DrawImage(PicSt4_Szak7_Hou0_6_Bkf00.Image, ch_Teki1_1_Px(i) - 65 - 80 - 0.8 * ch_Teki1_1_Rt1_2(i) - 2.7 * ch_Teki1_1_Rt1_3(i) + 42 + 38 - 3.8 * ch_Teki1_1_BkfCnt1_1(i), ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 32 - 18 * ch_Teki1_1_BkfCnt1_1(i), 7.6 * ch_Teki1_1_BkfCnt1_1(i), 18 * ch_Teki1_1_BkfCnt1_1(i))
+                            Gh_23.DrawImage(PicSt4_Szak7_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 65 - 80 - 0.8 * ch_Teki1_1_Rt1_2(i) - 2.7 * ch_Teki1_1_Rt1_3(i) + 42 + 38 - 3.8 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 32 - 18 * ch_Teki1_1_BkfCnt1_1(i), CInt(7.6 * ch_Teki1_1_BkfCnt1_1(i)), 18 * ch_Teki1_1_BkfCnt1_1(i))
                             Gh_24 = Graphics.FromImage(CanvasWork)
-                            Gh_24.DrawImage(PicSt4_Szak7_Hou0_6.Image, ch_Teki1_1_Px(i) - 65 - 80 - 0.8 * ch_Teki1_1_Rt1_2(i) - 2.7 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118, 160, 200)
+                            Gh_24.DrawImage(PicSt4_Szak7_Hou0_6.Image, CInt(ch_Teki1_1_Px(i) - 65 - 80 - 0.8 * ch_Teki1_1_Rt1_2(i) - 2.7 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118, 160, 200)
                             Gh_25 = Graphics.FromImage(CanvasWork)
-                            Gh_25.DrawImage(PicSt4_Szak7_Hou0_6_Bkf00.Image, ch_Teki1_1_Px(i) - 65 + 80 + 0.8 * ch_Teki1_1_Rt1_2(i) + 2.7 * ch_Teki1_1_Rt1_3(i) + 42 + 38 - 3.8 * ch_Teki1_1_BkfCnt1_1(i), ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 32 - 18 * ch_Teki1_1_BkfCnt1_1(i), 7.6 * ch_Teki1_1_BkfCnt1_1(i), 18 * ch_Teki1_1_BkfCnt1_1(i))
+                            Gh_25.DrawImage(PicSt4_Szak7_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 65 + 80 + 0.8 * ch_Teki1_1_Rt1_2(i) + 2.7 * ch_Teki1_1_Rt1_3(i) + 42 + 38 - 3.8 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 32 - 18 * ch_Teki1_1_BkfCnt1_1(i), CInt(7.6 * ch_Teki1_1_BkfCnt1_1(i)), 18 * ch_Teki1_1_BkfCnt1_1(i))
                             Gh_25 = Graphics.FromImage(CanvasWork)
-                            Gh_25.DrawImage(PicSt4_Szak7_Hou0_6.Image, ch_Teki1_1_Px(i) - 65 + 80 + 0.8 * ch_Teki1_1_Rt1_2(i) + 2.7 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118, 160, 200)
+                            Gh_25.DrawImage(PicSt4_Szak7_Hou0_6.Image, CInt(ch_Teki1_1_Px(i) - 65 + 80 + 0.8 * ch_Teki1_1_Rt1_2(i) + 2.7 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118, 160, 200)
 
                             Gh_25 = Graphics.FromImage(CanvasWork)
-                            Gh_25.DrawImage(PicSt4_Szak7_Hou0_5.Image, ch_Teki1_1_Px(i) - 22 - 37 - 0.8 * ch_Teki1_1_Rt1_2(i) - 2.6 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 48 - 26 - 20, 74, 150)
+                            Gh_25.DrawImage(PicSt4_Szak7_Hou0_5.Image, CInt(ch_Teki1_1_Px(i) - 22 - 37 - 0.8 * ch_Teki1_1_Rt1_2(i) - 2.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 48 - 26 - 20, 74, 150)
                             Gh_25 = Graphics.FromImage(CanvasWork)
-                            Gh_25.DrawImage(PicSt4_Szak7_Hou0_5.Image, ch_Teki1_1_Px(i) - 22 + 37 + 0.8 * ch_Teki1_1_Rt1_2(i) + 2.6 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 48 - 26 - 20, 74, 150)
+                            Gh_25.DrawImage(PicSt4_Szak7_Hou0_5.Image, CInt(ch_Teki1_1_Px(i) - 22 + 37 + 0.8 * ch_Teki1_1_Rt1_2(i) + 2.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 48 - 26 - 20, 74, 150)
 
                             Gh_25 = Graphics.FromImage(CanvasWork)
-                            Gh_25.DrawImage(PicSt4_Szak7_Hou0_4.Image, ch_Teki1_1_Px(i) - 22 - 37 - 0.8 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 48 - 26, 74, 68)
+                            Gh_25.DrawImage(PicSt4_Szak7_Hou0_4.Image, CInt(ch_Teki1_1_Px(i) - 22 - 37 - 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 48 - 26, 74, 68)
                             Gh_25 = Graphics.FromImage(CanvasWork)
-                            Gh_25.DrawImage(PicSt4_Szak7_Hou0_4.Image, ch_Teki1_1_Px(i) - 22 + 37 + 0.8 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 48 - 26, 74, 68)
+                            Gh_25.DrawImage(PicSt4_Szak7_Hou0_4.Image, CInt(ch_Teki1_1_Px(i) - 22 + 37 + 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 48 - 26, 74, 68)
 
                             Dim Gh_32_1 As Graphics
                             Dim matrix32_1 As New System.Drawing.Drawing2D.Matrix
@@ -357,13 +357,13 @@ Partial Public Class Form1
                             matrix32_2.RotateAt(1.5 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 65 - 80 - 0.8 * ch_Teki1_1_Rt1_2(i) - 2.7 * ch_Teki1_1_Rt1_3(i) + 43 + 37, ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 82 + 34))
                             Gh_32_2 = Graphics.FromImage(CanvasWork)
                             Gh_32_2.Transform = matrix32_2
-                            Gh_32_2.DrawImage(PicSzak7_Hou01_Bkf00.Image, ch_Teki1_1_Px(i) - 65 - 80 - 0.8 * ch_Teki1_1_Rt1_2(i) - 2.7 * ch_Teki1_1_Rt1_3(i) + 43 + 24, ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 82 + 7 - 8 * ch_Teki1_1_BkfCnt1_1(i), 26, 8 * ch_Teki1_1_BkfCnt1_1(i))
-                            Gh_32_2.DrawImage(PicSzak7_Hou01.Image, ch_Teki1_1_Px(i) - 65 - 80 - 0.8 * ch_Teki1_1_Rt1_2(i) - 2.7 * ch_Teki1_1_Rt1_3(i) + 43, ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 82, 74, 68)
+                            Gh_32_2.DrawImage(PicSzak7_Hou01_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 65 - 80 - 0.8 * ch_Teki1_1_Rt1_2(i) - 2.7 * ch_Teki1_1_Rt1_3(i) + 43 + 24), ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 82 + 7 - 8 * ch_Teki1_1_BkfCnt1_1(i), 26, 8 * ch_Teki1_1_BkfCnt1_1(i))
+                            Gh_32_2.DrawImage(PicSzak7_Hou01.Image, CInt(ch_Teki1_1_Px(i) - 65 - 80 - 0.8 * ch_Teki1_1_Rt1_2(i) - 2.7 * ch_Teki1_1_Rt1_3(i) + 43), ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 82, 74, 68)
 
                             If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
-                                Gh_32_2.DrawImage(PicSzak7_Hou02.Image, ch_Teki1_1_Px(i) - 65 - 80 - 0.8 * ch_Teki1_1_Rt1_2(i) - 2.7 * ch_Teki1_1_Rt1_3(i) + 43 + 19, ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 82 + 56 - Rnd.Next(12), 36, 64)
+                                Gh_32_2.DrawImage(PicSzak7_Hou02.Image, CInt(ch_Teki1_1_Px(i) - 65 - 80 - 0.8 * ch_Teki1_1_Rt1_2(i) - 2.7 * ch_Teki1_1_Rt1_3(i) + 43 + 19), ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 82 + 56 - Rnd.Next(12), 36, 64)
                             Else
-                                Gh_32_2.DrawImage(PicSzak7_Hou02.Image, ch_Teki1_1_Px(i) - 65 - 80 - 0.8 * ch_Teki1_1_Rt1_2(i) - 2.7 * ch_Teki1_1_Rt1_3(i) + 43 + 19, ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 82 + 56, 36, 64)
+                                Gh_32_2.DrawImage(PicSzak7_Hou02.Image, CInt(ch_Teki1_1_Px(i) - 65 - 80 - 0.8 * ch_Teki1_1_Rt1_2(i) - 2.7 * ch_Teki1_1_Rt1_3(i) + 43 + 19), ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 82 + 56, 36, 64)
                             End If
 
                             Dim Gh_32_3 As Graphics
@@ -371,13 +371,13 @@ Partial Public Class Form1
                             matrix32_3.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 65 + 80 + 0.8 * ch_Teki1_1_Rt1_2(i) + 2.7 * ch_Teki1_1_Rt1_3(i) + 43 + 37, ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 82 + 34))
                             Gh_32_3 = Graphics.FromImage(CanvasWork)
                             Gh_32_3.Transform = matrix32_3
-                            Gh_32_3.DrawImage(PicSzak7_Hou01_Bkf00.Image, ch_Teki1_1_Px(i) - 65 + 80 + 0.8 * ch_Teki1_1_Rt1_2(i) + 2.7 * ch_Teki1_1_Rt1_3(i) + 43 + 24, ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 82 + 7 - 8 * ch_Teki1_1_BkfCnt1_1(i), 26, 8 * ch_Teki1_1_BkfCnt1_1(i))
-                            Gh_32_3.DrawImage(PicSzak7_Hou01.Image, ch_Teki1_1_Px(i) - 65 + 80 + 0.8 * ch_Teki1_1_Rt1_2(i) + 2.7 * ch_Teki1_1_Rt1_3(i) + 43, ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 82, 74, 68)
+                            Gh_32_3.DrawImage(PicSzak7_Hou01_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 65 + 80 + 0.8 * ch_Teki1_1_Rt1_2(i) + 2.7 * ch_Teki1_1_Rt1_3(i) + 43 + 24), ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 82 + 7 - 8 * ch_Teki1_1_BkfCnt1_1(i), 26, 8 * ch_Teki1_1_BkfCnt1_1(i))
+                            Gh_32_3.DrawImage(PicSzak7_Hou01.Image, CInt(ch_Teki1_1_Px(i) - 65 + 80 + 0.8 * ch_Teki1_1_Rt1_2(i) + 2.7 * ch_Teki1_1_Rt1_3(i) + 43), ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 82, 74, 68)
 
                             If ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
-                                Gh_32_3.DrawImage(PicSzak7_Hou02.Image, ch_Teki1_1_Px(i) - 65 + 80 + 0.8 * ch_Teki1_1_Rt1_2(i) + 2.7 * ch_Teki1_1_Rt1_3(i) + 43 + 19, ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 82 + 56 - Rnd.Next(12), 36, 64)
+                                Gh_32_3.DrawImage(PicSzak7_Hou02.Image, CInt(ch_Teki1_1_Px(i) - 65 + 80 + 0.8 * ch_Teki1_1_Rt1_2(i) + 2.7 * ch_Teki1_1_Rt1_3(i) + 43 + 19), ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 82 + 56 - Rnd.Next(12), 36, 64)
                             Else
-                                Gh_32_3.DrawImage(PicSzak7_Hou02.Image, ch_Teki1_1_Px(i) - 65 + 80 + 0.8 * ch_Teki1_1_Rt1_2(i) + 2.7 * ch_Teki1_1_Rt1_3(i) + 43 + 19, ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 82 + 56, 36, 64)
+                                Gh_32_3.DrawImage(PicSzak7_Hou02.Image, CInt(ch_Teki1_1_Px(i) - 65 + 80 + 0.8 * ch_Teki1_1_Rt1_2(i) + 2.7 * ch_Teki1_1_Rt1_3(i) + 43 + 19), ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 82 + 56, 36, 64)
                             End If
 
                         End If
@@ -393,20 +393,20 @@ Partial Public Class Form1
                             matrix8_1.RotateAt(0 - ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 26 - 41 - 0.3 * ch_Teki1_1_Rt1_2(i) + 82, ch_Teki1_1_Py(i) - 25 + 47 + 23 - 50 + 5 * ch_Teki1_1_Rt1_3(i)))
                             Gh_8_1 = Graphics.FromImage(CanvasWork)
                             Gh_8_1.Transform = matrix8_1
-                            Gh_8_1.DrawImage(PicSt4_Szak6_Robo0_2.Image, ch_Teki1_1_Px(i) - 26 - 41 - 0.3 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 + 47 + 23 - 50 + 5 * ch_Teki1_1_Rt1_3(i), 82, 122)
+                            Gh_8_1.DrawImage(PicSt4_Szak6_Robo0_2.Image, CInt(ch_Teki1_1_Px(i) - 26 - 41 - 0.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 47 + 23 - 50 + 5 * ch_Teki1_1_Rt1_3(i), 82, 122)
 
                             Dim Gh_8_2 As Graphics
                             Dim matrix8_2 As New System.Drawing.Drawing2D.Matrix
                             matrix8_2.RotateAt(0 - ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 26 + 41 + 0.3 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 + 47 + 23 - 50 + 5 * ch_Teki1_1_Rt1_3(i)))
                             Gh_8_2 = Graphics.FromImage(CanvasWork)
                             Gh_8_2.Transform = matrix8_2
-                            Gh_8_2.DrawImage(PicSt4_Szak6_Robo0_3.Image, ch_Teki1_1_Px(i) - 26 + 41 + 0.3 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 + 47 + 23 - 50 + 5 * ch_Teki1_1_Rt1_3(i), 82, 122)
+                            Gh_8_2.DrawImage(PicSt4_Szak6_Robo0_3.Image, CInt(ch_Teki1_1_Px(i) - 26 + 41 + 0.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 47 + 23 - 50 + 5 * ch_Teki1_1_Rt1_3(i), 82, 122)
 
                             Dim Gh_9, Gh_10 As Graphics
                             Gh_9 = Graphics.FromImage(CanvasWork)
-                            Gh_9.DrawImage(PicSt4_Szak6_Robo0_1.Image, ch_Teki1_1_Px(i) - 15 - 30 - 0.3 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 + 47 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 60, 70)
+                            Gh_9.DrawImage(PicSt4_Szak6_Robo0_1.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 47 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 60, 70)
                             Gh_10 = Graphics.FromImage(CanvasWork)
-                            Gh_10.DrawImage(PicSt4_Szak6_Robo0_1.Image, ch_Teki1_1_Px(i) - 15 + 30 + 0.3 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 + 47 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 60, 70)
+                            Gh_10.DrawImage(PicSt4_Szak6_Robo0_1.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 47 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 60, 70)
 
                             Dim Gh_17 As Graphics
                             Dim matrix3 As New System.Drawing.Drawing2D.Matrix
@@ -437,20 +437,20 @@ Partial Public Class Form1
                             matrix13_1.RotateAt(-3 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 54 - 69 - ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 30 + 69 + 4, ch_Teki1_1_Py(i) - 25 - 33 - 32 + 52 + 31 + 36))
                             Gh_13_1 = Graphics.FromImage(CanvasWork)
                             Gh_13_1.Transform = matrix13_1
-                            Gh_13_1.DrawImage(PicSt4_Szak6_Robo0_9.Image, ch_Teki1_1_Px(i) - 54 - 69 - ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 30, ch_Teki1_1_Py(i) - 25 - 33 - 32 + 52 + 31, 138, 158)
+                            Gh_13_1.DrawImage(PicSt4_Szak6_Robo0_9.Image, CInt(ch_Teki1_1_Px(i) - 54 - 69 - ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 30), ch_Teki1_1_Py(i) - 25 - 33 - 32 + 52 + 31, 138, 158)
 
                             Dim Gh_13_2 As Graphics
                             Dim matrix13_2 As New System.Drawing.Drawing2D.Matrix
                             matrix13_2.RotateAt(3 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 54 + 69 + ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 30 + 69 - 4, ch_Teki1_1_Py(i) - 25 - 33 - 32 + 52 + 31 + 36))
                             Gh_13_2 = Graphics.FromImage(CanvasWork)
                             Gh_13_2.Transform = matrix13_2
-                            Gh_13_2.DrawImage(PicSt4_Szak6_Robo0_10.Image, ch_Teki1_1_Px(i) - 54 + 69 + ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 30, ch_Teki1_1_Py(i) - 25 - 33 - 32 + 52 + 31, 138, 158)
+                            Gh_13_2.DrawImage(PicSt4_Szak6_Robo0_10.Image, CInt(ch_Teki1_1_Px(i) - 54 + 69 + ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 30), ch_Teki1_1_Py(i) - 25 - 33 - 32 + 52 + 31, 138, 158)
 
                             Dim Gh_15, Gh_14 As Graphics
                             Gh_15 = Graphics.FromImage(CanvasWork)
-                            Gh_15.DrawImage(PicSt4_Szak6_Robo0_8.Image, ch_Teki1_1_Px(i) - 5 - 20 - ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 42, ch_Teki1_1_Py(i) - 25 - 33 - 32 + 52, 40, 80)
+                            Gh_15.DrawImage(PicSt4_Szak6_Robo0_8.Image, CInt(ch_Teki1_1_Px(i) - 5 - 20 - ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 42), ch_Teki1_1_Py(i) - 25 - 33 - 32 + 52, 40, 80)
                             Gh_14 = Graphics.FromImage(CanvasWork)
-                            Gh_14.DrawImage(PicSt4_Szak6_Robo0_8.Image, ch_Teki1_1_Px(i) - 5 + 20 + ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 42, ch_Teki1_1_Py(i) - 25 - 33 - 32 + 52, 40, 80)
+                            Gh_14.DrawImage(PicSt4_Szak6_Robo0_8.Image, CInt(ch_Teki1_1_Px(i) - 5 + 20 + ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 42), ch_Teki1_1_Py(i) - 25 - 33 - 32 + 52, 40, 80)
 
                             Dim Gh_10_1 As Graphics
                             Dim matrix10_1 As New System.Drawing.Drawing2D.Matrix
@@ -459,14 +459,14 @@ Partial Public Class Form1
                             matrix10_1.RotateAt(0.8 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 65 - 80 - ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) + 160, ch_Teki1_1_Py(i) - 25 - 33 - 32 + 40))
                             Gh_10_1 = Graphics.FromImage(CanvasWork)
                             Gh_10_1.Transform = matrix10_1
-                            Gh_10_1.DrawImage(PicSt4_Szak6_Robo0_5.Image, ch_Teki1_1_Px(i) - 65 - 80 - ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 25 - 33 - 32, 160, 80)
+                            Gh_10_1.DrawImage(PicSt4_Szak6_Robo0_5.Image, CInt(ch_Teki1_1_Px(i) - 65 - 80 - ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 25 - 33 - 32, 160, 80)
 
                             Dim Gh_11_1 As Graphics
                             Dim matrix11_1 As New System.Drawing.Drawing2D.Matrix
                             matrix11_1.RotateAt(0.8 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 65 + 80 + ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 25 - 33 - 32 + 40))
                             Gh_11_1 = Graphics.FromImage(CanvasWork)
                             Gh_11_1.Transform = matrix11_1
-                            Gh_11_1.DrawImage(PicSt4_Szak6_Robo0_6.Image, ch_Teki1_1_Px(i) - 65 + 80 + ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 25 - 33 - 32, 160, 80)
+                            Gh_11_1.DrawImage(PicSt4_Szak6_Robo0_6.Image, CInt(ch_Teki1_1_Px(i) - 65 + 80 + ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 25 - 33 - 32, 160, 80)
 
                             Dim Gh_11_2 As Graphics
                             Dim matrix11_2 As New System.Drawing.Drawing2D.Matrix
@@ -486,7 +486,7 @@ Partial Public Class Form1
                             matrix_16.RotateAt(1.5 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 30 - 45 - ch_Teki1_1_Rt1_2(i) - ch_Teki1_1_Rt1_3(i) + 45, ch_Teki1_1_Py(i) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX + 166))
                             Gh_16 = Graphics.FromImage(CanvasWork)
                             Gh_16.Transform = matrix_16
-                            Gh_16.DrawImage(PicSt4_Szak6_Robo0_7_Bkf00.Image, ch_Teki1_1_Px(i) - 30 - 45 - ch_Teki1_1_Rt1_2(i) - ch_Teki1_1_Rt1_3(i) + 19 + 26 - 2.6 * ch_Teki1_1_BkfCnt1_1(i), ch_Teki1_1_Py(i) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX + 93 - 20 * ch_Teki1_1_BkfCnt1_1(i), 5.2 * ch_Teki1_1_BkfCnt1_1(i), 20 * ch_Teki1_1_BkfCnt1_1(i))
+                            Gh_16.DrawImage(PicSt4_Szak6_Robo0_7_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 30 - 45 - ch_Teki1_1_Rt1_2(i) - ch_Teki1_1_Rt1_3(i) + 19 + 26 - 2.6 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX + 93 - 20 * ch_Teki1_1_BkfCnt1_1(i), CInt(5.2 * ch_Teki1_1_BkfCnt1_1(i)), 20 * ch_Teki1_1_BkfCnt1_1(i))
                             Gh_16.DrawImage(PicSt4_Szak6_Robo0_7.Image, ch_Teki1_1_Px(i) - 30 - 45 - ch_Teki1_1_Rt1_2(i) - ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 90, 220)
 
                             Dim Gh_18 As Graphics
@@ -494,7 +494,7 @@ Partial Public Class Form1
                             matrix_18.RotateAt(1.5 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 30 + 45 + ch_Teki1_1_Rt1_2(i) + ch_Teki1_1_Rt1_3(i) + 45, ch_Teki1_1_Py(i) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX + 166))
                             Gh_18 = Graphics.FromImage(CanvasWork)
                             Gh_18.Transform = matrix_18
-                            Gh_18.DrawImage(PicSt4_Szak6_Robo0_7_Bkf00.Image, ch_Teki1_1_Px(i) - 30 + 45 + ch_Teki1_1_Rt1_2(i) + ch_Teki1_1_Rt1_3(i) + 19 + 26 - 2.6 * ch_Teki1_1_BkfCnt1_1(i), ch_Teki1_1_Py(i) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX + 93 - 20 * ch_Teki1_1_BkfCnt1_1(i), 5.2 * ch_Teki1_1_BkfCnt1_1(i), 20 * ch_Teki1_1_BkfCnt1_1(i))
+                            Gh_18.DrawImage(PicSt4_Szak6_Robo0_7_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 30 + 45 + ch_Teki1_1_Rt1_2(i) + ch_Teki1_1_Rt1_3(i) + 19 + 26 - 2.6 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX + 93 - 20 * ch_Teki1_1_BkfCnt1_1(i), CInt(5.2 * ch_Teki1_1_BkfCnt1_1(i)), 20 * ch_Teki1_1_BkfCnt1_1(i))
                             Gh_18.DrawImage(PicSt4_Szak6_Robo0_7.Image, ch_Teki1_1_Px(i) - 30 + 45 + ch_Teki1_1_Rt1_2(i) + ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 90, 220)
 
 
@@ -511,20 +511,20 @@ Partial Public Class Form1
                             matrix2_1.RotateAt(0 - ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 23 - 38 - 1.3 * ch_Teki1_1_Rt1_2(i) + 76, ch_Teki1_1_Py(i) - 25 + 33 + 45 - 50 + 5 * ch_Teki1_1_Rt1_3(i)))
                             Gh_2_1 = Graphics.FromImage(CanvasWork)
                             Gh_2_1.Transform = matrix2_1
-                            Gh_2_1.DrawImage(PicSt4_Szak7_Robo0_2.Image, ch_Teki1_1_Px(i) - 23 - 38 - 1.3 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 + 33 + 45 - 50 + 5 * ch_Teki1_1_Rt1_3(i), 76, 110)
+                            Gh_2_1.DrawImage(PicSt4_Szak7_Robo0_2.Image, CInt(ch_Teki1_1_Px(i) - 23 - 38 - 1.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 33 + 45 - 50 + 5 * ch_Teki1_1_Rt1_3(i), 76, 110)
 
                             Dim Gh_2_2 As Graphics
                             Dim matrix2_2 As New System.Drawing.Drawing2D.Matrix
                             matrix2_2.RotateAt(0 - ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 23 + 38 + 1.3 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 + 33 + 45 - 50 + 5 * ch_Teki1_1_Rt1_3(i)))
                             Gh_2_2 = Graphics.FromImage(CanvasWork)
                             Gh_2_2.Transform = matrix2_2
-                            Gh_2_2.DrawImage(PicSt4_Szak7_Robo0_3.Image, ch_Teki1_1_Px(i) - 23 + 38 + 1.3 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 + 33 + 45 - 50 + 5 * ch_Teki1_1_Rt1_3(i), 76, 110)
+                            Gh_2_2.DrawImage(PicSt4_Szak7_Robo0_3.Image, CInt(ch_Teki1_1_Px(i) - 23 + 38 + 1.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 33 + 45 - 50 + 5 * ch_Teki1_1_Rt1_3(i), 76, 110)
 
                             Dim Gh_3, Gh_4 As Graphics
                             Gh_3 = Graphics.FromImage(CanvasWork)
-                            Gh_3.DrawImage(PicSt4_Szak7_Robo0_1.Image, ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 + 33 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 60, 70)
+                            Gh_3.DrawImage(PicSt4_Szak7_Robo0_1.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 33 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 60, 70)
                             Gh_4 = Graphics.FromImage(CanvasWork)
-                            Gh_4.DrawImage(PicSt4_Szak7_Robo0_1.Image, ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 + 33 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 60, 70)
+                            Gh_4.DrawImage(PicSt4_Szak7_Robo0_1.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 33 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 60, 70)
 
                             Dim Gh_4_1 As Graphics
                             Gh_4_1 = Graphics.FromImage(CanvasWork)
@@ -534,10 +534,10 @@ Partial Public Class Form1
 
                             Dim Gh_4_2 As Graphics
                             Gh_4_2 = Graphics.FromImage(CanvasWork)
-                            Gh_4_2.DrawImage(PicSt4_Szak7_Robo0_12.Image, ch_Teki1_1_Px(i) + 5 - 10 - ch_Teki1_1_Rt1_2(i) - 5.2 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 19 - 38 + 40, 20, 78)
+                            Gh_4_2.DrawImage(PicSt4_Szak7_Robo0_12.Image, CInt(ch_Teki1_1_Px(i) + 5 - 10 - ch_Teki1_1_Rt1_2(i) - 5.2 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 19 - 38 + 40, 20, 78)
 
                             Gh_4_2 = Graphics.FromImage(CanvasWork)
-                            Gh_4_2.DrawImage(PicSt4_Szak7_Robo0_12.Image, ch_Teki1_1_Px(i) + 5 + 10 + ch_Teki1_1_Rt1_2(i) + 5.2 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 19 - 38 + 40, 20, 78)
+                            Gh_4_2.DrawImage(PicSt4_Szak7_Robo0_12.Image, CInt(ch_Teki1_1_Px(i) + 5 + 10 + ch_Teki1_1_Rt1_2(i) + 5.2 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 19 - 38 + 40, 20, 78)
 
                             Dim Gh5_2_1 As Graphics
                             Dim matrix5_2_1 As New System.Drawing.Drawing2D.Matrix
@@ -546,7 +546,7 @@ Partial Public Class Form1
                             matrix5_2_1.RotateAt(1.5 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) + 5 - 10 - ch_Teki1_1_Rt1_2(i) - 5.2 * ch_Teki1_1_Rt1_3(i) + 10, ch_Teki1_1_Py(i) - 19 - 38 + 40 + 52))
                             Gh5_2_1 = Graphics.FromImage(CanvasWork)
                             Gh5_2_1.Transform = matrix5_2_1
-                            Gh5_2_1.DrawImage(PicSt4_Szak7_Robo0_12.Image, ch_Teki1_1_Px(i) + 5 - 10 - ch_Teki1_1_Rt1_2(i) - 5.2 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 19 - 38 + 40 + 52, 20, 78)
+                            Gh5_2_1.DrawImage(PicSt4_Szak7_Robo0_12.Image, CInt(ch_Teki1_1_Px(i) + 5 - 10 - ch_Teki1_1_Rt1_2(i) - 5.2 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 19 - 38 + 40 + 52, 20, 78)
 
 
                             Dim Gh5_2_2 As Graphics
@@ -554,7 +554,7 @@ Partial Public Class Form1
                             matrix5_2_2.RotateAt(1.5 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) + 5 + 10 - ch_Teki1_1_Rt1_2(i) + 5.2 * ch_Teki1_1_Rt1_3(i) + 10, ch_Teki1_1_Py(i) - 19 - 38 + 40 + 52))
                             Gh5_2_2 = Graphics.FromImage(CanvasWork)
                             Gh5_2_2.Transform = matrix5_2_2
-                            Gh5_2_2.DrawImage(PicSt4_Szak7_Robo0_12.Image, ch_Teki1_1_Px(i) + 5 + 10 + ch_Teki1_1_Rt1_2(i) + 5.2 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 19 - 38 + 40 + 52, 20, 78)
+                            Gh5_2_2.DrawImage(PicSt4_Szak7_Robo0_12.Image, CInt(ch_Teki1_1_Px(i) + 5 + 10 + ch_Teki1_1_Rt1_2(i) + 5.2 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 19 - 38 + 40 + 52, 20, 78)
 
 
                             Dim Gh_5 As Graphics
@@ -583,22 +583,22 @@ Partial Public Class Form1
                             matrix7_1.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 35 - 50 - ch_Teki1_1_Rt1_2(i) - 6.2 * ch_Teki1_1_Rt1_3(i) - 4.2 * ch_Teki1_1_Rt1_4(i) + 50, ch_Teki1_1_Py(i) - 19 - 38 - 54 - 1 + 43 + 60))
                             Gh_5_1 = Graphics.FromImage(CanvasWork)
                             Gh_5_1.Transform = matrix7_1
-                            Gh_5_1.DrawImage(PicSt4_Szak7_Robo0_11.Image, ch_Teki1_1_Px(i) - 35 - 50 - ch_Teki1_1_Rt1_2(i) - 6.2 * ch_Teki1_1_Rt1_3(i) - 4.2 * ch_Teki1_1_Rt1_4(i), ch_Teki1_1_Py(i) - 19 - 38 - 54 - 1 + 43 + 60, 100, 250)
+                            Gh_5_1.DrawImage(PicSt4_Szak7_Robo0_11.Image, CInt(ch_Teki1_1_Px(i) - 35 - 50 - ch_Teki1_1_Rt1_2(i) - 6.2 * ch_Teki1_1_Rt1_3(i) - 4.2 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 19 - 38 - 54 - 1 + 43 + 60, 100, 250)
 
                             Dim Gh_6_1 As Graphics
                             Dim matrix6_1 As New System.Drawing.Drawing2D.Matrix
                             matrix6_1.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 35 + 50 + ch_Teki1_1_Rt1_2(i) + 6.2 * ch_Teki1_1_Rt1_3(i) + 4.2 * ch_Teki1_1_Rt1_4(i) + 50, ch_Teki1_1_Py(i) - 19 - 38 - 54 - 1 + 43 + 60))
                             Gh_6_1 = Graphics.FromImage(CanvasWork)
                             Gh_6_1.Transform = matrix6_1
-                            Gh_6_1.DrawImage(PicSt4_Szak7_Robo0_11.Image, ch_Teki1_1_Px(i) - 35 + 50 + ch_Teki1_1_Rt1_2(i) + 6.2 * ch_Teki1_1_Rt1_3(i) + 4.2 * ch_Teki1_1_Rt1_4(i), ch_Teki1_1_Py(i) - 19 - 38 - 54 - 1 + 43 + 60, 100, 250)
+                            Gh_6_1.DrawImage(PicSt4_Szak7_Robo0_11.Image, CInt(ch_Teki1_1_Px(i) - 35 + 50 + ch_Teki1_1_Rt1_2(i) + 6.2 * ch_Teki1_1_Rt1_3(i) + 4.2 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 19 - 38 - 54 - 1 + 43 + 60, 100, 250)
 
                             Dim Gh_6_2_1 As Graphics
                             Gh_6_2_1 = Graphics.FromImage(CanvasWork)
-                            Gh_6_2_1.DrawImage(PicSt4_Szak7_Robo0_10.Image, ch_Teki1_1_Px(i) - 22 - 37 - ch_Teki1_1_Rt1_2(i) - 6.2 * ch_Teki1_1_Rt1_3(i) - 5.4 * ch_Teki1_1_Rt1_4(i), ch_Teki1_1_Py(i) - 19 - 38 - 54 - 1 + 43, 74, 150)
+                            Gh_6_2_1.DrawImage(PicSt4_Szak7_Robo0_10.Image, CInt(ch_Teki1_1_Px(i) - 22 - 37 - ch_Teki1_1_Rt1_2(i) - 6.2 * ch_Teki1_1_Rt1_3(i) - 5.4 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 19 - 38 - 54 - 1 + 43, 74, 150)
 
                             Dim Gh_6_2_2 As Graphics
                             Gh_6_2_2 = Graphics.FromImage(CanvasWork)
-                            Gh_6_2_2.DrawImage(PicSt4_Szak7_Robo0_10.Image, ch_Teki1_1_Px(i) - 22 + 37 + ch_Teki1_1_Rt1_2(i) + 6.2 * ch_Teki1_1_Rt1_3(i) + 5.4 * ch_Teki1_1_Rt1_4(i), ch_Teki1_1_Py(i) - 19 - 38 - 54 - 1 + 43, 74, 150)
+                            Gh_6_2_2.DrawImage(PicSt4_Szak7_Robo0_10.Image, CInt(ch_Teki1_1_Px(i) - 22 + 37 + ch_Teki1_1_Rt1_2(i) + 6.2 * ch_Teki1_1_Rt1_3(i) + 5.4 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 19 - 38 - 54 - 1 + 43, 74, 150)
 
                             Dim Gh_7_1 As Graphics
                             Dim matrix7_1_1 As New System.Drawing.Drawing2D.Matrix
@@ -607,20 +607,20 @@ Partial Public Class Form1
                             matrix7_1_1.RotateAt(0.9 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 60 - 75 - ch_Teki1_1_Rt1_2(i) - 6.2 * ch_Teki1_1_Rt1_3(i) - 4.2 * ch_Teki1_1_Rt1_4(i) + 150, ch_Teki1_1_Py(i) - 19 - 38 - 54 - 1 + 37))
                             Gh_7_1 = Graphics.FromImage(CanvasWork)
                             Gh_7_1.Transform = matrix7_1_1
-                            Gh_7_1.DrawImage(PicSt4_Szak7_Robo0_8.Image, ch_Teki1_1_Px(i) - 60 - 75 - ch_Teki1_1_Rt1_2(i) - 6.2 * ch_Teki1_1_Rt1_3(i) - 4.2 * ch_Teki1_1_Rt1_4(i), ch_Teki1_1_Py(i) - 19 - 38 - 54 - 1, 150, 74)
+                            Gh_7_1.DrawImage(PicSt4_Szak7_Robo0_8.Image, CInt(ch_Teki1_1_Px(i) - 60 - 75 - ch_Teki1_1_Rt1_2(i) - 6.2 * ch_Teki1_1_Rt1_3(i) - 4.2 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 19 - 38 - 54 - 1, 150, 74)
 
                             Dim Gh_7_1_1 As Graphics
                             Dim matrix7_2_1 As New System.Drawing.Drawing2D.Matrix
                             matrix7_2_1.RotateAt(0.9 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 60 + 75 + ch_Teki1_1_Rt1_2(i) + 6.2 * ch_Teki1_1_Rt1_3(i) + 4.2 * ch_Teki1_1_Rt1_4(i), ch_Teki1_1_Py(i) - 19 - 38 - 54 - 1 + 37))
                             Gh_7_1_1 = Graphics.FromImage(CanvasWork)
                             Gh_7_1_1.Transform = matrix7_2_1
-                            Gh_7_1_1.DrawImage(PicSt4_Szak7_Robo0_9.Image, ch_Teki1_1_Px(i) - 60 + 75 + ch_Teki1_1_Rt1_2(i) + 6.2 * ch_Teki1_1_Rt1_3(i) + 4.2 * ch_Teki1_1_Rt1_4(i), ch_Teki1_1_Py(i) - 19 - 38 - 54 - 1, 150, 74)
+                            Gh_7_1_1.DrawImage(PicSt4_Szak7_Robo0_9.Image, CInt(ch_Teki1_1_Px(i) - 60 + 75 + ch_Teki1_1_Rt1_2(i) + 6.2 * ch_Teki1_1_Rt1_3(i) + 4.2 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 19 - 38 - 54 - 1, 150, 74)
 
                             Dim Gh_7_1_2 As Graphics
                             Gh_7_1_2 = Graphics.FromImage(CanvasWork)
-                            Gh_7_1_2.DrawImage(PicSt4_Szak7_Robo0_6.Image, ch_Teki1_1_Px(i) - 22 - 37 - ch_Teki1_1_Rt1_2(i) - 6.2 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 19 - 38 - 54, 74, 150)
+                            Gh_7_1_2.DrawImage(PicSt4_Szak7_Robo0_6.Image, CInt(ch_Teki1_1_Px(i) - 22 - 37 - ch_Teki1_1_Rt1_2(i) - 6.2 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 19 - 38 - 54, 74, 150)
                             Gh_7_1_2 = Graphics.FromImage(CanvasWork)
-                            Gh_7_1_2.DrawImage(PicSt4_Szak7_Robo0_6.Image, ch_Teki1_1_Px(i) - 22 + 37 + ch_Teki1_1_Rt1_2(i) + 6.2 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 19 - 38 - 54, 74, 150)
+                            Gh_7_1_2.DrawImage(PicSt4_Szak7_Robo0_6.Image, CInt(ch_Teki1_1_Px(i) - 22 + 37 + ch_Teki1_1_Rt1_2(i) + 6.2 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 19 - 38 - 54, 74, 150)
 
                             Dim Gh_7_1_3, Gh_7_1_4 As Graphics
                             Dim matrix7_1_3 As New System.Drawing.Drawing2D.Matrix
@@ -631,15 +631,15 @@ Partial Public Class Form1
                             matrix7_1_3.RotateAt(0.8 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 22 - 37 - ch_Teki1_1_Rt1_2(i) - 1.3 * ch_Teki1_1_Rt1_3(i) + 37, ch_Teki1_1_Py(i) - 19 - 38 - 112 + 75))
                             Gh_7_1_3 = Graphics.FromImage(CanvasWork)
                             Gh_7_1_3.Transform = matrix7_1_3
-                            Gh_7_1_3.DrawImage(PicSt4_Szak7_Robo0_6_Bkf00.Image, ch_Teki1_1_Px(i) - 22 - 37 - ch_Teki1_1_Rt1_2(i) - 1.3 * ch_Teki1_1_Rt1_3(i) + 31 + 27, ch_Teki1_1_Py(i) - 19 - 38 - 112 + 26 - 9 * ch_Teki1_1_BkfCnt1_1(i), 12, 9 * ch_Teki1_1_BkfCnt1_1(i))
-                            Gh_7_1_3.DrawImage(PicSt4_Szak7_Robo0_6.Image, ch_Teki1_1_Px(i) - 22 - 37 - ch_Teki1_1_Rt1_2(i) - 1.3 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 19 - 38 - 112, 74, 150)
+                            Gh_7_1_3.DrawImage(PicSt4_Szak7_Robo0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 22 - 37 - ch_Teki1_1_Rt1_2(i) - 1.3 * ch_Teki1_1_Rt1_3(i) + 31 + 27), ch_Teki1_1_Py(i) - 19 - 38 - 112 + 26 - 9 * ch_Teki1_1_BkfCnt1_1(i), 12, 9 * ch_Teki1_1_BkfCnt1_1(i))
+                            Gh_7_1_3.DrawImage(PicSt4_Szak7_Robo0_6.Image, CInt(ch_Teki1_1_Px(i) - 22 - 37 - ch_Teki1_1_Rt1_2(i) - 1.3 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 19 - 38 - 112, 74, 150)
 
                             Dim matrix7_2_3 As New System.Drawing.Drawing2D.Matrix
                             matrix7_2_3.RotateAt(0.8 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 22 + 37 + ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i) + 37, ch_Teki1_1_Py(i) - 19 - 38 - 112 + 75))
                             Gh_7_1_4 = Graphics.FromImage(CanvasWork)
                             Gh_7_1_4.Transform = matrix7_2_3
-                            Gh_7_1_4.DrawImage(PicSt4_Szak7_Robo0_6_Bkf00.Image, ch_Teki1_1_Px(i) - 22 + 37 + ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i) + 31 - 27, ch_Teki1_1_Py(i) - 19 - 38 - 112 + 26 - 9 * ch_Teki1_1_BkfCnt1_1(i), 12, 9 * ch_Teki1_1_BkfCnt1_1(i))
-                            Gh_7_1_4.DrawImage(PicSt4_Szak7_Robo0_6.Image, ch_Teki1_1_Px(i) - 22 + 37 + ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 19 - 38 - 112, 74, 150)
+                            Gh_7_1_4.DrawImage(PicSt4_Szak7_Robo0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 22 + 37 + ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i) + 31 - 27), ch_Teki1_1_Py(i) - 19 - 38 - 112 + 26 - 9 * ch_Teki1_1_BkfCnt1_1(i), 12, 9 * ch_Teki1_1_BkfCnt1_1(i))
+                            Gh_7_1_4.DrawImage(PicSt4_Szak7_Robo0_6.Image, CInt(ch_Teki1_1_Px(i) - 22 + 37 + ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 19 - 38 - 112, 74, 150)
 
                             Dim Gh_7_1_5_1, Gh_7_1_5_2 As Graphics
                             Dim matrix7_1_5 As New System.Drawing.Drawing2D.Matrix
@@ -650,15 +650,15 @@ Partial Public Class Form1
 
                             Gh_7_1_5_1 = Graphics.FromImage(CanvasWork)
                             Gh_7_1_5_1.Transform = matrix7_1_5
-                            Gh_7_1_5_1.DrawImage(PicSt4_Szak7_Hou0_6_Bkf00.Image, ch_Teki1_1_Px(i) - 55 - 70 - ch_Teki1_1_Rt1_2(i) - 1.3 * ch_Teki1_1_Rt1_3(i) - 2.5 * ch_Teki1_1_Rt1_4(i) + 32 + 38 - 3.8 * ch_Teki1_1_BkfCnt1_1(i), ch_Teki1_1_Py(i) - 19 - 38 - 112 - 130 + 47 - 19 * ch_Teki1_1_BkfCnt1_1(i), 7.6 * ch_Teki1_1_BkfCnt1_1(i), 19 * ch_Teki1_1_BkfCnt1_1(i))
-                            Gh_7_1_5_1.DrawImage(PicSt4_Szak7_Robo0_7.Image, ch_Teki1_1_Px(i) - 55 - 70 - ch_Teki1_1_Rt1_2(i) - 1.3 * ch_Teki1_1_Rt1_3(i) - 2.5 * ch_Teki1_1_Rt1_4(i), ch_Teki1_1_Py(i) - 19 - 38 - 112 - 130, 140, 250)
+                            Gh_7_1_5_1.DrawImage(PicSt4_Szak7_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 55 - 70 - ch_Teki1_1_Rt1_2(i) - 1.3 * ch_Teki1_1_Rt1_3(i) - 2.5 * ch_Teki1_1_Rt1_4(i) + 32 + 38 - 3.8 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 19 - 38 - 112 - 130 + 47 - 19 * ch_Teki1_1_BkfCnt1_1(i), CInt(7.6 * ch_Teki1_1_BkfCnt1_1(i)), 19 * ch_Teki1_1_BkfCnt1_1(i))
+                            Gh_7_1_5_1.DrawImage(PicSt4_Szak7_Robo0_7.Image, CInt(ch_Teki1_1_Px(i) - 55 - 70 - ch_Teki1_1_Rt1_2(i) - 1.3 * ch_Teki1_1_Rt1_3(i) - 2.5 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 19 - 38 - 112 - 130, 140, 250)
 
                             Dim matrix7_2_5_2 As New System.Drawing.Drawing2D.Matrix
                             matrix7_2_5_2.RotateAt(1.5 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 55 + 70 + ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i) + 2.5 * ch_Teki1_1_Rt1_4(i) + 70, ch_Teki1_1_Py(i) - 19 - 38 - 112 - 130 + 125))
                             Gh_7_1_5_2 = Graphics.FromImage(CanvasWork)
                             Gh_7_1_5_2.Transform = matrix7_2_5_2
-                            Gh_7_1_5_2.DrawImage(PicSt4_Szak7_Hou0_6_Bkf00.Image, ch_Teki1_1_Px(i) - 55 + 70 + ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i) + 2.5 * ch_Teki1_1_Rt1_4(i) + 32 + 38 - 3.8 * ch_Teki1_1_BkfCnt1_1(i), ch_Teki1_1_Py(i) - 19 - 38 - 112 - 130 + 47 - 19 * ch_Teki1_1_BkfCnt1_1(i), 7.6 * ch_Teki1_1_BkfCnt1_1(i), 19 * ch_Teki1_1_BkfCnt1_1(i))
-                            Gh_7_1_5_2.DrawImage(PicSt4_Szak7_Robo0_7.Image, ch_Teki1_1_Px(i) - 55 + 70 + ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i) + 2.5 * ch_Teki1_1_Rt1_4(i), ch_Teki1_1_Py(i) - 19 - 38 - 112 - 130, 140, 250)
+                            Gh_7_1_5_2.DrawImage(PicSt4_Szak7_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 55 + 70 + ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i) + 2.5 * ch_Teki1_1_Rt1_4(i) + 32 + 38 - 3.8 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 19 - 38 - 112 - 130 + 47 - 19 * ch_Teki1_1_BkfCnt1_1(i), CInt(7.6 * ch_Teki1_1_BkfCnt1_1(i)), 19 * ch_Teki1_1_BkfCnt1_1(i))
+                            Gh_7_1_5_2.DrawImage(PicSt4_Szak7_Robo0_7.Image, CInt(ch_Teki1_1_Px(i) - 55 + 70 + ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i) + 2.5 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 19 - 38 - 112 - 130, 140, 250)
 
                         End If
                         ' Slot 56 is drawn by DisplayTeki_56_St4, which receives the canvas and

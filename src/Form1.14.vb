@@ -81,15 +81,15 @@ Partial Public Class Form1
                             ' offset below reads Rt1_2, Rt1_3 and Rt1_10 as they stand after those
                             ' calls.
                             Teki1_1_Kaihei9_10(Num) '蘇生開放（足開放）-002-09-10
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Hou0_1.Image, ch_Teki1_1_Px(Num) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 15 - 86, 50, 120)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 - 86, 50, 120)
                             ' The arms move apart by 0.5 * Rt1_2 each and stay centred on Px + 15.
                             ' Rt1_2 = 20 pushes each arm 10 px outward.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Hou0_1.Image, ch_Teki1_1_Px(Num) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 15 - 86, 50, 120)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 - 86, 50, 120)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Hou0_0.Image, ch_Teki1_1_Px(Num) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 15 + 25, 50, 120)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 + 25, 50, 120)
                             ' The legs use the same spread as the arms but are driven by Rt1_3.
                             ' They sit 111 px lower than the arms (Py + 10 against Py - 101).
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Hou0_0.Image, ch_Teki1_1_Px(Num) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 15 + 25, 50, 120)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 + 25, 50, 120)
 
                             '胴体
                             System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Op0_0_Bkf00.Image, _
@@ -109,20 +109,20 @@ Partial Public Class Form1
                                 ' sit 30 + 1.3 * Rt1_3 px left and right of the main board and 16
                                 ' px higher. They are drawn before the main board, so it covers
                                 ' them.
-                                Grp.DrawImage(PicSzak1.Image, ch_Teki1_1_Px(Num) - 15 - 30 - 1.3 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 15 - 16, 60, 60)
+                                Grp.DrawImage(PicSzak1.Image, CInt(ch_Teki1_1_Px(Num) - 15 - 30 - 1.3 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 - 16, 60, 60)
 
                                 If ch_Teki1_1_Py(Num) >= 80 And ch_Teki1_1_Py(Num) <= B480 - 100 Then
-                                    Grp.DrawImage(PicSt5_Szak1_Hou0_3.Image, ch_Teki1_1_Px(Num) - 5 - 30 - 1.3 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 15 - 16 + 50 - Rnd.Next(12), 40, 70) '服
+                                    Grp.DrawImage(PicSt5_Szak1_Hou0_3.Image, CInt(ch_Teki1_1_Px(Num) - 5 - 30 - 1.3 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 - 16 + 50 - Rnd.Next(12), 40, 70) '服
                                 Else
-                                    Grp.DrawImage(PicSt5_Szak1_Hou0_3.Image, ch_Teki1_1_Px(Num) - 5 - 30 - 1.3 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 15 - 16 + 50, 40, 70) '服
+                                    Grp.DrawImage(PicSt5_Szak1_Hou0_3.Image, CInt(ch_Teki1_1_Px(Num) - 5 - 30 - 1.3 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 - 16 + 50, 40, 70) '服
                                 End If
 
-                                Grp.DrawImage(PicSzak1.Image, ch_Teki1_1_Px(Num) - 15 + 30 + 1.3 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 15 - 16, 60, 60)
+                                Grp.DrawImage(PicSzak1.Image, CInt(ch_Teki1_1_Px(Num) - 15 + 30 + 1.3 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 - 16, 60, 60)
 
                                 If ch_Teki1_1_Py(Num) >= 80 And ch_Teki1_1_Py(Num) <= B480 - 100 Then
-                                    Grp.DrawImage(PicSt5_Szak1_Hou0_3.Image, ch_Teki1_1_Px(Num) - 5 + 30 + 1.3 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 15 - 16 + 50 - Rnd.Next(12), 40, 70) '服
+                                    Grp.DrawImage(PicSt5_Szak1_Hou0_3.Image, CInt(ch_Teki1_1_Px(Num) - 5 + 30 + 1.3 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 - 16 + 50 - Rnd.Next(12), 40, 70) '服
                                 Else
-                                    Grp.DrawImage(PicSt5_Szak1_Hou0_3.Image, ch_Teki1_1_Px(Num) - 5 + 30 + 1.3 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 15 - 16 + 50, 40, 70) '服
+                                    Grp.DrawImage(PicSt5_Szak1_Hou0_3.Image, CInt(ch_Teki1_1_Px(Num) - 5 + 30 + 1.3 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 - 16 + 50, 40, 70) '服
                                 End If
                             End If
 
@@ -148,52 +148,52 @@ Partial Public Class Form1
                             Teki1_1_Kaihei2_8(Num) '蘇生開放(腕開放)-002-02-08
 
                             '両肩
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_2.Image, ch_Teki1_1_Px(Num) - 34 - 49 - 0.5 * ch_Teki1_1_Rt1_2(Num) - 0.8 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 15 + 39 + 25 - 50 + 5 * ch_Teki1_1_Rt1_3(Num), 98, 108)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_2.Image, CInt(ch_Teki1_1_Px(Num) - 34 - 49 - 0.5 * ch_Teki1_1_Rt1_2(Num) - 0.8 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 + 39 + 25 - 50 + 5 * ch_Teki1_1_Rt1_3(Num), 98, 108)
                             ' Mirrors the left shoulder about Px + 15. Both shoulders move down 5
                             ' px per Rt1_3 step. Each also moves outward by 0.5 * Rt1_2 + 0.8 *
                             ' Rt1_3.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_3.Image, ch_Teki1_1_Px(Num) - 34 + 49 + 0.5 * ch_Teki1_1_Rt1_2(Num) + 0.8 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 15 + 39 + 25 - 50 + 5 * ch_Teki1_1_Rt1_3(Num), 98, 108)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_3.Image, CInt(ch_Teki1_1_Px(Num) - 34 + 49 + 0.5 * ch_Teki1_1_Rt1_2(Num) + 0.8 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 + 39 + 25 - 50 + 5 * ch_Teki1_1_Rt1_3(Num), 98, 108)
 
                             '前足
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_1.Image, ch_Teki1_1_Px(Num) - 15 - 30 - 0.5 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 15 + 39 - 30 + 3 * ch_Teki1_1_Rt1_3(Num), 50, 60)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_1.Image, CInt(ch_Teki1_1_Px(Num) - 15 - 30 - 0.5 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 + 39 - 30 + 3 * ch_Teki1_1_Rt1_3(Num), 50, 60)
                             ' The front legs drop 3 px per Rt1_3 step, slower than the shoulders'
                             ' 5.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_1.Image, ch_Teki1_1_Px(Num) - 15 + 30 + 0.5 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 15 + 39 - 30 + 3 * ch_Teki1_1_Rt1_3(Num), 50, 60)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_1.Image, CInt(ch_Teki1_1_Px(Num) - 15 + 30 + 0.5 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 + 39 - 30 + 3 * ch_Teki1_1_Rt1_3(Num), 50, 60)
 
                             '座席とセーラー服　胴体
                             System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak1.Image, ch_Teki1_1_Px(Num) - 15, ch_Teki1_1_Py(Num) - 15, 60, 60)
 
                             '後ろのペタン足
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_4.Image, ch_Teki1_1_Px(Num) - 15 - 30 - 1.4 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 15 - 72, 60, 120)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_4.Image, ch_Teki1_1_Px(Num) - 15 + 30 + 1.4 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 15 - 72, 60, 120)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_4.Image, CInt(ch_Teki1_1_Px(Num) - 15 - 30 - 1.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 - 72, 60, 120)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_4.Image, CInt(ch_Teki1_1_Px(Num) - 15 + 30 + 1.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 - 72, 60, 120)
 
                             '後ろのくつした
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_11.Image, ch_Teki1_1_Px(Num) - 19 - 34 - 1.6 * ch_Teki1_1_Rt1_2(Num) - 68 - 24, ch_Teki1_1_Py(Num) - 15 - 72 + 3 + 32 + 50, 68, 204)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_11.Image, CInt(ch_Teki1_1_Px(Num) - 19 - 34 - 1.6 * ch_Teki1_1_Rt1_2(Num) - 68 - 24), ch_Teki1_1_Py(Num) - 15 - 72 + 3 + 32 + 50, 68, 204)
                             ' The socks sit 24 px further out and 50 px lower than the shorts
                             ' pieces drawn next. The shorts paint over the socks where they
                             ' overlap.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_12.Image, ch_Teki1_1_Px(Num) - 19 + 34 + 1.6 * ch_Teki1_1_Rt1_2(Num) + 68 + 24, ch_Teki1_1_Py(Num) - 15 - 72 + 3 + 32 + 50, 68, 204)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_12.Image, CInt(ch_Teki1_1_Px(Num) - 19 + 34 + 1.6 * ch_Teki1_1_Rt1_2(Num) + 68 + 24), ch_Teki1_1_Py(Num) - 15 - 72 + 3 + 32 + 50, 68, 204)
 
                             '後ろのパンツ
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_9.Image, ch_Teki1_1_Px(Num) - 19 - 34 - 1.6 * ch_Teki1_1_Rt1_2(Num) - 68, ch_Teki1_1_Py(Num) - 15 - 72 + 3 + 32, 68, 140)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_10.Image, ch_Teki1_1_Px(Num) - 19 + 34 + 1.6 * ch_Teki1_1_Rt1_2(Num) + 68, ch_Teki1_1_Py(Num) - 15 - 72 + 3 + 32, 68, 140)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_9.Image, CInt(ch_Teki1_1_Px(Num) - 19 - 34 - 1.6 * ch_Teki1_1_Rt1_2(Num) - 68), ch_Teki1_1_Py(Num) - 15 - 72 + 3 + 32, 68, 140)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_10.Image, CInt(ch_Teki1_1_Px(Num) - 19 + 34 + 1.6 * ch_Teki1_1_Rt1_2(Num) + 68), ch_Teki1_1_Py(Num) - 15 - 72 + 3 + 32, 68, 140)
 
                             '背もたれ
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_5.Image, ch_Teki1_1_Px(Num) - 105 - 120 - 1.6 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 15 - 72 + 3, 240, 80)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_5.Image, CInt(ch_Teki1_1_Px(Num) - 105 - 120 - 1.6 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 - 72 + 3, 240, 80)
                             ' The backrest halves are 240 wide and centred on Px - 105 and Px +
                             ' 135, which is 120 px either side of Px + 15 before the 1.6 * Rt1_2
                             ' spread.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_6.Image, ch_Teki1_1_Px(Num) - 105 + 120 + 1.6 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 15 - 72 + 3, 240, 80)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_6.Image, CInt(ch_Teki1_1_Px(Num) - 105 + 120 + 1.6 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 - 72 + 3, 240, 80)
 
                             '前髪
                             System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_7.Image, ch_Teki1_1_Px(Num) - 10, ch_Teki1_1_Py(Num) - 15 - 37, 50, 60)
 
                             '髪飾り
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_8.Image, ch_Teki1_1_Px(Num) - 30 - 45 - 1.6 * ch_Teki1_1_Rt1_2(Num) - 1.8 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 15 - 72 + 3 - 138, 90, 300)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_8.Image, CInt(ch_Teki1_1_Px(Num) - 30 - 45 - 1.6 * ch_Teki1_1_Rt1_2(Num) - 1.8 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 - 72 + 3 - 138, 90, 300)
                             ' The hair pieces are the tallest parts of this figure (300) and start
                             ' at Py - 222. They are drawn last, so they lie over everything else
                             ' on it.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_8.Image, ch_Teki1_1_Px(Num) - 30 + 45 + 1.6 * ch_Teki1_1_Rt1_2(Num) + 1.8 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 15 - 72 + 3 - 138, 90, 300)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_8.Image, CInt(ch_Teki1_1_Px(Num) - 30 + 45 + 1.6 * ch_Teki1_1_Rt1_2(Num) + 1.8 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 - 72 + 3 - 138, 90, 300)
 
                         End If
 
@@ -370,20 +370,20 @@ Partial Public Class Form1
                                 ' For Num 39 these four pieces are drawn before Teki1_1_Kaihei2_3
                                 ' and Teki1_1_Kaihei9_10 are called. They therefore read Rt1_2 and
                                 ' Rt1_3 as they stood before those calls.
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_0.Image, ch_Teki1_1_Px(Num) - 20 - 35 - 0.4 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_0.Image, ch_Teki1_1_Px(Num) - 20 + 35 + 0.4 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_1.Image, ch_Teki1_1_Px(Num) - 20 - 35 - 2.2 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_1.Image, ch_Teki1_1_Px(Num) - 20 + 35 + 2.2 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
+                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
+                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
+                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 2.2 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
+                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 2.2 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
                             End If
 
                             '両足
                             Teki1_1_Kaihei2_3(Num) '蘇生開放(腕開放)-002-05
                             Teki1_1_Kaihei9_10(Num) '蘇生開放（足開放）-002-09-10
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_2.Image, ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_2.Image, ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_2.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_2.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_3.Image, ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_3.Image, ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_3.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_3.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
 
                             '右腕等
                             Dim Grp As Graphics = Nothing
@@ -418,17 +418,17 @@ Partial Public Class Form1
 
                             '体　
                             If Num = 43 Then
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_0.Image, ch_Teki1_1_Px(Num) - 20 - 35 - 0.4 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_0.Image, ch_Teki1_1_Px(Num) - 20 + 35 + 0.4 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_1.Image, ch_Teki1_1_Px(Num) - 20 - 35 - 2.2 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_1.Image, ch_Teki1_1_Px(Num) - 20 + 35 + 2.2 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
+                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
+                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
+                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 2.2 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
+                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 2.2 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
                             End If
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_2.Image, ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_2.Image, ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_2.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_2.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_3.Image, ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_3.Image, ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_3.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_3.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
 
                             '右腕等
                             Dim Grp As Graphics = Nothing
@@ -463,7 +463,7 @@ Partial Public Class Form1
                             Mat.RotateAt(1 * ch_Teki1_1_Rt1_10(Num), New Point(ch_Teki1_1_Px(Num) - 30 - 45 - 0.7 * ch_Teki1_1_Rt1_2(Num) + 90, ch_Teki1_1_Py(Num) - 25 + 45 + 18 - 50 + 5 * ch_Teki1_1_Rt1_3(Num))) ''オブジェクトを画像の中心点で回転 
                             Grp = Graphics.FromImage(CanvasWork)
                             Grp.Transform = Mat
-                            Grp.DrawImage(PicSt5_Szak2_Robo0_2.Image, ch_Teki1_1_Px(Num) - 30 - 45 - 0.7 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 25 + 45 + 18 - 50 + 5 * ch_Teki1_1_Rt1_3(Num), 90, 100) 'cannnonを描く
+                            Grp.DrawImage(PicSt5_Szak2_Robo0_2.Image, CInt(ch_Teki1_1_Px(Num) - 30 - 45 - 0.7 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 45 + 18 - 50 + 5 * ch_Teki1_1_Rt1_3(Num), 90, 100) 'cannnonを描く
 
                             Dim Grp1 As Graphics = Nothing
                             Dim Mat1 As New System.Drawing.Drawing2D.Matrix '画像の変形のためのMatrixオブジェクトの作成
@@ -472,11 +472,11 @@ Partial Public Class Form1
                             Mat1.RotateAt(1 * ch_Teki1_1_Rt1_10(Num), New Point(ch_Teki1_1_Px(Num) - 30 + 45 + 0.7 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 25 + 45 + 18 - 50 + 5 * ch_Teki1_1_Rt1_3(Num))) ''オブジェクトを画像の中心点で回転 
                             Grp1 = Graphics.FromImage(CanvasWork)
                             Grp1.Transform = Mat1
-                            Grp1.DrawImage(PicSt5_Szak2_Robo0_3.Image, ch_Teki1_1_Px(Num) - 30 + 45 + 0.7 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 25 + 45 + 18 - 50 + 5 * ch_Teki1_1_Rt1_3(Num), 90, 100)
+                            Grp1.DrawImage(PicSt5_Szak2_Robo0_3.Image, CInt(ch_Teki1_1_Px(Num) - 30 + 45 + 0.7 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 45 + 18 - 50 + 5 * ch_Teki1_1_Rt1_3(Num), 90, 100)
 
                             '前高足
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Robo0_1.Image, ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 25 + 45 - 30 + 3 * ch_Teki1_1_Rt1_3(Num), 50, 60)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Robo0_1.Image, ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 25 + 45 - 30 + 3 * ch_Teki1_1_Rt1_3(Num), 50, 60)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Robo0_1.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 45 - 30 + 3 * ch_Teki1_1_Rt1_3(Num), 50, 60)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Robo0_1.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 45 - 30 + 3 * ch_Teki1_1_Rt1_3(Num), 50, 60)
 
                             '腕
                             Dim Grp3 As Graphics = Nothing
@@ -488,8 +488,8 @@ Partial Public Class Form1
                             Grp3.DrawImage(PicSzak2.Image, ch_Teki1_1_Px(Num) - 20, ch_Teki1_1_Py(Num) - 25, 70, 80) '基盤 flash board
 
                             'ペタン足の上腿
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Robo0_4.Image, ch_Teki1_1_Px(Num) - 20 - 35 - 0.8 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 25 - 43, 70, 94)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Robo0_4.Image, ch_Teki1_1_Px(Num) - 20 + 35 + 0.8 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 25 - 43, 70, 94)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Robo0_4.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 0.8 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 43, 70, 94)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Robo0_4.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 0.8 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 43, 70, 94)
 
                             '足
                             '後足 右下の足
@@ -501,7 +501,7 @@ Partial Public Class Form1
                             Grp0 = Graphics.FromImage(CanvasWork)
                             Grp0.Transform = Mat0
                             'この足は後右下の足の部分で+サイン　-サインを逆にするとスカートから近い方の足を描く
-                            Grp0.DrawImage(PicSt5_Szak2_Robo0_12.Image, ch_Teki1_1_Px(Num) - 13 - 28 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.7 * ch_Teki1_1_Rt1_3(Num) - 70, ch_Teki1_1_Py(Num) - 25 - 43 - 23 + 58 + 56, 56, 152)
+                            Grp0.DrawImage(PicSt5_Szak2_Robo0_12.Image, CInt(ch_Teki1_1_Px(Num) - 13 - 28 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.7 * ch_Teki1_1_Rt1_3(Num) - 70), ch_Teki1_1_Py(Num) - 25 - 43 - 23 + 58 + 56, 56, 152)
 
                             '足
                             Dim Grp8 As Graphics = Nothing
@@ -512,12 +512,12 @@ Partial Public Class Form1
                             Mat8.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(Num), New Point(ch_Teki1_1_Px(Num) - 13 + 28 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.7 * ch_Teki1_1_Rt1_3(Num) + 70 + 32, ch_Teki1_1_Py(Num) - 25 - 43 - 23 + 58 + 56 + 35)) ''オブジェクトを画像の中心点で回転 
                             Grp8 = Graphics.FromImage(CanvasWork)
                             Grp8.Transform = Mat8
-                            Grp8.DrawImage(PicSt5_Szak2_Robo0_13.Image, ch_Teki1_1_Px(Num) - 13 + 28 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.7 * ch_Teki1_1_Rt1_3(Num) + 70, ch_Teki1_1_Py(Num) - 25 - 43 - 23 + 58 + 56, 56, 152)
+                            Grp8.DrawImage(PicSt5_Szak2_Robo0_13.Image, CInt(ch_Teki1_1_Px(Num) - 13 + 28 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.7 * ch_Teki1_1_Rt1_3(Num) + 70), ch_Teki1_1_Py(Num) - 25 - 43 - 23 + 58 + 56, 56, 152)
 
                             ' The upper legs span Py - 33 to Py + 83 and are drawn after the lower
                             ' legs, so they cover the top 60 px of them.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Robo0_10.Image, ch_Teki1_1_Px(Num) - 13 - 28 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.7 * ch_Teki1_1_Rt1_3(Num) - 61, ch_Teki1_1_Py(Num) - 25 - 43 - 23 + 58, 56, 116)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Robo0_11.Image, ch_Teki1_1_Px(Num) - 13 + 28 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.7 * ch_Teki1_1_Rt1_3(Num) + 61, ch_Teki1_1_Py(Num) - 25 - 43 - 23 + 58, 56, 116)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Robo0_10.Image, CInt(ch_Teki1_1_Px(Num) - 13 - 28 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.7 * ch_Teki1_1_Rt1_3(Num) - 61), ch_Teki1_1_Py(Num) - 25 - 43 - 23 + 58, 56, 116)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Robo0_11.Image, CInt(ch_Teki1_1_Px(Num) - 13 + 28 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.7 * ch_Teki1_1_Rt1_3(Num) + 61), ch_Teki1_1_Py(Num) - 25 - 43 - 23 + 58, 56, 116)
 
                             '背もたれ
                             Dim Grp6 As Graphics = Nothing
@@ -528,7 +528,7 @@ Partial Public Class Form1
                             Mat6.RotateAt(-0.4 * ch_Teki1_1_Rt1_10(Num), New Point(ch_Teki1_1_Px(Num) - 105 - 120 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.7 * ch_Teki1_1_Rt1_3(Num) + 240, ch_Teki1_1_Py(Num) - 25 - 43 - 23 + 45)) ''オブジェクトを画像の中心点で回転 
                             Grp6 = Graphics.FromImage(CanvasWork)
                             Grp6.Transform = Mat6
-                            Grp6.DrawImage(PicSt5_Szak2_Robo0_5.Image, ch_Teki1_1_Px(Num) - 105 - 120 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.7 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 25 - 43 - 23, 240, 90)
+                            Grp6.DrawImage(PicSt5_Szak2_Robo0_5.Image, CInt(ch_Teki1_1_Px(Num) - 105 - 120 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.7 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 43 - 23, 240, 90)
 
                             '背もたれ
                             Dim Grp7 As Graphics = Nothing
@@ -538,7 +538,7 @@ Partial Public Class Form1
                             Mat7.RotateAt(-0.4 * ch_Teki1_1_Rt1_10(Num), New Point(ch_Teki1_1_Px(Num) - 105 + 120 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.7 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 25 - 43 - 23 + 45)) ''オブジェクトを画像の中心点で回転 
                             Grp7 = Graphics.FromImage(CanvasWork)
                             Grp7.Transform = Mat7
-                            Grp7.DrawImage(PicSt5_Szak2_Robo0_6.Image, ch_Teki1_1_Px(Num) - 105 + 120 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.7 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 25 - 43 - 23, 240, 90)
+                            Grp7.DrawImage(PicSt5_Szak2_Robo0_6.Image, CInt(ch_Teki1_1_Px(Num) - 105 + 120 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.7 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 43 - 23, 240, 90)
 
                             '前髪
                             Dim Grp2 As Graphics = Nothing
@@ -558,9 +558,9 @@ Partial Public Class Form1
                             Grp9 = Graphics.FromImage(CanvasWork)
                             Grp9.Transform = Mat9
                             '開放用内部　暗黒太　方が脚になる
-                            Grp9.DrawImage(PicSt5_Szak2_Robo0_8_Bkf00.Image, ch_Teki1_1_Px(Num) - 42 - 57 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.6 * ch_Teki1_1_Rt1_3(Num) + 3 + 53 + 7 - 12 - 5.3 * ch_Teki1_1_BkfCnt1_1(Num), ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102 + 58 - 16 * ch_Teki1_1_BkfCnt1_1(Num), 6.6 * ch_Teki1_1_BkfCnt1_1(Num), 16 * ch_Teki1_1_BkfCnt1_1(Num))
+                            Grp9.DrawImage(PicSt5_Szak2_Robo0_8_Bkf00.Image, CInt(ch_Teki1_1_Px(Num) - 42 - 57 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.6 * ch_Teki1_1_Rt1_3(Num) + 3 + 53 + 7 - 12 - 5.3 * ch_Teki1_1_BkfCnt1_1(Num)), ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102 + 58 - 16 * ch_Teki1_1_BkfCnt1_1(Num), CInt(6.6 * ch_Teki1_1_BkfCnt1_1(Num)), 16 * ch_Teki1_1_BkfCnt1_1(Num))
                             '開放用外力上部　刺とか出る　暗黒腿
-                            Grp9.DrawImage(PicSt5_Szak2_Robo0_8.Image, ch_Teki1_1_Px(Num) - 42 - 57 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.6 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102, 114, 248)
+                            Grp9.DrawImage(PicSt5_Szak2_Robo0_8.Image, CInt(ch_Teki1_1_Px(Num) - 42 - 57 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.6 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102, 114, 248)
 
                             ' Grp gets a new Graphics here, so nothing from the cannon's Mat
                             ' carries over. The pivot is the same point as Mat9: x = Px - 42 - 0.8
@@ -571,12 +571,12 @@ Partial Public Class Form1
                             Mat4.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(Num), New Point(ch_Teki1_1_Px(Num) - 42 - 57 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.6 * ch_Teki1_1_Rt1_3(Num) + 37 + 20, ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102 + 148 - 35 + 35)) ''オブジェクトを画像の中心点で回転 
                             Grp = Graphics.FromImage(CanvasWork)
                             Grp.Transform = Mat4
-                            Grp.DrawImage(PicSt5_Szak2_Robo0_14.Image, ch_Teki1_1_Px(Num) - 42 - 57 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.6 * ch_Teki1_1_Rt1_3(Num) + 37, ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102 + 148 - 35, 40, 70)   'ひざの関節のように足に取り付けているから 端の＋をマイナスにしてそこを折り曲げるより
+                            Grp.DrawImage(PicSt5_Szak2_Robo0_14.Image, CInt(ch_Teki1_1_Px(Num) - 42 - 57 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.6 * ch_Teki1_1_Rt1_3(Num) + 37), ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102 + 148 - 35, 40, 70)   'ひざの関節のように足に取り付けているから 端の＋をマイナスにしてそこを折り曲げるより
                             'ひざの関節を描く
                             If ch_Teki1_1_Py(Num) >= 80 And ch_Teki1_1_Py(Num) <= B480 - 100 Then
-                                Grp.DrawImage(PicSt5_Szak2_Robo0_15.Image, ch_Teki1_1_Px(Num) - 42 - 57 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.6 * ch_Teki1_1_Rt1_3(Num) + 37 + 9, ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102 + 148 - 35 + 42 - Rnd.Next(12), 22, 80)
+                                Grp.DrawImage(PicSt5_Szak2_Robo0_15.Image, CInt(ch_Teki1_1_Px(Num) - 42 - 57 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.6 * ch_Teki1_1_Rt1_3(Num) + 37 + 9), ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102 + 148 - 35 + 42 - Rnd.Next(12), 22, 80)
                             Else
-                                Grp.DrawImage(PicSt5_Szak2_Robo0_15.Image, ch_Teki1_1_Px(Num) - 42 - 57 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.6 * ch_Teki1_1_Rt1_3(Num) + 37 + 9, ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102 + 148 - 35 + 42, 22, 80)
+                                Grp.DrawImage(PicSt5_Szak2_Robo0_15.Image, CInt(ch_Teki1_1_Px(Num) - 42 - 57 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.6 * ch_Teki1_1_Rt1_3(Num) + 37 + 9), ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102 + 148 - 35 + 42, 22, 80)
                             End If
 
 
@@ -589,9 +589,9 @@ Partial Public Class Form1
                             Grp5 = Graphics.FromImage(CanvasWork)
                             Grp5.Transform = Mat5
                             '開放用内部　暗黒太
-                            Grp5.DrawImage(PicSt5_Szak2_Robo0_9_Bkf00.Image, ch_Teki1_1_Px(Num) - 42 + 57 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.6 * ch_Teki1_1_Rt1_3(Num) + 53 + 10 - 1.3 * ch_Teki1_1_BkfCnt1_1(Num), ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102 + 58 - 16 * ch_Teki1_1_BkfCnt1_1(Num), 6.6 * ch_Teki1_1_BkfCnt1_1(Num), 16 * ch_Teki1_1_BkfCnt1_1(Num))
+                            Grp5.DrawImage(PicSt5_Szak2_Robo0_9_Bkf00.Image, CInt(ch_Teki1_1_Px(Num) - 42 + 57 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.6 * ch_Teki1_1_Rt1_3(Num) + 53 + 10 - 1.3 * ch_Teki1_1_BkfCnt1_1(Num)), ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102 + 58 - 16 * ch_Teki1_1_BkfCnt1_1(Num), CInt(6.6 * ch_Teki1_1_BkfCnt1_1(Num)), 16 * ch_Teki1_1_BkfCnt1_1(Num))
                             '開放用外力上部　ひざから下の部分
-                            Grp5.DrawImage(PicSt5_Szak2_Robo0_9.Image, ch_Teki1_1_Px(Num) - 42 + 57 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.6 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102, 114, 248)
+                            Grp5.DrawImage(PicSt5_Szak2_Robo0_9.Image, CInt(ch_Teki1_1_Px(Num) - 42 + 57 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.6 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102, 114, 248)
 
                             Dim Grp10 As Graphics = Nothing
                             Dim Mat10 As New System.Drawing.Drawing2D.Matrix '画像の変形のためのMatrixオブジェクトの作成
@@ -599,12 +599,12 @@ Partial Public Class Form1
                             Mat10.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(Num), New Point(ch_Teki1_1_Px(Num) - 42 + 57 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.6 * ch_Teki1_1_Rt1_3(Num) + 37 + 20, ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102 + 148 - 35 + 35)) ''オブジェクトを画像の中心点で回転 
                             Grp10 = Graphics.FromImage(CanvasWork)
                             Grp10.Transform = Mat10
-                            Grp10.DrawImage(PicSt5_Szak2_Robo0_14.Image, ch_Teki1_1_Px(Num) - 42 + 57 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.6 * ch_Teki1_1_Rt1_3(Num) + 37, ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102 + 148 - 35, 40, 70)   'ひざの関節のように足に取り付けているから 端の＋をマイナスにしてそこを折り曲げるより
+                            Grp10.DrawImage(PicSt5_Szak2_Robo0_14.Image, CInt(ch_Teki1_1_Px(Num) - 42 + 57 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.6 * ch_Teki1_1_Rt1_3(Num) + 37), ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102 + 148 - 35, 40, 70)   'ひざの関節のように足に取り付けているから 端の＋をマイナスにしてそこを折り曲げるより
                             'ひざの関節を描く
                             If ch_Teki1_1_Py(Num) >= 80 And ch_Teki1_1_Py(Num) <= B480 - 100 Then
-                                Grp10.DrawImage(PicSt5_Szak2_Robo0_15.Image, ch_Teki1_1_Px(Num) - 42 + 57 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.6 * ch_Teki1_1_Rt1_3(Num) + 37 + 9, ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102 + 148 - 35 + 42 - Rnd.Next(12), 22, 80)
+                                Grp10.DrawImage(PicSt5_Szak2_Robo0_15.Image, CInt(ch_Teki1_1_Px(Num) - 42 + 57 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.6 * ch_Teki1_1_Rt1_3(Num) + 37 + 9), ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102 + 148 - 35 + 42 - Rnd.Next(12), 22, 80)
                             Else
-                                Grp10.DrawImage(PicSt5_Szak2_Robo0_15.Image, ch_Teki1_1_Px(Num) - 42 + 57 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.6 * ch_Teki1_1_Rt1_3(Num) + 37 + 9, ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102 + 148 - 35 + 42, 22, 80)
+                                Grp10.DrawImage(PicSt5_Szak2_Robo0_15.Image, CInt(ch_Teki1_1_Px(Num) - 42 + 57 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.6 * ch_Teki1_1_Rt1_3(Num) + 37 + 9), ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102 + 148 - 35 + 42, 22, 80)
                             End If
 
                         End If
@@ -657,15 +657,15 @@ Partial Public Class Form1
                             Teki1_1_Kaihei9_10(Num) '蘇生開放（足開放）-002-09-10
 
                             '体　
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_0.Image, ch_Teki1_1_Px(Num) - 20 - 35 - 0.4 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_0.Image, ch_Teki1_1_Px(Num) - 20 + 35 + 0.4 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_1.Image, ch_Teki1_1_Px(Num) - 20 - 35 - 2.2 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_1.Image, ch_Teki1_1_Px(Num) - 20 + 35 + 2.2 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_2.Image, ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_2.Image, ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 2.2 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 2.2 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_2.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_2.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_3.Image, ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_3.Image, ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_3(Num), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_3.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
+                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_3.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
                             ' Every part in this branch goes through the one rotated Grp. The side
                             ' boards and their legs therefore swing with the main board about its
                             ' centre (Px + 15, Py + 15).
@@ -688,29 +688,29 @@ Partial Public Class Form1
                                 End If
 
                                 '左腕等　暗黒腕
-                                Grp.DrawImage(PicSt5_Szak2_Hou0_4_BKf00.Image, ch_Teki1_1_Px(Num) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(Num) + 22, ch_Teki1_1_Py(Num) - 25 - 17 + 30 - 12 * ch_Teki1_1_BkfCnt1_1(Num), 26, 12 * ch_Teki1_1_BkfCnt1_1(Num)) '開放用内部　暗黒太
+                                Grp.DrawImage(PicSt5_Szak2_Hou0_4_BKf00.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(Num) + 22), ch_Teki1_1_Py(Num) - 25 - 17 + 30 - 12 * ch_Teki1_1_BkfCnt1_1(Num), 26, 12 * ch_Teki1_1_BkfCnt1_1(Num)) '開放用内部　暗黒太
                                 ' The side boards sit 35 + 0.6 * Rt1_2 px either side of the main
                                 ' board and 17 px higher. Their strips grow 12 px per BkfCnt1_1
                                 ' step from a bottom edge at Py - 12.
-                                Grp.DrawImage(PicSzak2.Image, ch_Teki1_1_Px(Num) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 25 - 17, 70, 80) '基盤 flash board
+                                Grp.DrawImage(PicSzak2.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 17, 70, 80) '基盤 flash board
 
                                 '左足
                                 If ch_Teki1_1_Py(Num) >= 80 And ch_Teki1_1_Py(Num) <= B480 - 100 Then
                                     ' Same jitter band as the main leg. This leg sits at Py + 5
                                     ' before the Rnd.Next(12) lift.
-                                    Grp.DrawImage(PicSt5_Szak2_Hou0_6.Image, ch_Teki1_1_Px(Num) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(Num) + 22, ch_Teki1_1_Py(Num) - 25 - 17 + 47 - Rnd.Next(12), 26, 82)    '開放用内部　暗黒太
+                                    Grp.DrawImage(PicSt5_Szak2_Hou0_6.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(Num) + 22), ch_Teki1_1_Py(Num) - 25 - 17 + 47 - Rnd.Next(12), 26, 82)    '開放用内部　暗黒太
                                 Else
-                                    Grp.DrawImage(PicSt5_Szak2_Hou0_6.Image, ch_Teki1_1_Px(Num) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(Num) + 22, ch_Teki1_1_Py(Num) - 25 - 17 + 47, 26, 82)    '開放用内部　暗黒太
+                                    Grp.DrawImage(PicSt5_Szak2_Hou0_6.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(Num) + 22), ch_Teki1_1_Py(Num) - 25 - 17 + 47, 26, 82)    '開放用内部　暗黒太
                                 End If
 
                                 '右腕等　暗黒腕
-                                Grp.DrawImage(PicSt5_Szak2_Hou0_4_BKf00.Image, ch_Teki1_1_Px(Num) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(Num) + 22, ch_Teki1_1_Py(Num) - 25 - 17 + 30 - 12 * ch_Teki1_1_BkfCnt1_1(Num), 26, 12 * ch_Teki1_1_BkfCnt1_1(Num)) '開放用内部　暗黒太
-                                Grp.DrawImage(PicSzak2.Image, ch_Teki1_1_Px(Num) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 25 - 17, 70, 80) '基盤 flash board
+                                Grp.DrawImage(PicSt5_Szak2_Hou0_4_BKf00.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(Num) + 22), ch_Teki1_1_Py(Num) - 25 - 17 + 30 - 12 * ch_Teki1_1_BkfCnt1_1(Num), 26, 12 * ch_Teki1_1_BkfCnt1_1(Num)) '開放用内部　暗黒太
+                                Grp.DrawImage(PicSzak2.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 17, 70, 80) '基盤 flash board
                                 '右足
                                 If ch_Teki1_1_Py(Num) >= 80 And ch_Teki1_1_Py(Num) <= B480 - 100 Then
-                                    Grp.DrawImage(PicSt5_Szak2_Hou0_6.Image, ch_Teki1_1_Px(Num) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(Num) + 22, ch_Teki1_1_Py(Num) - 25 - 17 + 47 - Rnd.Next(12), 26, 82)    '開放用内部　暗黒太
+                                    Grp.DrawImage(PicSt5_Szak2_Hou0_6.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(Num) + 22), ch_Teki1_1_Py(Num) - 25 - 17 + 47 - Rnd.Next(12), 26, 82)    '開放用内部　暗黒太
                                 Else
-                                    Grp.DrawImage(PicSt5_Szak2_Hou0_6.Image, ch_Teki1_1_Px(Num) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(Num) + 22, ch_Teki1_1_Py(Num) - 25 - 17 + 47, 26, 82)    '開放用内部　暗黒太
+                                    Grp.DrawImage(PicSt5_Szak2_Hou0_6.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(Num) + 22), ch_Teki1_1_Py(Num) - 25 - 17 + 47, 26, 82)    '開放用内部　暗黒太
                                 End If
                             End If
 
@@ -733,23 +733,23 @@ Partial Public Class Form1
                                     Grp.DrawImage(PicSt5_Szak2_Hou0_5.Image, ch_Teki1_1_Px(Num) - 9, ch_Teki1_1_Py(Num) - 25 + 58, 48, 82) '足
                                 End If
                                 '左腕等　暗黒腕
-                                Grp.DrawImage(PicSt5_Szak2_Hou0_4_BKf00.Image, ch_Teki1_1_Px(Num) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(Num) + 22, ch_Teki1_1_Py(Num) - 25 - 17 + 30 - 12 * ch_Teki1_1_BkfCnt1_1(Num), 26, 12 * ch_Teki1_1_BkfCnt1_1(Num)) '開放用内部　暗黒太
-                                Grp.DrawImage(PicSzak2.Image, ch_Teki1_1_Px(Num) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 25 - 17, 70, 80) '基盤 flash board
+                                Grp.DrawImage(PicSt5_Szak2_Hou0_4_BKf00.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(Num) + 22), ch_Teki1_1_Py(Num) - 25 - 17 + 30 - 12 * ch_Teki1_1_BkfCnt1_1(Num), 26, 12 * ch_Teki1_1_BkfCnt1_1(Num)) '開放用内部　暗黒太
+                                Grp.DrawImage(PicSzak2.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 17, 70, 80) '基盤 flash board
 
                                 '左足
                                 If ch_Teki1_1_Py(Num) >= 80 And ch_Teki1_1_Py(Num) <= B480 - 100 Then
-                                    Grp.DrawImage(PicSt5_Szak2_Hou0_6.Image, ch_Teki1_1_Px(Num) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(Num) + 22, ch_Teki1_1_Py(Num) - 25 - 17 + 47 - Rnd.Next(12), 26, 82)    '開放用内部　暗黒太
+                                    Grp.DrawImage(PicSt5_Szak2_Hou0_6.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(Num) + 22), ch_Teki1_1_Py(Num) - 25 - 17 + 47 - Rnd.Next(12), 26, 82)    '開放用内部　暗黒太
                                 Else
-                                    Grp.DrawImage(PicSt5_Szak2_Hou0_6.Image, ch_Teki1_1_Px(Num) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(Num) + 22, ch_Teki1_1_Py(Num) - 25 - 17 + 47, 26, 82)    '開放用内部　暗黒太
+                                    Grp.DrawImage(PicSt5_Szak2_Hou0_6.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(Num) + 22), ch_Teki1_1_Py(Num) - 25 - 17 + 47, 26, 82)    '開放用内部　暗黒太
                                 End If
                                 '右腕等　暗黒腕
-                                Grp.DrawImage(PicSt5_Szak2_Hou0_4_BKf00.Image, ch_Teki1_1_Px(Num) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(Num) + 22, ch_Teki1_1_Py(Num) - 25 - 17 + 30 - 12 * ch_Teki1_1_BkfCnt1_1(Num), 26, 12 * ch_Teki1_1_BkfCnt1_1(Num)) '開放用内部　暗黒太
-                                Grp.DrawImage(PicSzak2.Image, ch_Teki1_1_Px(Num) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(Num), ch_Teki1_1_Py(Num) - 25 - 17, 70, 80) '基盤 flash board
+                                Grp.DrawImage(PicSt5_Szak2_Hou0_4_BKf00.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(Num) + 22), ch_Teki1_1_Py(Num) - 25 - 17 + 30 - 12 * ch_Teki1_1_BkfCnt1_1(Num), 26, 12 * ch_Teki1_1_BkfCnt1_1(Num)) '開放用内部　暗黒太
+                                Grp.DrawImage(PicSzak2.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 17, 70, 80) '基盤 flash board
                                 '右足
                                 If ch_Teki1_1_Py(Num) >= 80 And ch_Teki1_1_Py(Num) <= B480 - 100 Then
-                                    Grp.DrawImage(PicSt5_Szak2_Hou0_6.Image, ch_Teki1_1_Px(Num) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(Num) + 22, ch_Teki1_1_Py(Num) - 25 - 17 + 47 - Rnd.Next(12), 26, 82)    '開放用内部　暗黒太
+                                    Grp.DrawImage(PicSt5_Szak2_Hou0_6.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(Num) + 22), ch_Teki1_1_Py(Num) - 25 - 17 + 47 - Rnd.Next(12), 26, 82)    '開放用内部　暗黒太
                                 Else
-                                    Grp.DrawImage(PicSt5_Szak2_Hou0_6.Image, ch_Teki1_1_Px(Num) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(Num) + 22, ch_Teki1_1_Py(Num) - 25 - 17 + 47, 26, 82)    '開放用内部　暗黒太
+                                    Grp.DrawImage(PicSt5_Szak2_Hou0_6.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(Num) + 22), ch_Teki1_1_Py(Num) - 25 - 17 + 47, 26, 82)    '開放用内部　暗黒太
                                 End If
                             End If
 

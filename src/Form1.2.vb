@@ -99,6 +99,7 @@ Partial Public Class Form1
     Public m_Kabegami00_On As Integer = 1
     Public m_Boss_Game_On As Integer = 0
     Public m_Version_No As Integer = 1
+    Public m_PAI As Double = Math.PI
 
     ''' <summary>
     ''' Inside this class the name Rnd binds to this field, not to the VB runtime's Rnd function, so

@@ -4,12 +4,6 @@ Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Each enemy gets 140 bullet slots, split into seven rays of 20 slots each (0-19, 20-39, and
-    ''' so on up to 120-139).
-    ''' </summary>
-    Const ch_Teki1_1_C_V7_Val0_0_0_MAX As Integer = 139
-
-    ''' <summary>
     ''' Launches one bullet. A slot that is still in flight is left alone, so a volley whose turn
     ''' comes while its slot is busy is skipped for that cycle.
     ''' </summary>

@@ -38,8 +38,8 @@ Partial Public Class Form1
                         ' 60x60; higher slots draw a clipped column of it, centred on the shot.
                         If ctrl >= 0 And ctrl <= 19 Then
                             gr.DrawImage(PicShot1_0.Image, _
-                            ch_Jiki1_1_Shot1_1_Px(ctrl) - 30, _
-                            ch_Jiki1_1_Shot1_1_Py(ctrl) - 30, _
+                            CInt(ch_Jiki1_1_Shot1_1_Px(ctrl) - 30), _
+                            CInt(ch_Jiki1_1_Shot1_1_Py(ctrl) - 30), _
                             60, 60)
                         End If
                         '黒
@@ -72,8 +72,8 @@ Partial Public Class Form1
                         ch_Jiki1_1_Shot1_1_No = 5 Then
                         If ctrl >= 0 And ctrl <= 19 Then
                             gr.DrawImage(PicShot2_0.Image, _
-                            ch_Jiki1_1_Shot1_1_Px(ctrl) - 30, _
-                            ch_Jiki1_1_Shot1_1_Py(ctrl) - 30, _
+                            CInt(ch_Jiki1_1_Shot1_1_Px(ctrl) - 30), _
+                            CInt(ch_Jiki1_1_Shot1_1_Py(ctrl) - 30), _
                             60, 60)
                         End If
                         If ctrl >= 20 And ctrl <= 99 Then
@@ -102,8 +102,8 @@ Partial Public Class Form1
                         ch_Jiki1_1_Shot1_1_No = 6 Then
                         If ctrl >= 0 And ctrl <= 19 Then
                             gr.DrawImage(PicShot3_0.Image, _
-                            ch_Jiki1_1_Shot1_1_Px(ctrl) - 30, _
-                            ch_Jiki1_1_Shot1_1_Py(ctrl) - 30, _
+                            CInt(ch_Jiki1_1_Shot1_1_Px(ctrl) - 30), _
+                            CInt(ch_Jiki1_1_Shot1_1_Py(ctrl) - 30), _
                             60, 60)
                         End If
                         '1-3尖塔
@@ -160,16 +160,16 @@ Partial Public Class Form1
 
                             'ヒットエフェクト---------------------------------------------------------
                             gr.DrawImage(PicMyshot1ygy.Image, _
-                                    (ch_Jiki1_1_Shot1_1_Px(ctrl) - 24 - 12), _
+                                    CInt((ch_Jiki1_1_Shot1_1_Px(ctrl) - 24 - 12)), _
                                     ch_Teki1_1_Py(ctrl2) + 30, 24, 38)
                             gr.DrawImage(PicMyshot1ygy.Image, _
-                                    (ch_Jiki1_1_Shot1_1_Px(ctrl) + 24 - 12), _
+                                    CInt((ch_Jiki1_1_Shot1_1_Px(ctrl) + 24 - 12)), _
                                     ch_Teki1_1_Py(ctrl2) + 30, 24, 38)
                             gr.DrawImage(PicMyshot1ygy.Image, _
-                                    (ch_Jiki1_1_Shot1_1_Px(ctrl) - 12 - 12), _
+                                    CInt((ch_Jiki1_1_Shot1_1_Px(ctrl) - 12 - 12)), _
                                     ch_Teki1_1_Py(ctrl2) + 20, 24, 38)
                             gr.DrawImage(PicMyshot1ygy.Image, _
-                                    (ch_Jiki1_1_Shot1_1_Px(ctrl) + 12 - 12), _
+                                    CInt((ch_Jiki1_1_Shot1_1_Px(ctrl) + 12 - 12)), _
                                     ch_Teki1_1_Py(ctrl2) + 20, 24, 38)
 
                             ' The hit is resolved in the draw pass. The shot has already been
