@@ -607,6 +607,257 @@ Partial Public Class Form1
         Me.Refresh()
 
     End Sub
+    ''' <summary>
+    ''' Resets the game for a new run: the enemies, their explosions and bullets, the items, the
+    ''' ship's smoke and debris, the ship and its shots, and the background scroll. The stage, the
+    ''' clock, the score and the ship count are left to the caller.
+    ''' </summary>
+    Private Sub InitData1_1()
+        Call InitTeki1_1()
+        Call InitTeki1_1_Bakuhatuen1_1_0()
+        Call InitItem1_1()
+        Call InitJiki1_1_Bakuhatuen1_1_0()
+        Call InitJiki1_1_Stb1_1_Shot1_1()
+        Call InitTeki1_1_C_V1_Val0_0_0()
+        Call InitTeki1_1_C_V2_Val0_0_0()
+        Call InitTeki1_1_C_V2_Val2_0_0()
+        Call InitTeki1_1_C_V3_Val0_0_0()
+        Call InitTeki1_1_C_V5_Val0_0_0()
+        Call InitTeki1_1_CLR_V6_Val0_0_0()
+        Call InitTeki1_1_CLR_V10_Val0_0_0()
+        Call InitTeki1_1_C_V7_Val0_0_0()
+        Call InitTeki1_1_GZ_V2_Val0_0_0()
+        Call InitTeki1_1_GZ_V2_Val1_0_0()
+        Call InitTeki1_1_GZ_V2_Val2_0_0()
+        Call InitTeki1_1_GZ_B_V2_Val0_0_0()
+        Call InitTeki1_1_GZ_B_V2_Val1_0_0()
+        Call InitTeki1_1_V36_Val0_0_0()
+        Call InitTeki1_1_V36_Val0_0_1()
+        Call InitTeki1_1_Hou_C_V1_Val0_0_0()
+        Call InitTeki1_1_Hou_L_V1_Val0_0_0()
+        Call InitTeki1_1_Hou_R_V1_Val0_0_0()
+        Call InitTeki1_1_Arm_L_V1_Val0_0_0()
+        Call InitTeki1_1_Arm_R_V1_Val0_0_0()
+        Call InitTeki1_1_Arm_L_V3_Val0_0_0()
+        Call InitTeki1_1_Arm_R_V3_Val0_0_0()
+        Call InitTeki1_1_Arm_L_V5_Val0_0_0()
+        Call InitTeki1_1_Arm_R_V5_Val0_0_0()
+        Call InitTeki1_1_Setuno_L_V1_Val0_0_0()
+        Call InitTeki1_1_Setuno_R_V1_Val0_0_0()
+        Call InitTeki1_1_Setuno_L_V3_Val0_0_0()
+        Call InitTeki1_1_Setuno_R_V3_Val0_0_0()
+        Call InitTeki1_1_Setuno_L_V6_Val0_0_0()
+        Call InitTeki1_1_Setuno_R_V6_Val0_0_0()
+        Call InitTeki1_1_V18_108_En_C_Val0_0_0()
+        Call InitTeki1_1_V18_108_En_L_Val0_0_0()
+        Call InitTeki1_1_V18_108_En_L_Val1_0_0()
+        Call InitTeki1_1_V18_108_En_R_Val0_0_0()
+        Call InitTeki1_1_V18_108_En_R_Val1_0_0()
+        Call InitTeki1_1_YW_V2_Val0_0_0()
+        Call InitTeki1_1_YW_V2_Val1_0_0()
+        Call InitTeki1_1_BW_V2_Val0_0_0()
+        Call InitTeki1_1_BW_V2_Val1_0_0()
+        Call InitTeki1_1_BW_V2_Val2_0_0()
+        Call InitTeki1_1_BW_V2_Val3_0_0()
+        Call InitTeki1_1_C_V2_Val1_0_0()
+
+        ' The ship starts centred near the bottom of the playfield, at rest and ready to fly.
+        ch_Jiki1_1_Px = WG + (B270 - 50) / 2
+        ch_Jiki1_1_Py = B480 - 160
+        ch_Jiki1_1_Dx = 0
+        ch_Jiki1_1_Dy = 0
+        ch_Jiki1_1_Sx1_1 = 0
+        ch_Jiki1_1_Sx1_2 = 0
+        ch_Jiki1_1_Sy1_1 = 0
+        ch_Jiki1_1_Sy1_2 = 0
+        ch_Jiki1_1_Acnt = 0
+        ch_Jiki1_1_BonBon = 0
+        ch_Jiki1_1_BonBon_Cnt = 0
+        ch_Jiki1_1_Active = 1
+        ch_GameOver_Scnt = 0
+
+        Dim a As Integer, jo As Integer
+        For a = 0 To ch_Jiki1_1_Shot1_1_MAX
+            ch_Jiki1_1_Shot1_1_Px(a) = -5550
+            ch_Jiki1_1_Shot1_1_Py(a) = -5550
+            ch_Jiki1_1_Shot1_1_Drt(a) = 0
+            ch_Jiki1_1_Shot1_1_Drt2(a) = 0
+            ch_Jiki1_1_Shot1_1_Acnt(a) = 0
+            ch_Jiki1_1_Shot1_1_Stf(a) = 0
+            ch_Jiki1_1_Shot1_1_Active(a) = 0
+            For jo = 0 To 64
+                ch_Jiki1_1_Shot1_1_Stb(a, jo) = 0
+            Next jo
+        Next a
+        ch_Jiki1_1_Shot1_1_Py_St = 0
+
+        ch_Back0_0_0_Py = 3550
+    End Sub
+
+    ''' <summary>
+    ''' Clears the playfield band to black and, while m_Back_On is 1, draws the stage's picture over
+    ''' it, stretched to the band's width and repeated down the band from the scroll position
+    ''' ch_Back0_0_0_Py, so that the picture moves down the screen as Py falls.
+    ''' </summary>
+    Private Sub DislplayBack0_0_0(ByVal CanvasWork As Bitmap)
+        Dim g As System.Drawing.Graphics
+        g = System.Drawing.Graphics.FromImage(CanvasWork)
+        g.FillRectangle(Brushes.Black, ch_Back0_0_0_Dx, ch_Back0_0_0_Dy, B270, B480)
+        If m_Back_On <> 1 Then
+            Return
+        End If
+        ' The title (0) and the Eiro stage (6) share PicBack0_0.
+        Dim ImgBack As Image = PicBack0_0.Image
+        If m_Back_No = 1 Then ImgBack = PicBack1_0.Image
+        If m_Back_No = 2 Then ImgBack = PicBack2_0.Image
+        If m_Back_No = 3 Then ImgBack = PicBack3_0.Image
+        If m_Back_No = 4 Then ImgBack = PicBack4_0.Image
+        If m_Back_No = 5 Then ImgBack = PicBack5_0.Image
+        Dim H As Integer = Max(1, CInt(ImgBack.Height * B270 / ImgBack.Width))
+        Dim Y As Integer = -(ch_Back0_0_0_Py Mod H)
+        Do While Y < B480
+            g.DrawImage(ImgBack, ch_Back0_0_0_Dx, ch_Back0_0_0_Dy + Y, B270, H)
+            Y += H
+        Loop
+    End Sub
+
+    ''' <summary>
+    ''' Scrolls the background by 2 plus m_Back_Speed_Level a tick. When the scroll has run through
+    ''' it starts over at 3550.
+    ''' </summary>
+    Private Sub MoveBack0_0_0()
+        ch_Back0_0_0_Py -= 2 + m_Back_Speed_Level
+        If ch_Back0_0_0_Py <= 0 Then
+            ch_Back0_0_0_Py = 3550
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Draws the ship in play (game time from 201, stages 1 to 6) unless it is exploding. The lean
+    ''' counters tilt it toward the side it flies to, and the afterburner below it pulses with
+    ''' BkfCnt1_1 and grows while the ship is steered.
+    ''' </summary>
+    Private Sub Display_Jiki1_1(ByVal CanvasWork As Bitmap)
+        If m_GameTime < 201 Or m_Back_No < 1 Or m_Back_No > 6 Or ch_Jiki1_1_Active >= 2 Then
+            Return
+        End If
+        Dim ImgJiki As Image = Nothing
+        Dim ImgBkf As Image = Nothing
+        If m_Jiki_No = 1 Then
+            ImgJiki = PicJiki1.Image
+            ImgBkf = PicJiki1_Bkf00.Image
+        End If
+        If m_Jiki_No = 2 Then
+            ImgJiki = PicJiki2.Image
+            ImgBkf = PicJiki2_Bkf00.Image
+        End If
+        If ImgJiki Is Nothing Then
+            Return
+        End If
+        Dim mtx As New System.Drawing.Drawing2D.Matrix()
+        mtx.RotateAt((ch_Jiki1_1_Sx1_1 - ch_Jiki1_1_Sx1_2) / 2, New Point(ch_Jiki1_1_Px + 25, ch_Jiki1_1_Py + 30))
+        Dim gr As Graphics = Graphics.FromImage(CanvasWork)
+        gr.Transform = mtx
+        If m_BackFire_On = 1 Then
+            gr.DrawImage(ImgBkf, ch_Jiki1_1_Px + 10, ch_Jiki1_1_Py + 55, 30,
+                         4 * ch_Jiki1_1_BkfCnt1_1 + (ch_Jiki1_1_Sy1_1 + ch_Jiki1_1_Sy1_2) \ 2)
+        End If
+        gr.DrawImage(ImgJiki, ch_Jiki1_1_Px, ch_Jiki1_1_Py, 50, 60)
+    End Sub
+
+    ''' <summary>
+    ''' Moves the ship by its speed, keeps it inside the playfield, lets the lean counters fall back
+    ''' and pulses the afterburner as MoveTeki1_1 does for the enemies. A hit (BonBon) taken in play
+    ''' without invincibility costs a ship and runs the life gauge (BonBon_Cnt) from 1 to 100, during
+    ''' which further hits cost nothing; the last ship's loss sets Active to 2, so the smoke and the
+    ''' mission-failed banner play until DisplayGameOver1_1_1 brings the ship back.
+    ''' </summary>
+    Private Sub MoveJiki1_1()
+        If m_GameTime >= 201 And ch_Jiki1_1_Active = 1 Then
+            ch_Jiki1_1_Px += ch_Jiki1_1_Dx
+            ch_Jiki1_1_Py += ch_Jiki1_1_Dy
+        End If
+        ch_Jiki1_1_Px = Min(Max(ch_Jiki1_1_Px, WG), WG + B270 - 50)
+        ch_Jiki1_1_Py = Min(Max(ch_Jiki1_1_Py, 0), B480 - 60)
+
+        If ch_Jiki1_1_Sx1_1 > 0 Then ch_Jiki1_1_Sx1_1 -= 1
+        If ch_Jiki1_1_Sx1_2 > 0 Then ch_Jiki1_1_Sx1_2 -= 1
+        If ch_Jiki1_1_Sy1_1 > 0 Then ch_Jiki1_1_Sy1_1 -= 1
+        If ch_Jiki1_1_Sy1_2 > 0 Then ch_Jiki1_1_Sy1_2 -= 1
+
+        If ch_Jiki1_1_BkfCt1_1 >= 0 And ch_Jiki1_1_BkfCt1_1 <= 20 Then
+            ch_Jiki1_1_BkfCt1_1 += 1
+        End If
+        If ch_Jiki1_1_BkfCt1_1 >= 1 And ch_Jiki1_1_BkfCt1_1 <= 10 Then
+            ch_Jiki1_1_BkfCnt1_1 += 1
+        End If
+        If ch_Jiki1_1_BkfCt1_1 >= 11 And ch_Jiki1_1_BkfCt1_1 <= 20 Then
+            ch_Jiki1_1_BkfCnt1_1 -= 1
+        End If
+        If ch_Jiki1_1_BkfCt1_1 >= 20 Then
+            ch_Jiki1_1_BkfCt1_1 = 0
+        End If
+
+        If m_GameTime >= 201 And ch_Jiki1_1_BonBon = 1 And ch_Jiki1_1_BonBon_Cnt = 0 And ch_Jiki1_1_Active = 1 And m_Muteki_Mode = 0 Then
+            m_Jiki_Suu -= 1
+            ch_Jiki1_1_BonBon_Cnt = 1
+            If m_Jiki_Suu <= 0 Then
+                m_Jiki_Suu = 0
+                ch_Jiki1_1_Active = 2
+            End If
+        End If
+        ch_Jiki1_1_BonBon = 0
+        If ch_Jiki1_1_BonBon_Cnt >= 1 Then
+            ch_Jiki1_1_BonBon_Cnt += 1
+            If ch_Jiki1_1_BonBon_Cnt > 100 Then
+                ch_Jiki1_1_BonBon_Cnt = 0
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' While a shot key is held and the ship flies, fires a volley every second tick: one shot in a
+    ''' free slot of each 20-slot band that the shot number uses (shot 1 the bands from 0 to 59,
+    ''' shot 2 to 99, shot 3 to 139, shots 4 to 7 all nine), at the ship's nose. Each volley raises
+    ''' the SHOT gauge up to 59, and it falls back by one a tick while nothing fires.
+    ''' </summary>
+    Private Sub SetJiki1_1Shot1_1()
+        If ch_Jiki1_1_Shot1_1_Py_Ft = 1 And m_GameTime >= 201 And ch_Jiki1_1_Active = 1 Then
+            ch_Jiki1_1_Acnt += 1
+            If ch_Jiki1_1_Acnt >= 2 Then
+                ch_Jiki1_1_Acnt = 0
+                Dim Bands As Integer = 9
+                If ch_Jiki1_1_Shot1_1_No = 1 Then Bands = 3
+                If ch_Jiki1_1_Shot1_1_No = 2 Then Bands = 5
+                If ch_Jiki1_1_Shot1_1_No = 3 Then Bands = 7
+                Dim b As Integer, a As Integer
+                For b = 0 To Bands - 1
+                    For a = 20 * b To 20 * b + 19
+                        If ch_Jiki1_1_Shot1_1_Active(a) = 0 Then
+                            ch_Jiki1_1_Shot1_1_Px(a) = ch_Jiki1_1_Px + 25
+                            ch_Jiki1_1_Shot1_1_Py(a) = ch_Jiki1_1_Py
+                            ch_Jiki1_1_Shot1_1_Dx(a) = 30
+                            ch_Jiki1_1_Shot1_1_Dy(a) = 30
+                            ch_Jiki1_1_Shot1_1_Dr(a) = 3 * m_PAI / 2
+                            ch_Jiki1_1_Shot1_1_Drt(a) = 0
+                            ch_Jiki1_1_Shot1_1_Drt2(a) = 0
+                            ch_Jiki1_1_Shot1_1_Acnt(a) = 0
+                            ' Stf = 1 shows the muzzle flash for one frame (DisplayJiki1_1Shot1_1).
+                            ch_Jiki1_1_Shot1_1_Stf(a) = 1
+                            ch_Jiki1_1_Shot1_1_Active(a) = 1
+                            Exit For
+                        End If
+                    Next a
+                Next b
+                If ch_Jiki1_1_Shot1_1_Py_St < 59 Then
+                    ch_Jiki1_1_Shot1_1_Py_St += 1
+                End If
+            End If
+        ElseIf ch_Jiki1_1_Shot1_1_Py_St > 0 Then
+            ch_Jiki1_1_Shot1_1_Py_St -= 1
+        End If
+    End Sub
+
     Private Sub Form1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.Up

@@ -15,7 +15,7 @@ Imports System.Reflection
 <Assembly: System.Reflection.AssemblyCompanyAttribute("GreatCombatVB01"),  _
  Assembly: System.Reflection.AssemblyConfigurationAttribute("Debug"),  _
  Assembly: System.Reflection.AssemblyFileVersionAttribute("1.0.0.0"),  _
- Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+242afac99c6d95d0677923f155199b096bcf68e9"),  _
+ Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+77e032812844c03b8c222218f861d152fb4b1fee"),  _
  Assembly: System.Reflection.AssemblyProductAttribute("GreatCombatVB01"),  _
  Assembly: System.Reflection.AssemblyTitleAttribute("GreatCombatVB01"),  _
  Assembly: System.Reflection.AssemblyVersionAttribute("1.0.0.0")> 
