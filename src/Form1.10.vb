@@ -15,6 +15,7 @@ Partial Public Class Form1
 	''' here, so nothing is drawn for them while undefeated.
 	''' </summary>
 	Private Sub DisplayTeki_0_56_St1(ByVal CanvasWork As Bitmap)
+		Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
         If m_Back_No = 1 Then                                                           '洞窟4
 
@@ -33,7 +34,7 @@ Partial Public Class Form1
                             mtx.RotateAt(-90 + ch_Teki1_1_Mr1_1(i), New Point(ch_Teki1_1_Px(i) + 15, ch_Teki1_1_Py(i) + 15))
                             ' Each Graphics.FromImage call makes a new Graphics with an identity
                             ' transform. The rotation set here therefore applies only to draws
-                            ' made through gr. The plain Graphics.FromImage(CanvasWork).DrawImage
+                            ' made through gr. The plain g.DrawImage
                             ' calls further down stay upright.
                             Dim gr As Graphics = Graphics.FromImage(CanvasWork)
                             gr.Transform = mtx                                      '回転
@@ -48,6 +49,8 @@ Partial Public Class Form1
                             ' The body is drawn after its flame, so the flame sits behind it. Both
                             ' use the same rotation.
                             gr.DrawImage(Me.PicSzak1.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 15, 60, 60)
+                            gr.Dispose()
+                            mtx.Dispose()
                         End If
 
                         If i >= 4 And i <= 9 Then                                   'ザコ雑魚忍者青　移動　上半身大
@@ -67,6 +70,8 @@ Partial Public Class Form1
                                               GraphicsUnit.Pixel)
 
                             gr.DrawImage(Me.PicSzak2.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 25, 70, 80)
+                            gr.Dispose()
+                            mtx.Dispose()
                         End If
                         If i >= 10 And i <= 12 Then                                 'ザコ雑魚忍者青　移動　上半身大
                             Dim mtx As New System.Drawing.Drawing2D.Matrix()
@@ -79,6 +84,8 @@ Partial Public Class Form1
                                                   New Size(30, 7 * ch_Teki1_1_BkfCnt1_1(i))), New Rectangle(New Point(0, 0), New Size(30, 64)),
                                                   GraphicsUnit.Pixel)
                             gr.DrawImage(Me.PicSzak1.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 15, 60, 60)
+                            gr.Dispose()
+                            mtx.Dispose()
                         End If
 
                         If i >= 13 And i <= 15 Then                                 'ザコ雑魚忍者青　移動　上半身大
@@ -91,6 +98,8 @@ Partial Public Class Form1
                                                   New Size(30, 7 * ch_Teki1_1_BkfCnt1_1(i))), New Rectangle(New Point(0, 0), New Size(30, 64)),
                                                   GraphicsUnit.Pixel)
                             gr.DrawImage(Me.PicSzak1.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 15, 60, 60)
+                            gr.Dispose()
+                            mtx.Dispose()
                         End If
                         If i >= 16 And i <= 19 Then                                 'ザコ雑魚忍者剣  Call修正20190718　ＯＫ
                             ' These calls run before any position below is read, so whatever they
@@ -100,11 +109,11 @@ Partial Public Class Form1
                             ' pushes them apart by 0.9 + 3.3 = 4.2 pixels per step. With Px = 200
                             ' and Rt1_2 = 10, the left x is 200 - 135 - 42 = 23 and the right x is
                             ' 200 + 15 + 42 = 257.
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSzak2_Hou0_5.Image,
+                            g.DrawImage(Me.PicSzak2_Hou0_5.Image,
                             CInt(ch_Teki1_1_Px(i) - 60 - 75 - (0.9 * ch_Teki1_1_Rt1_2(i)) - (3.3 * ch_Teki1_1_Rt1_2(i))),
                             ch_Teki1_1_Py(i) - 51 + 20 - (2 * ch_Teki1_1_Rt1_3(i)) - 46 + 79, 150, 90)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSzak2_Hou0_6.Image,
+                            g.DrawImage(Me.PicSzak2_Hou0_6.Image,
                             CInt(ch_Teki1_1_Px(i) - 60 + 75 + (0.9 * ch_Teki1_1_Rt1_2(i)) + (3.3 * ch_Teki1_1_Rt1_2(i))),
                             ch_Teki1_1_Py(i) - 51 + 20 - (2 * ch_Teki1_1_Rt1_3(i)) - 46 + 79, 150, 90)
 
@@ -112,19 +121,19 @@ Partial Public Class Form1
                             ' these pieces spread less. Their shared y base is Py - 77 - 2 *
                             ' Rt1_3, and a higher Rt1_3 lifts them. The flame's bottom stays at
                             ' base + 39.
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSzak2_Hou0_4_Bkf00.Image,
+                            g.DrawImage(Me.PicSzak2_Hou0_4_Bkf00.Image,
                             CInt(ch_Teki1_1_Px(i) - 30 - 45 - (0.9 * ch_Teki1_1_Rt1_2(i)) + 26),
                             ch_Teki1_1_Py(i) - 51 + 20 - (2 * ch_Teki1_1_Rt1_3(i)) - 46 + 39 - 19 * ch_Teki1_1_BkfCnt1_1(i), 38, 19 * ch_Teki1_1_BkfCnt1_1(i))
                             ' Each body piece is drawn after its flame so the flame stays behind
                             ' it.
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSzak2_Hou0_4.Image,
+                            g.DrawImage(Me.PicSzak2_Hou0_4.Image,
                             CInt(ch_Teki1_1_Px(i) - 30 - 45 - (0.9 * ch_Teki1_1_Rt1_2(i))),
                             ch_Teki1_1_Py(i) - 51 + 20 - (2 * ch_Teki1_1_Rt1_3(i)) - 46, 90, 132)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSzak2_Hou0_4_Bkf00.Image,
+                            g.DrawImage(Me.PicSzak2_Hou0_4_Bkf00.Image,
                             CInt(ch_Teki1_1_Px(i) - 30 + 45 + (0.9 * ch_Teki1_1_Rt1_2(i)) + 26),
                             ch_Teki1_1_Py(i) - 51 + 20 - (2 * ch_Teki1_1_Rt1_3(i)) - 46 + 39 - 19 * ch_Teki1_1_BkfCnt1_1(i), 38, 19 * ch_Teki1_1_BkfCnt1_1(i))
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSzak2_Hou0_4.Image,
+                            g.DrawImage(Me.PicSzak2_Hou0_4.Image,
                             CInt(ch_Teki1_1_Px(i) - 30 + 45 + (0.9 * ch_Teki1_1_Rt1_2(i))),
                             ch_Teki1_1_Py(i) - 51 + 20 - (2 * ch_Teki1_1_Rt1_3(i)) - 46, 90, 132)
 
@@ -153,6 +162,8 @@ ch_Teki1_1_Py(i) - 51 + 20 - (2 * ch_Teki1_1_Rt1_3(i)) - 46 + 79 + 37 + 40))
                                 grLeft.DrawImage(Me.PicSzak2_Hou0_3.Image, CInt(ch_Teki1_1_Px(i) - 60 - 75 - (0.9 * ch_Teki1_1_Rt1_2(i)) - (3.3 * ch_Teki1_1_Rt1_2(i)) + 65 + 24),
                 ch_Teki1_1_Py(i) - 51 + 20 - (2 * ch_Teki1_1_Rt1_3(i)) - 46 + 79 + 37 + 68, 22, 80)
                             End If
+                            grLeft.Dispose()
+                            mtxLeft.Dispose()
 
                             Dim grRight As Graphics
                             Dim mtxRight As New System.Drawing.Drawing2D.Matrix
@@ -171,13 +182,15 @@ ch_Teki1_1_Py(i) - 51 + 20 - (2 * ch_Teki1_1_Rt1_3(i)) - 46 + 79 + 37 + 40))
                                 grRight.DrawImage(Me.PicSzak2_Hou0_3.Image, CInt(ch_Teki1_1_Px(i) - 60 + 75 + (0.9 * ch_Teki1_1_Rt1_2(i)) + (3.3 * ch_Teki1_1_Rt1_2(i)) + 17 + 24),
                 ch_Teki1_1_Py(i) - 51 + 20 - (2 * ch_Teki1_1_Rt1_3(i)) - 46 + 79 + 37 + 68, 22, 80)
                             End If
+                            grRight.Dispose()
+                            mtxRight.Dispose()
 
                             ' The flame's bottom is fixed at Py - 31 and it grows upward 5 pixels
                             ' per BkfCnt1_1 step. It is drawn before the 90x132 body so it sits
                             ' behind.
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSzak2_Hou0_0_Bkf00.Image, ch_Teki1_1_Px(i) + 9,
+                            g.DrawImage(Me.PicSzak2_Hou0_0_Bkf00.Image, ch_Teki1_1_Px(i) + 9,
                       ch_Teki1_1_Py(i) - 51 + 20 - 5 * ch_Teki1_1_BkfCnt1_1(i), 12, 5 * ch_Teki1_1_BkfCnt1_1(i))
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSzak2_Hou0_0.Image, ch_Teki1_1_Px(i) - 30,
+                            g.DrawImage(Me.PicSzak2_Hou0_0.Image, ch_Teki1_1_Px(i) - 30,
                             ch_Teki1_1_Py(i) - 51, 90, 132)
                             Dim grCenter As Graphics
                             Dim mtxCenter As New System.Drawing.Drawing2D.Matrix
@@ -196,12 +209,14 @@ ch_Teki1_1_Py(i) - 51 + 25 + 40))
                                 grCenter.DrawImage(Me.PicSzak2_Hou0_2.Image, ch_Teki1_1_Px(i) - 7,
                 ch_Teki1_1_Py(i) - 51 + 25 + 68, 44, 58)
                             End If
+                            grCenter.Dispose()
+                            mtxCenter.Dispose()
                         End If
                         ' These slots use the same centre part as slots 16 to 19, without the side
                         ' parts or the body flame. Only the Kaihei9_10 call runs first.
                         If i >= 20 And i <= 23 Then                                 'ザコ雑魚忍者槍
                             Call Teki1_1_Kaihei9_10(i)
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSzak2_Hou0_0.Image, ch_Teki1_1_Px(i) - 30,
+                            g.DrawImage(Me.PicSzak2_Hou0_0.Image, ch_Teki1_1_Px(i) - 30,
                             ch_Teki1_1_Py(i) - 51, 90, 132)
                             Dim gr As Graphics
                             Dim mtx As New System.Drawing.Drawing2D.Matrix
@@ -218,10 +233,12 @@ ch_Teki1_1_Py(i) - 51 + 25 + 68 - Rnd.Next(12), 44, 58)
                                 gr.DrawImage(Me.PicSzak2_Hou0_2.Image, ch_Teki1_1_Px(i) - 7,
                      ch_Teki1_1_Py(i) - 51 + 25 + 68, 44, 58)
                             End If
+                            gr.Dispose()
+                            mtx.Dispose()
                         End If
                         If i >= 24 And i <= 27 Then                                 'ザコ雑魚忍者槍
                             Call Teki1_1_Kaihei9_10(i)
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSzak2_Hou0_0.Image, ch_Teki1_1_Px(i) - 30,
+                            g.DrawImage(Me.PicSzak2_Hou0_0.Image, ch_Teki1_1_Px(i) - 30,
                     ch_Teki1_1_Py(i) - 51, 90, 132)
                             Dim gr As Graphics
                             Dim mtx As New System.Drawing.Drawing2D.Matrix
@@ -240,47 +257,49 @@ ch_Teki1_1_Py(i) - 51 + 25 + 68 - Rnd.Next(12), 44, 58)
                                 gr.DrawImage(Me.PicSzak2_Hou0_2.Image, ch_Teki1_1_Px(i) - 7,
                      ch_Teki1_1_Py(i) - 51 + 25 + 68, 44, 58)
                             End If
+                            gr.Dispose()
+                            mtx.Dispose()
                         End If
                         ' This is the 4 to 9 body and flame drawn upright, with no rotation and no
                         ' Kaihei calls.
                         If i >= 28 And i <= 33 Then                                 'ザコ忍者青
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSzak2_Bkf00.Image,
+                            g.DrawImage(Me.PicSzak2_Bkf00.Image,
                                             New Rectangle(New Point(ch_Teki1_1_Px(i) - 9, ch_Teki1_1_Py(i) - 25 + 18 - 10 * ch_Teki1_1_BkfCnt1_1(i)),
                                                       New Size(48, 10 * ch_Teki1_1_BkfCnt1_1(i))), New Rectangle(New Point(0, 0), New Size(48, 82)),
                                                       GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSzak2.Image, ch_Teki1_1_Px(i) - 20,
+                            g.DrawImage(Me.PicSzak2.Image, ch_Teki1_1_Px(i) - 20,
                             ch_Teki1_1_Py(i) - 25, 70, 80)
                         End If
                         If i >= 34 And i <= 36 Then             'Call修正20190720　ＯＫ
                             Call Teki1_1_Kaihei2_8(i) : Call Teki1_1_Kaihei9_10(i)
                             ' This flame grows 8 pixels per BkfCnt1_1 step, not the 7 used for
                             ' slots 0 to 15.
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSzak1_Bkf00.Image,
+                            g.DrawImage(Me.PicSzak1_Bkf00.Image,
                             New Rectangle(New Point(ch_Teki1_1_Px(i), ch_Teki1_1_Py(i) - 15 + 25 - 8 * ch_Teki1_1_BkfCnt1_1(i)),
                                       New Size(30, 8 * ch_Teki1_1_BkfCnt1_1(i))), New Rectangle(New Point(0, 0), New Size(30, 64)),
                                       GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSzak1.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 15, 60, 60)
+                            g.DrawImage(Me.PicSzak1.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 15, 60, 60)
                             ' The side pieces sit at Px - 45 - 0.7 * Rt1_2 on the left and Px + 15
                             ' + 0.7 * Rt1_2 on the right. CInt rounds the fraction to the nearest
                             ' integer, with ties to even. With Px = 100 and Rt1_2 = 5 the left x
                             ' is 51.5, which becomes 52.
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Bzak0_1_Bkf00.Image,
+                            g.DrawImage(Me.PicSt1_Bzak0_1_Bkf00.Image,
                            CInt(ch_Teki1_1_Px(i) - 15 - 30 - (0.7 * ch_Teki1_1_Rt1_2(i)) + 19),
                            ch_Teki1_1_Py(i) - 15 - 26 + 12 - 15 * ch_Teki1_1_BkfCnt1_1(i), 22, 15 * ch_Teki1_1_BkfCnt1_1(i))
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Bzak0_1.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - (0.7 * ch_Teki1_1_Rt1_2(i))),
+                            g.DrawImage(Me.PicSt1_Bzak0_1.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - (0.7 * ch_Teki1_1_Rt1_2(i))),
                             ch_Teki1_1_Py(i) - 15 - 26, 60, 60)
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Bzak0_1_Bkf00.Image,
+                            g.DrawImage(Me.PicSt1_Bzak0_1_Bkf00.Image,
                             CInt(ch_Teki1_1_Px(i) - 15 + 30 + (0.7 * ch_Teki1_1_Rt1_2(i)) + 19),
 ch_Teki1_1_Py(i) - 15 - 26 + 12 - 15 * ch_Teki1_1_BkfCnt1_1(i), 22, 15 * ch_Teki1_1_BkfCnt1_1(i))
                             ' The right piece uses Bzak0_2 while the left uses Bzak0_1, so the two
                             ' sides are separate images.
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Bzak0_2.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + (0.7 * ch_Teki1_1_Rt1_2(i))),
+                            g.DrawImage(Me.PicSt1_Bzak0_2.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + (0.7 * ch_Teki1_1_Rt1_2(i))),
                     ch_Teki1_1_Py(i) - 15 - 26, 60, 60)
                             ' The tall 72x362 pieces start at Py - 142 and move down 4 pixels per
                             ' Rt1_4 step. Rt1_3 spreads them sideways by 4.4 pixels per step.
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Bzak0_3.Image, CInt(ch_Teki1_1_Px(i) - 21 - 36 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (4.4 * ch_Teki1_1_Rt1_3(i))),
+                            g.DrawImage(Me.PicSt1_Bzak0_3.Image, CInt(ch_Teki1_1_Px(i) - 21 - 36 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (4.4 * ch_Teki1_1_Rt1_3(i))),
                     ch_Teki1_1_Py(i) - 15 - 26 - 61 - 40 + 4 * ch_Teki1_1_Rt1_4(i), 72, 362)
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Bzak0_3.Image, CInt(ch_Teki1_1_Px(i) - 21 + 36 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (4.4 * ch_Teki1_1_Rt1_3(i))),
+                            g.DrawImage(Me.PicSt1_Bzak0_3.Image, CInt(ch_Teki1_1_Px(i) - 21 + 36 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (4.4 * ch_Teki1_1_Rt1_3(i))),
 ch_Teki1_1_Py(i) - 15 - 26 - 61 - 40 + 4 * ch_Teki1_1_Rt1_4(i), 72, 362)
                             Dim grLeft As Graphics
                             Dim mtxLeft As New System.Drawing.Drawing2D.Matrix
@@ -299,6 +318,8 @@ ch_Teki1_1_Py(i) - 15 - 26 - 61 - 40 + 4 * ch_Teki1_1_Rt1_4(i) + 102 + 30))
                                 grLeft.DrawImage(Me.PicSt1_Bzak0_5.Image, CInt(ch_Teki1_1_Px(i) - 21 - 36 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (4.4 * ch_Teki1_1_Rt1_3(i)) + 30),
             ch_Teki1_1_Py(i) - 15 - 26 - 61 - 40 + 4 * ch_Teki1_1_Rt1_4(i) + 102 + 44, 12, 44)
                             End If
+                            grLeft.Dispose()
+                            mtxLeft.Dispose()
 
                             Dim grRight As Graphics
                             Dim mtxRight As New System.Drawing.Drawing2D.Matrix
@@ -315,11 +336,13 @@ ch_Teki1_1_Py(i) - 15 - 26 - 61 - 40 + 4 * ch_Teki1_1_Rt1_4(i) + 102 + 30))
                                 grRight.DrawImage(Me.PicSt1_Bzak0_5.Image, CInt(ch_Teki1_1_Px(i) - 21 + 36 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (4.4 * ch_Teki1_1_Rt1_3(i)) + 30),
             ch_Teki1_1_Py(i) - 15 - 26 - 61 - 40 + 4 * ch_Teki1_1_Rt1_4(i) + 102 + 44, 12, 44)
                             End If
+                            grRight.Dispose()
+                            mtxRight.Dispose()
                         End If
                         If i >= 37 And i <= 39 Then             'Call修正20190721　ＯＫ
                             ' Bzak0_6 is drawn first on an untransformed Graphics, so it stays
                             ' upright behind the rotating body.
-                            Call Teki1_1_Kaihei9_10(i) : Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Bzak0_6.Image, ch_Teki1_1_Px(i) - 20,
+                            Call Teki1_1_Kaihei9_10(i) : g.DrawImage(Me.PicSt1_Bzak0_6.Image, ch_Teki1_1_Px(i) - 20,
                                     ch_Teki1_1_Py(i) - 70, 70, 170)                     'Call修正20190721　ＯＫ
                             Dim gr As Graphics
                             Dim mtx As New System.Drawing.Drawing2D.Matrix
@@ -338,9 +361,11 @@ ch_Teki1_1_Py(i) - 15 + 52 - Rnd.Next(12), 34, 58)
                                 gr.DrawImage(Me.PicSt1_Bzak0_7.Image, ch_Teki1_1_Px(i) - 2,
                     ch_Teki1_1_Py(i) - 15 + 52, 34, 58)
                             End If
+                            gr.Dispose()
+                            mtx.Dispose()
                         End If
                         If i >= 40 And i <= 42 Then             'Call修正20190721　ＯＫ
-                            Call Teki1_1_Kaihei9_10(i) : Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Bzak0_6.Image, ch_Teki1_1_Px(i) - 20,
+                            Call Teki1_1_Kaihei9_10(i) : g.DrawImage(Me.PicSt1_Bzak0_6.Image, ch_Teki1_1_Px(i) - 20,
                          ch_Teki1_1_Py(i) - 70, 70, 170)
                             Dim gr As Graphics
                             Dim mtx As New System.Drawing.Drawing2D.Matrix
@@ -357,48 +382,50 @@ ch_Teki1_1_Py(i) - 15 + 52 - Rnd.Next(12), 34, 58)
                                 gr.DrawImage(Me.PicSt1_Bzak0_7.Image, ch_Teki1_1_Px(i) - 2,
 ch_Teki1_1_Py(i) - 15 + 52, 34, 58)
                             End If
+                            gr.Dispose()
+                            mtx.Dispose()
                         End If
                         If i >= 43 And i <= 47 Then                                                     '青忍者３体手裏剣
                             Call Teki1_1_Kaihei2_8(i) : Call Teki1_1_Kaihei9_10(i)
                             ' The lower pair moves down 2 pixels per Rt1_2 step while spreading
                             ' 0.7 pixels per step.
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Bzak1_1.Image,
+                            g.DrawImage(Me.PicSt1_Bzak1_1.Image,
                                 CInt(ch_Teki1_1_Px(i) - 10 - 25 - (0.7 * ch_Teki1_1_Rt1_2(i))),
                                 ch_Teki1_1_Py(i) - 15 + 42 - 20 + 2 * ch_Teki1_1_Rt1_2(i), 50, 60)
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Bzak1_1.Image,
+                            g.DrawImage(Me.PicSt1_Bzak1_1.Image,
                     CInt(ch_Teki1_1_Px(i) - 10 + 25 + (0.7 * ch_Teki1_1_Rt1_2(i))),
                     ch_Teki1_1_Py(i) - 15 + 42 - 20 + 2 * ch_Teki1_1_Rt1_2(i), 50, 60)
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Bzak1_0_Bkf00.Image,
+                            g.DrawImage(Me.PicSt1_Bzak1_0_Bkf00.Image,
                          ch_Teki1_1_Px(i) + 10,
                          ch_Teki1_1_Py(i) - 15 + 26 - 4 * ch_Teki1_1_BkfCnt1_1(i), 10, 4 * ch_Teki1_1_BkfCnt1_1(i))
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSzak1.Image, ch_Teki1_1_Px(i) - 15,
+                            g.DrawImage(Me.PicSzak1.Image, ch_Teki1_1_Px(i) - 15,
                             ch_Teki1_1_Py(i) - 15, 60, 60)
                             ' The left flame is placed at + 24 + 15 and the right one at + 24 - 15
                             ' from their bodies.
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Bzak1_0_Bkf01.Image,
+                            g.DrawImage(Me.PicSt1_Bzak1_0_Bkf01.Image,
                                 CInt(ch_Teki1_1_Px(i) - 15 - 30 - (0.7 * ch_Teki1_1_Rt1_2(i)) + 24 + 15),
             ch_Teki1_1_Py(i) - 15 - 27 + 28 - 9 * ch_Teki1_1_BkfCnt1_1(i), 12, 9 * ch_Teki1_1_BkfCnt1_1(i))
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSzak1.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - (0.7 * ch_Teki1_1_Rt1_2(i))),
+                            g.DrawImage(Me.PicSzak1.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - (0.7 * ch_Teki1_1_Rt1_2(i))),
             ch_Teki1_1_Py(i) - 15 - 27, 60, 60)
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Bzak1_0_Bkf01.Image,
+                            g.DrawImage(Me.PicSt1_Bzak1_0_Bkf01.Image,
                 CInt(ch_Teki1_1_Px(i) - 15 + 30 + (0.7 * ch_Teki1_1_Rt1_2(i)) + 24 - 15),
             ch_Teki1_1_Py(i) - 15 - 27 + 28 - 9 * ch_Teki1_1_BkfCnt1_1(i), 12, 9 * ch_Teki1_1_BkfCnt1_1(i))
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSzak1.Image,
+                            g.DrawImage(Me.PicSzak1.Image,
                             CInt(ch_Teki1_1_Px(i) - 15 + 30 + (0.7 * ch_Teki1_1_Rt1_2(i))),
                             ch_Teki1_1_Py(i) - 15 - 27, 60, 60)
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Bzak1_2.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (4.5 * ch_Teki1_1_Rt1_3(i))),
+                            g.DrawImage(Me.PicSt1_Bzak1_2.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (4.5 * ch_Teki1_1_Rt1_3(i))),
                             ch_Teki1_1_Py(i) - 15 - 27 - 40, 60, 120)
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Bzak1_2.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (4.5 * ch_Teki1_1_Rt1_3(i))),
+                            g.DrawImage(Me.PicSt1_Bzak1_2.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (4.5 * ch_Teki1_1_Rt1_3(i))),
             ch_Teki1_1_Py(i) - 15 - 27 - 40, 60, 120)
                             ' The x terms add up: 0.7 per Rt1_2, 4.5 per Rt1_3 and 4.3 per Rt1_4,
                             ' each moving the parts farther from Px. The y is Py - 18.
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Bzak1_4.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (4.5 * ch_Teki1_1_Rt1_3(i)) - (4.3 * ch_Teki1_1_Rt1_4(i)) + 25),
+                            g.DrawImage(Me.PicSt1_Bzak1_4.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (4.5 * ch_Teki1_1_Rt1_3(i)) - (4.3 * ch_Teki1_1_Rt1_4(i)) + 25),
                     ch_Teki1_1_Py(i) - 15 - 27 - 40 - 94 + 158, 30, 200)
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Bzak1_4.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (4.5 * ch_Teki1_1_Rt1_3(i)) + (4.3 * ch_Teki1_1_Rt1_4(i)) + 25),
+                            g.DrawImage(Me.PicSt1_Bzak1_4.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (4.5 * ch_Teki1_1_Rt1_3(i)) + (4.3 * ch_Teki1_1_Rt1_4(i)) + 25),
                     ch_Teki1_1_Py(i) - 15 - 27 - 40 - 94 + 158, 30, 200)
                             ' Each side's Bzak1_3 is drawn just before that side's rotated arm, so
                             ' the arm lies over it.
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Bzak1_3.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (4.5 * ch_Teki1_1_Rt1_3(i)) - (4.3 * ch_Teki1_1_Rt1_4(i))),
+                            g.DrawImage(Me.PicSt1_Bzak1_3.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (4.5 * ch_Teki1_1_Rt1_3(i)) - (4.3 * ch_Teki1_1_Rt1_4(i))),
                            ch_Teki1_1_Py(i) - 15 - 27 - 40 - 94, 80, 240)
                             Dim grLeft As Graphics
                             Dim mtxLeft As New System.Drawing.Drawing2D.Matrix
@@ -417,7 +444,9 @@ ch_Teki1_1_Py(i) - 15 + 52, 34, 58)
                                 grLeft.DrawImage(Me.PicSt1_Bzak1_6.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (4.5 * ch_Teki1_1_Rt1_3(i)) - (4.3 * ch_Teki1_1_Rt1_4(i)) + 25 + 6),
                     ch_Teki1_1_Py(i) - 15 - 27 - 40 - 94 + 77 + 41, 18, 36)
                             End If
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Bzak1_3.Image,
+                            grLeft.Dispose()
+                            mtxLeft.Dispose()
+                            g.DrawImage(Me.PicSt1_Bzak1_3.Image,
                                     CInt(ch_Teki1_1_Px(i) - 25 + 40 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (4.5 * ch_Teki1_1_Rt1_3(i)) + (4.3 * ch_Teki1_1_Rt1_4(i))),
                                     ch_Teki1_1_Py(i) - 15 - 27 - 40 - 94, 80, 240)
                             Dim grRight As Graphics
@@ -435,19 +464,21 @@ ch_Teki1_1_Py(i) - 15 + 52, 34, 58)
                                 grRight.DrawImage(Me.PicSt1_Bzak1_6.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (4.5 * ch_Teki1_1_Rt1_3(i)) + (4.3 * ch_Teki1_1_Rt1_4(i)) + 25 + 6),
             ch_Teki1_1_Py(i) - 15 - 27 - 40 - 94 + 77 + 41, 18, 36)
                             End If
+                            grRight.Dispose()
+                            mtxRight.Dispose()
                             ' This second Bzak1_3 pair is drawn last, on top of everything else.
                             ' It rises 4 pixels per Rt1_3 step from Py - 223. Its flame bottom
                             ' stays at that top + 95.
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Bzak1_3_Bkf00.Image,
+                            g.DrawImage(Me.PicSt1_Bzak1_3_Bkf00.Image,
                         CInt(ch_Teki1_1_Px(i) - 25 - 40 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (1.3 * ch_Teki1_1_Rt1_3(i)) + 25),
         ch_Teki1_1_Py(i) - 15 - 27 - 40 - 181 + 40 - (4 * ch_Teki1_1_Rt1_3(i)) + 95 - 21 * ch_Teki1_1_BkfCnt1_1(i), 30, 21 * ch_Teki1_1_BkfCnt1_1(i))
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Bzak1_3.Image,
+                            g.DrawImage(Me.PicSt1_Bzak1_3.Image,
                         CInt(ch_Teki1_1_Px(i) - 25 - 40 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (1.3 * ch_Teki1_1_Rt1_3(i))),
         ch_Teki1_1_Py(i) - 15 - 27 - 40 - 181 + 40 - (4 * ch_Teki1_1_Rt1_3(i)), 80, 240)
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Bzak1_3_Bkf00.Image,
+                            g.DrawImage(Me.PicSt1_Bzak1_3_Bkf00.Image,
                         CInt(ch_Teki1_1_Px(i) - 25 + 40 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (1.3 * ch_Teki1_1_Rt1_3(i)) + 25),
         ch_Teki1_1_Py(i) - 15 - 27 - 40 - 181 + 40 - (4 * ch_Teki1_1_Rt1_3(i)) + 95 - 21 * ch_Teki1_1_BkfCnt1_1(i), 30, 21 * ch_Teki1_1_BkfCnt1_1(i))
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Bzak1_3.Image,
+                            g.DrawImage(Me.PicSt1_Bzak1_3.Image,
                         CInt(ch_Teki1_1_Px(i) - 25 + 40 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (1.3 * ch_Teki1_1_Rt1_3(i))),
         ch_Teki1_1_Py(i) - 15 - 27 - 40 - 181 + 40 - (4 * ch_Teki1_1_Rt1_3(i)), 80, 240)
                         End If
@@ -464,5 +495,6 @@ ch_Teki1_1_Py(i) - 15 + 52, 34, 58)
                 End If
             Next
         End If
+		g.Dispose()
     End Sub
 End Class
