@@ -551,7 +551,7 @@ Partial Public Class Form1
 
                             Dim Gh5_2_2 As Graphics
                             Dim matrix5_2_2 As New System.Drawing.Drawing2D.Matrix
-                            matrix5_2_2.RotateAt(1.5 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) + 5 + 10 - ch_Teki1_1_Rt1_2(i) + 5.2 * ch_Teki1_1_Rt1_3(i) + 10, ch_Teki1_1_Py(i) - 19 - 38 + 40 + 52))
+                            matrix5_2_2.RotateAt(1.5 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) + 5 + 10 + ch_Teki1_1_Rt1_2(i) + 5.2 * ch_Teki1_1_Rt1_3(i) + 10, ch_Teki1_1_Py(i) - 19 - 38 + 40 + 52))
                             Gh5_2_2 = Graphics.FromImage(CanvasWork)
                             Gh5_2_2.Transform = matrix5_2_2
                             Gh5_2_2.DrawImage(PicSt4_Szak7_Robo0_12.Image, CInt(ch_Teki1_1_Px(i) + 5 + 10 + ch_Teki1_1_Rt1_2(i) + 5.2 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 19 - 38 + 40 + 52, 20, 78)
