@@ -146,6 +146,7 @@ Partial Public Class Form1
         Dim i0ch_Teki1_1_Bakuhatuen1_1_0 As Integer
         Dim i1ch_Teki1_1_Bakuhatuen1_1_0 As Integer
 
+        Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
         For i0ch_Teki1_1_Bakuhatuen1_1_0 = 0 To 64
             For i1ch_Teki1_1_Bakuhatuen1_1_0 = 0 To 64
                 If ch_Teki1_1_Bakuhatuen1_1_0_active(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) = 1 Then
@@ -159,20 +160,20 @@ Partial Public Class Form1
                                 ' px, 32..47 are 60 px, and 48..64 are 80 px. Each group takes one
                                 ' 80x80 cell of the strip, and subtracting half the size centres
                                 ' it on the debris point.
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 10, ch_Teki1_1_Bakuhatuen1_1_0_y(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 10, ch_Teki1_1_Bakuhatuen1_1_0_y(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                             End If
                             If i1ch_Teki1_1_Bakuhatuen1_1_0 >= 16 And i1ch_Teki1_1_Bakuhatuen1_1_0 <= 31 Then
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 20, ch_Teki1_1_Bakuhatuen1_1_0_y(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 20), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 20, ch_Teki1_1_Bakuhatuen1_1_0_y(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 20), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                             End If
                             If i1ch_Teki1_1_Bakuhatuen1_1_0 >= 32 And i1ch_Teki1_1_Bakuhatuen1_1_0 <= 47 Then
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 30, ch_Teki1_1_Bakuhatuen1_1_0_y(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 30), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 30, ch_Teki1_1_Bakuhatuen1_1_0_y(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 30), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                             End If
                             If i1ch_Teki1_1_Bakuhatuen1_1_0 >= 48 And i1ch_Teki1_1_Bakuhatuen1_1_0 <= 55 Then
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 40), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 40), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                             End If
 
                             If i1ch_Teki1_1_Bakuhatuen1_1_0 >= 56 And i1ch_Teki1_1_Bakuhatuen1_1_0 <= 64 Then
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 40), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 40), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                             End If
                         End If
                         ' Counts 12..22 shrink every piece to nothing. Beyond 22 nothing is drawn,
@@ -184,21 +185,21 @@ Partial Public Class Form1
                                 ' offset k*(c-12) and size S-2k*(c-12) keep the sprite centred on
                                 ' the debris point. With c = BonBon_Cnt = 17 the 20-px piece is 10
                                 ' px wide at x-5, and at c = 22 every group reaches size 0.
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 10 + (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 10 + (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12)), New Size(20 - 2 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12), 20 - 2 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12))), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 10 + (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 10 + (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12)), New Size(20 - 2 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12), 20 - 2 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12))), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                             End If
 
                             If i1ch_Teki1_1_Bakuhatuen1_1_0 >= 16 And i1ch_Teki1_1_Bakuhatuen1_1_0 <= 31 Then
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 20 + 2 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 20 + 2 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12)), New Size(40 - 4 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12), 40 - 4 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12))), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 20 + 2 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 20 + 2 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12)), New Size(40 - 4 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12), 40 - 4 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12))), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                             End If
 
                             If i1ch_Teki1_1_Bakuhatuen1_1_0 >= 32 And i1ch_Teki1_1_Bakuhatuen1_1_0 <= 47 Then
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 30 + 3 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 30 + 3 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12)), New Size(60 - 6 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12), 60 - 6 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12))), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 30 + 3 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 30 + 3 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12)), New Size(60 - 6 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12), 60 - 6 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12))), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                             End If
                             If i1ch_Teki1_1_Bakuhatuen1_1_0 >= 48 And i1ch_Teki1_1_Bakuhatuen1_1_0 <= 55 Then
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12)), New Size(80 - 8 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12), 80 - 8 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12))), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12)), New Size(80 - 8 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12), 80 - 8 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12))), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                             End If
                             If i1ch_Teki1_1_Bakuhatuen1_1_0 >= 56 And i1ch_Teki1_1_Bakuhatuen1_1_0 <= 64 Then
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12)), New Size(80 - 8 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12), 80 - 8 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12))), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12)), New Size(80 - 8 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12), 80 - 8 * (ch_Teki1_1_BonBon_Cnt(i0ch_Teki1_1_Bakuhatuen1_1_0) - 12))), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
 
                             End If
                         End If
@@ -209,6 +210,7 @@ Partial Public Class Form1
 
             Next
         Next
+        End Using
     End Sub
 
     ''' <summary>
