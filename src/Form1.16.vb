@@ -207,6 +207,8 @@ Partial Public Class Form1
                             New Rectangle(New Point(0, 0), New Size(38, 42)),
                             GraphicsUnit.Pixel)
                         End If
+                        Gr.Dispose()
+                        mt.Dispose()
                     End If
                 Next
             Next
@@ -236,6 +238,8 @@ Partial Public Class Form1
                                  New Rectangle(New Point(0, 0), New Size(32, 42)),
                                  GraphicsUnit.Pixel)
                         End If
+                        Gr.Dispose()
+                        mt.Dispose()
                     End If
                 Next
             Next
@@ -260,6 +264,8 @@ Partial Public Class Form1
                                  New Rectangle(New Point(CType(ch_Teki1_1_C_V1_Val0_0_0_x(i, j) - 6, Integer), CType(ch_Teki1_1_C_V1_Val0_0_0_y(i, j) - 16, Integer)), New Size(12, 32)),
                                  New Rectangle(New Point(0, 0), New Size(12, 32)),
                                  GraphicsUnit.Pixel)
+                        Gr.Dispose()
+                        mt.Dispose()
                     End If
                 Next
             Next
@@ -278,6 +284,8 @@ Partial Public Class Form1
                                  New Rectangle(New Point(CType(ch_Teki1_1_C_V1_Val0_0_0_x(i, j) - 6, Integer), CType(ch_Teki1_1_C_V1_Val0_0_0_y(i, j) - 16, Integer)), New Size(12, 32)),
                                  New Rectangle(New Point(0, 0), New Size(12, 32)),
                                  GraphicsUnit.Pixel)
+                        Gr.Dispose()
+                        mt.Dispose()
                     End If
                 Next
             Next
@@ -299,6 +307,8 @@ Partial Public Class Form1
                                  New Rectangle(New Point(CType(ch_Teki1_1_C_V1_Val0_0_0_x(i, j) - 6, Integer), CType(ch_Teki1_1_C_V1_Val0_0_0_y(i, j) - 19, Integer)), New Size(12, 38)),
                                  New Rectangle(New Point(0, 0), New Size(12, 38)),
                                  GraphicsUnit.Pixel)
+                        Gr.Dispose()
+                        mt.Dispose()
                     End If
                 Next
             Next
@@ -323,6 +333,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CType(ch_Teki1_1_C_V1_Val0_0_0_x(i, j) - 4, Integer), CType(ch_Teki1_1_C_V1_Val0_0_0_y(i, j) - 14, Integer)), New Size(8, 28)),
                                         New Rectangle(New Point(0, 0), New Size(8, 28)),
                                         GraphicsUnit.Pixel)
+                        Gr.Dispose()
+                        mt.Dispose()
                     End If
                 Next
             Next
@@ -341,6 +353,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CType(ch_Teki1_1_C_V1_Val0_0_0_x(i, j) - 18, Integer), CType(ch_Teki1_1_C_V1_Val0_0_0_y(i, j) - 18, Integer)), New Size(36, 36)),
                                         New Rectangle(New Point(0, 0), New Size(36, 36)),
                                         GraphicsUnit.Pixel)
+                        Gr.Dispose()
+                        mt.Dispose()
                     End If
                 Next
             Next
@@ -360,6 +374,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CType(ch_Teki1_1_C_V1_Val0_0_0_x(i, j) - 8, Integer), CType(ch_Teki1_1_C_V1_Val0_0_0_y(i, j) - 21, Integer)), New Size(16, 42)),
                                         New Rectangle(New Point(0, 0), New Size(16, 42)),
                                         GraphicsUnit.Pixel)
+                        Gr.Dispose()
+                        mt.Dispose()
                     End If
                 Next
             Next
@@ -384,6 +400,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CType(ch_Teki1_1_C_V1_Val0_0_0_x(i, j) - 22, Integer), CType(ch_Teki1_1_C_V1_Val0_0_0_y(i, j) - 22, Integer)), New Size(44, 44)),
                                         New Rectangle(New Point(0, 0), New Size(44, 44)),
                                         GraphicsUnit.Pixel)
+                        Gr.Dispose()
+                        mt.Dispose()
                     End If
                 Next
             Next
@@ -402,6 +420,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CType(ch_Teki1_1_C_V1_Val0_0_0_x(i, j) - 22, Integer), CType(ch_Teki1_1_C_V1_Val0_0_0_y(i, j) - 22, Integer)), New Size(44, 44)),
                                         New Rectangle(New Point(0, 0), New Size(44, 44)),
                                         GraphicsUnit.Pixel)
+                        Gr.Dispose()
+                        mt.Dispose()
                     End If
                 Next
             Next
@@ -421,6 +441,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CType(ch_Teki1_1_C_V1_Val0_0_0_x(i, j) - 8, Integer), CType(ch_Teki1_1_C_V1_Val0_0_0_y(i, j) - 20, Integer)), New Size(16, 40)),
                                         New Rectangle(New Point(0, 0), New Size(16, 40)),
                                         GraphicsUnit.Pixel)
+                        Gr.Dispose()
+                        mt.Dispose()
                     End If
                 Next
             Next
@@ -445,6 +467,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CType(ch_Teki1_1_C_V1_Val0_0_0_x(i, j) - 17, Integer), CType(ch_Teki1_1_C_V1_Val0_0_0_y(i, j) - 20, Integer)), New Size(34, 40)),
                                         New Rectangle(New Point(0, 0), New Size(34, 40)),
                                         GraphicsUnit.Pixel)
+                        Gr.Dispose()
+                        mt.Dispose()
                     End If
                 Next
             Next
@@ -473,6 +497,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(0, 0), New Size(34, 40)),
                                         GraphicsUnit.Pixel)
                         End If
+                        Gr.Dispose()
+                        mt.Dispose()
                     End If
                 Next
             Next
@@ -492,6 +518,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CType(ch_Teki1_1_C_V1_Val0_0_0_x(i, j) - 10, Integer), CType(ch_Teki1_1_C_V1_Val0_0_0_y(i, j) - 20, Integer)), New Size(20, 40)),
                                         New Rectangle(New Point(0, 0), New Size(20, 40)),
                                         GraphicsUnit.Pixel)
+                        Gr.Dispose()
+                        mt.Dispose()
                     End If
                 Next
             Next
