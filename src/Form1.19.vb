@@ -282,7 +282,7 @@ Partial Public Class Form1
                         End If
                     End If
                     If m_Back_No = 2 Then
-                        If (Kazu0 >= 28 Or Kazu0 <= 33) Or Kazu0 = 56 Then
+                        If (Kazu0 >= 28 And Kazu0 <= 33) Or Kazu0 = 56 Then
                             ch_Teki1_1_C_V2_Val1_0_0_drt(Kazu0, Kazu1) += 1
                             If Kazu1 >= 0 And Kazu1 <= 19 Then
                                 If ch_Teki1_1_C_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 1 And ch_Teki1_1_C_V2_Val1_0_0_drt(Kazu0, Kazu1) <= 11 Then
