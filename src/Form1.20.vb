@@ -34,6 +34,7 @@ Partial Public Class Form1
                         ' The destination rectangle is centred on (x, y) by subtracting half the
                         ' sprite size, for example 16 and 18 for a 32 x 36 sprite.
                         If i >= 43 And i <= 47 Then g.DrawImage(Me.PicSt1_Bzak1_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 16), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 18)), New Size(32, 36)), New Rectangle(New Point(0, 0), New Size(32, 36)), GraphicsUnit.Pixel)
+                        g.Dispose() : m.Dispose()
                     End If
                 Next
             Next
@@ -44,6 +45,7 @@ Partial Public Class Form1
                         m.RotateAt(CInt(-90.0# + ch_Teki1_1_C_V2_Val1_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j)), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j))))
                         g = Graphics.FromImage(CanvasWork) : g.Transform = m
                         g.DrawImage(Me.PicBoss01_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 7), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 21)), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
+                        g.Dispose() : m.Dispose()
                     End If
                 Next
             Next
@@ -56,6 +58,7 @@ Partial Public Class Form1
                         m.RotateAt(CInt(-90.0# + ch_Teki1_1_C_V2_Val1_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j)), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j))))
                         g = Graphics.FromImage(CanvasWork) : g.Transform = m
                         g.DrawImage(Me.PicSt2_Bzak1_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 21), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 21)), New Size(42, 42)), New Rectangle(New Point(0, 0), New Size(42, 42)), GraphicsUnit.Pixel)
+                        g.Dispose() : m.Dispose()
                     End If
                 Next
             Next
@@ -66,6 +69,7 @@ Partial Public Class Form1
                         m.RotateAt(CInt(-90.0# + ch_Teki1_1_C_V2_Val1_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j)), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j))))
                         g = Graphics.FromImage(CanvasWork) : g.Transform = m
                         g.DrawImage(Me.PicBoss02_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 7), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 21)), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
+                        g.Dispose() : m.Dispose()
                     End If
                 Next
             Next
@@ -78,6 +82,7 @@ Partial Public Class Form1
                         m.RotateAt(CInt(-90.0# + ch_Teki1_1_C_V2_Val1_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j)), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j))))
                         g = Graphics.FromImage(CanvasWork) : g.Transform = m
                         g.DrawImage(Me.PicSt3_Bzak0_0_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 10), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 16)), New Size(20, 32)), New Rectangle(New Point(0, 0), New Size(20, 32)), GraphicsUnit.Pixel)
+                        g.Dispose() : m.Dispose()
                     End If
                 Next
             Next
@@ -88,6 +93,7 @@ Partial Public Class Form1
                         m.RotateAt(CInt(-90.0# + ch_Teki1_1_C_V2_Val1_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j)), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j))))
                         g = Graphics.FromImage(CanvasWork) : g.Transform = m
                         g.DrawImage(Me.PicBoss03_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 8), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 22)), New Size(16, 44)), New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
+                        g.Dispose() : m.Dispose()
                     End If
                 Next
             Next
@@ -101,6 +107,7 @@ Partial Public Class Form1
                         m.RotateAt(CInt(-90.0# + ch_Teki1_1_C_V2_Val1_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j)), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j))))
                         g = Graphics.FromImage(CanvasWork) : g.Transform = m
                         g.DrawImage(Me.PicBoss04_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 8), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 21)), New Size(16, 42)), New Rectangle(New Point(0, 0), New Size(16, 42)), GraphicsUnit.Pixel)
+                        g.Dispose() : m.Dispose()
                     End If
                 Next
             Next
@@ -113,6 +120,7 @@ Partial Public Class Form1
                         m.RotateAt(CInt(-90.0# + ch_Teki1_1_C_V2_Val1_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j)), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j))))
                         g = Graphics.FromImage(CanvasWork) : g.Transform = m
                         g.DrawImage(Me.PicSt5_Szak1_Robo0_8_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 21), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 22)), New Size(42, 44)), New Rectangle(New Point(0, 0), New Size(42, 44)), GraphicsUnit.Pixel)
+                        g.Dispose() : m.Dispose()
                     End If
                 Next
             Next
@@ -123,6 +131,7 @@ Partial Public Class Form1
                         m.RotateAt(CInt(-90.0# + ch_Teki1_1_C_V2_Val1_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j)), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j))))
                         g = Graphics.FromImage(CanvasWork) : g.Transform = m
                         g.DrawImage(Me.PicBoss05_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j) - 10), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j) - 24)), New Size(20, 48)), New Rectangle(New Point(0, 0), New Size(20, 48)), GraphicsUnit.Pixel)
+                        g.Dispose() : m.Dispose()
                     End If
                 Next
             Next
