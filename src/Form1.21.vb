@@ -36,6 +36,8 @@ Partial Public Class Form1
                             ' its size.
                             g.DrawImage(PicSt1_Bzak1_3_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val2_0_0_x(x, y) - 21, ch_Teki1_1_C_V2_Val2_0_0_y(x, y) - 21), New Size(42, 42)), New Rectangle(New Point(0, 0), New Size(42, 42)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        Matrix1.Dispose()
                     End If
                     y = y + 1
                 Loop Until y > 39
@@ -60,6 +62,8 @@ Partial Public Class Form1
                         ' The 90 x 78 image is centred; the offsets of 45 and 39 are half its
                         ' width and height.
                         g.DrawImage(PicBoss05_Val03.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val2_0_0_x(x, y) - 45, ch_Teki1_1_C_V2_Val2_0_0_y(x, y) - 39), New Size(90, 78)), New Rectangle(New Point(0, 0), New Size(90, 78)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Matrix1.Dispose()
 
                     End If
                     y = y + 1
@@ -286,6 +290,8 @@ Partial Public Class Form1
 
                         ' The 14 x 34 image is centred; 7 and 17 are half its width and height.
                         g.DrawImage(PicBoss01_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V3_Val0_0_0_x(x, y) - 7, ch_Teki1_1_C_V3_Val0_0_0_y(x, y) - 17), New Size(14, 34)), New Rectangle(New Point(0, 0), New Size(14, 34)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Matrix1.Dispose()
 
                     End If
                     y = y + 1
@@ -488,6 +494,8 @@ Partial Public Class Form1
 
                         ' The 20 x 44 image is centred; 10 and 22 are half its width and height.
                         g.DrawImage(PicBoss01_Val07.Image, New Rectangle(New Point(ch_Teki1_1_C_V5_Val0_0_0_x(x, y) - 10, ch_Teki1_1_C_V5_Val0_0_0_y(x, y) - 22), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Matrix1.Dispose()
 
                     End If
                     y = y + 1
