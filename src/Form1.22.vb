@@ -169,6 +169,8 @@ Partial Public Class Form1
                             ' The destination rectangle is centred on x, y by offsetting half the
                             ' 16 by 46 sprite size, 8 and 23.
                             GR1.DrawImage(PicBoss02_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V6_Val0_0_0_x(i, j) - 8), CInt(ch_Teki1_1_CLR_V6_Val0_0_0_y(i, j) - 23)), New Size(16, 46)), New Rectangle(New Point(0, 0), New Size(16, 46)), GraphicsUnit.Pixel)
+                            GR1.Dispose()
+                            mat.Dispose()
                         End If
                     End If
                 Next
@@ -184,6 +186,8 @@ Partial Public Class Form1
                             GR1 = Graphics.FromImage(CanvasWork)
                             GR1.Transform = mat
                             GR1.DrawImage(PicBoss03_Val04.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V6_Val0_0_0_x(i, j) - 9), CInt(ch_Teki1_1_CLR_V6_Val0_0_0_y(i, j) - 21)), New Size(18, 42)), New Rectangle(New Point(0, 0), New Size(18, 42)), GraphicsUnit.Pixel)
+                            GR1.Dispose()
+                            mat.Dispose()
                         End If
                     End If
                 Next
@@ -201,6 +205,8 @@ Partial Public Class Form1
                             GR1 = Graphics.FromImage(CanvasWork)
                             GR1.Transform = mat
                             GR1.DrawImage(PicSt4_Szak7_Hou0_6_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V6_Val0_0_0_x(i, j) - 11), CInt(ch_Teki1_1_CLR_V6_Val0_0_0_y(i, j) - 24)), New Size(22, 48)), New Rectangle(New Point(0, 0), New Size(22, 48)), GraphicsUnit.Pixel)
+                            GR1.Dispose()
+                            mat.Dispose()
                         End If
                     End If
                 Next
@@ -214,6 +220,8 @@ Partial Public Class Form1
                             GR1 = Graphics.FromImage(CanvasWork)
                             GR1.Transform = mat
                             GR1.DrawImage(PicBoss03_Val04.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V6_Val0_0_0_x(i, j) - 9), CInt(ch_Teki1_1_CLR_V6_Val0_0_0_y(i, j) - 21)), New Size(18, 42)), New Rectangle(New Point(0, 0), New Size(18, 42)), GraphicsUnit.Pixel)
+                            GR1.Dispose()
+                            mat.Dispose()
                         End If
                     End If
                 Next
