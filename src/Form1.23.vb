@@ -230,6 +230,7 @@ Partial Public Class Form1
                             ' as the source, so the top-left 18 by 50 pixels of the image draw at
                             ' 1:1.
                             picBandit.DrawImage(PicBoss01_Val08.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V10_Val0_0_0_x(Num, Num1) - 9), CInt(ch_Teki1_1_CLR_V10_Val0_0_0_y(Num, Num1) - 25)), New Size(18, 50)), New Rectangle(New Point(0, 0), New Size(17 + 1, 49 + 1)), GraphicsUnit.Pixel)
+                            picBandit.Dispose() : tx.Dispose()
                         End If
                     End If
 
@@ -252,6 +253,7 @@ Partial Public Class Form1
                             ' Same centring for a 48 by 54 sprite: offsets of 24 and 27 put its
                             ' middle on (x, y).
                             picBandit.DrawImage(PicSt2_Bzak2_4_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V10_Val0_0_0_x(Num, Num1) - 24), CInt(ch_Teki1_1_CLR_V10_Val0_0_0_y(Num, Num1) - 27)), New Size(48, 54)), New Rectangle(New Point(0, 0), New Size(47 + 1, 53 + 1)), GraphicsUnit.Pixel)
+                            picBandit.Dispose() : tx.Dispose()
                         End If
                     End If
 
@@ -271,6 +273,7 @@ Partial Public Class Form1
                             picBandit = Graphics.FromImage(CanvasWork)
                             picBandit.Transform = tx
                             picBandit.DrawImage(PicBoss02_Val04.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V10_Val0_0_0_x(Num, Num1) - 8), CInt(ch_Teki1_1_CLR_V10_Val0_0_0_y(Num, Num1) - 24)), New Size(16, 48)), New Rectangle(New Point(0, 0), New Size(15 + 1, 47 + 1)), GraphicsUnit.Pixel)
+                            picBandit.Dispose() : tx.Dispose()
                         End If
                     End If
 
@@ -291,6 +294,7 @@ Partial Public Class Form1
                             picBandit = Graphics.FromImage(CanvasWork)
                             picBandit.Transform = tx
                             picBandit.DrawImage(PicBoss03_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V10_Val0_0_0_x(Num, Num1) - 11), CInt(ch_Teki1_1_CLR_V10_Val0_0_0_y(Num, Num1) - 24)), New Size(22, 48)), New Rectangle(New Point(0, 0), New Size(21 + 1, 47 + 1)), GraphicsUnit.Pixel)
+                            picBandit.Dispose() : tx.Dispose()
                         End If
                     End If
 
@@ -311,6 +315,7 @@ Partial Public Class Form1
                             picBandit = Graphics.FromImage(CanvasWork)
                             picBandit.Transform = tx
                             picBandit.DrawImage(PicBoss04_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V10_Val0_0_0_x(Num, Num1) - 11), CInt(ch_Teki1_1_CLR_V10_Val0_0_0_y(Num, Num1) - 25)), New Size(22, 50)), New Rectangle(New Point(0, 0), New Size(21 + 1, 49 + 1)), GraphicsUnit.Pixel)
+                            picBandit.Dispose() : tx.Dispose()
                         End If
                     End If
 
