@@ -206,6 +206,8 @@ Partial Public Class Form1
                             ' The 18x50 sprite is centred on (x, y) by the -9 and -25 offsets and
                             ' copied from the top-left of the source image.
                             g0.DrawImage(PicSt5_Tzak2_Sfs1_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V7_Val0_0_0_x(Kazu0, Kazu1) - 9, ch_Teki1_1_C_V7_Val0_0_0_y(Kazu0, Kazu1) - 25), New Size(18, 50)), New Rectangle(New Point(0, 0), New Size(18, 50)), GraphicsUnit.Pixel)
+                            g0.Dispose()
+                            mt10.Dispose()
                         End If
                     End If
                 Next
