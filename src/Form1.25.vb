@@ -261,6 +261,8 @@ Partial Public Class Form1
 							' positions round into Point's Integer fields.
 							myGraphics.DrawImage(Me.PicSt1_Bzak0_3_Val01.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_GZ_V2_Val0_0_0_x(i, j) - 7, ch_Teki1_1_GZ_V2_Val0_0_0_y(i, j) - 21), New Size(14, 42)), New System.Drawing.Rectangle(0, 0, 14, 42), GraphicsUnit.Pixel)
 						End If
+						myGraphics.Dispose()
+						myMatrix.Dispose()
 					End If
 				Next
 			Next
@@ -274,6 +276,8 @@ Partial Public Class Form1
 						If i >= 43 And i <= 47 Then
 							myGraphics.DrawImage(Me.PicSt1_Bzak1_4_Val00.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_GZ_V2_Val0_0_0_x(i, j) - 8, ch_Teki1_1_GZ_V2_Val0_0_0_y(i, j) - 17), New Size(16, 34)), New System.Drawing.Rectangle(0, 0, 16, 34), GraphicsUnit.Pixel)
 						End If
+						myGraphics.Dispose()
+						myMatrix.Dispose()
 					End If
 				Next
 			Next
@@ -291,6 +295,8 @@ Partial Public Class Form1
 						If i >= 0 And i <= 7 Then
 							myGraphics.DrawImage(Me.PicSzak3_Val02.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_GZ_V2_Val0_0_0_x(i, j) - 8, ch_Teki1_1_GZ_V2_Val0_0_0_y(i, j) - 19), New Size(16, 38)), New System.Drawing.Rectangle(0, 0, 16, 38), GraphicsUnit.Pixel)
 						End If
+						myGraphics.Dispose()
+						myMatrix.Dispose()
 					End If
 				Next
 			Next
@@ -304,6 +310,8 @@ Partial Public Class Form1
 						If i >= 16 And i <= 19 Then
 							myGraphics.DrawImage(Me.PicSt2_Bzak0_1_Val00.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_GZ_V2_Val0_0_0_x(i, j) - 6, ch_Teki1_1_GZ_V2_Val0_0_0_y(i, j) - 19), New Size(12, 38)), New System.Drawing.Rectangle(0, 0, 12, 38), GraphicsUnit.Pixel)
 						End If
+						myGraphics.Dispose()
+						myMatrix.Dispose()
 					End If
 				Next
 			Next
@@ -317,6 +325,8 @@ Partial Public Class Form1
 						If i >= 28 And i <= 33 Then
 							myGraphics.DrawImage(Me.PicSt2_Bzak1_2_Val02.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_GZ_V2_Val0_0_0_x(i, j) - 21, ch_Teki1_1_GZ_V2_Val0_0_0_y(i, j) - 20), New Size(42, 40)), New System.Drawing.Rectangle(0, 0, 42, 40), GraphicsUnit.Pixel)
 						End If
+						myGraphics.Dispose()
+						myMatrix.Dispose()
 					End If
 				Next
 			Next
@@ -330,6 +340,8 @@ Partial Public Class Form1
 						If i >= 43 And i <= 46 Then
 							myGraphics.DrawImage(Me.PicSt2_Bzak2_1_Val00.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_GZ_V2_Val0_0_0_x(i, j) - 10, ch_Teki1_1_GZ_V2_Val0_0_0_y(i, j) - 19), New Size(20, 38)), New System.Drawing.Rectangle(0, 0, 20, 38), GraphicsUnit.Pixel)
 						End If
+						myGraphics.Dispose()
+						myMatrix.Dispose()
 					End If
 				Next
 			Next
@@ -344,6 +356,8 @@ Partial Public Class Form1
 						myGraphics = System.Drawing.Graphics.FromImage(CanvasWork)
 						myGraphics.Transform = myMatrix
 						myGraphics.DrawImage(Me.PicSt3_Bzak0_4_Val01.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_GZ_V2_Val0_0_0_x(i, j) - 6, ch_Teki1_1_GZ_V2_Val0_0_0_y(i, j) - 16), New Size(12, 32)), New System.Drawing.Rectangle(0, 0, 12, 32), GraphicsUnit.Pixel)
+						myGraphics.Dispose()
+						myMatrix.Dispose()
 					End If
 				Next
 			Next
@@ -357,6 +371,8 @@ Partial Public Class Form1
 						myGraphics = System.Drawing.Graphics.FromImage(CanvasWork)
 						myGraphics.Transform = myMatrix
 						myGraphics.DrawImage(Me.PicSt5_Szak2_Hou0_4_Val00.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_GZ_V2_Val0_0_0_x(i, j) - 7, ch_Teki1_1_GZ_V2_Val0_0_0_y(i, j) - 21), New Size(14, 42)), New System.Drawing.Rectangle(0, 0, 14, 42), GraphicsUnit.Pixel)
+						myGraphics.Dispose()
+						myMatrix.Dispose()
 					End If
 				Next
 			Next
