@@ -395,6 +395,8 @@ Partial Public Class Form1
 														New Size(2 * 7, 3 * 14)), _
 										  GraphicsUnit.Pixel)
 						End If
+						Gra.Dispose()
+						DgrMat.Dispose()
 					End If
 				Next Kazu1
 			Next Kazu0
@@ -416,6 +418,8 @@ Partial Public Class Form1
 														New Size(2 * 8, 3 * 12 - 2)), _
 										  GraphicsUnit.Pixel)
 						End If
+						Gra.Dispose()
+						DgrMat.Dispose()
 					End If
 				Next Kazu1
 			Next Kazu0
@@ -441,6 +445,8 @@ Partial Public Class Form1
 														New Size(2 * 6, 3 * 12 + 2)), _
 										  GraphicsUnit.Pixel)
 						End If
+						Gra.Dispose()
+						DgrMat.Dispose()
 
 					End If
 				Next Kazu1
@@ -463,6 +469,8 @@ Partial Public Class Form1
 														New Size(2 * 19, 3 * 16 - 2)), _
 										  GraphicsUnit.Pixel)
 						End If
+						Gra.Dispose()
+						DgrMat.Dispose()
 					End If
 				Next Kazu1
 			Next Kazu0
@@ -488,6 +496,8 @@ Partial Public Class Form1
 										 New Rectangle(New Point(0, 0), _
 														New Size(2 * 6, 2 * 16)), _
 										  GraphicsUnit.Pixel)
+						Gra.Dispose()
+						DgrMat.Dispose()
 					End If
 				Next Kazu1
 			Next Kazu0
