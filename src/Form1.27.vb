@@ -324,6 +324,8 @@ Partial Public Class Form1
                             ' by 21 and 23 so that (x, y) is its centre.
                             g0.DrawImage(PicSt2_Bzak2_3_Val01.Image, New Rectangle(New Point(ch_Teki1_1_GZ_V2_Val2_0_0_x(j, i) - 42 / 2, ch_Teki1_1_GZ_V2_Val2_0_0_y(j, i) - 46 / 2), New Size(42, 46)), New Rectangle(New Point(0, 0), New Size(42, 46)), GraphicsUnit.Pixel)
                         End If
+                        g0.Dispose()
+                        m.Dispose()
 
                     End If
                 Next
