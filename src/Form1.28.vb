@@ -211,6 +211,8 @@ Partial Public Class Form1
                             ' is drawn 1:1 with no scaling.
                             g.DrawImage(PicSt1_Bzak0_3_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_GZ_B_V2_Val0_0_0_x(i, j) - 7), CInt(ch_Teki1_1_GZ_B_V2_Val0_0_0_y(i, j) - 21)), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next j
                 i += 1
@@ -228,6 +230,8 @@ Partial Public Class Form1
                         If (i = 18 Or i = 19) Then
                             g.DrawImage(PicSt2_Bzak0_2_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_GZ_B_V2_Val0_0_0_x(i, j) - 8), CInt(ch_Teki1_1_GZ_B_V2_Val0_0_0_y(i, j) - 23)), New Size(16, 46)), New Rectangle(New Point(0, 0), New Size(16, 46)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next j
                 i += 1
@@ -243,6 +247,8 @@ Partial Public Class Form1
                         If (i >= 40 And i <= 42) Then
                             g.DrawImage(PicSzak3_Hou0_6_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_GZ_B_V2_Val0_0_0_x(i, j) - 9), CInt(ch_Teki1_1_GZ_B_V2_Val0_0_0_y(i, j) - 23)), New Size(18, 46)), New Rectangle(New Point(0, 0), New Size(18, 46)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next j
                 i += 1
