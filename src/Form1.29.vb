@@ -116,6 +116,8 @@ Partial Public Class Form1
                         ' The 14×42 sprite is offset by half its size so that it is centred on (x,
                         ' y), the same point the rotation uses.
                         If i0 >= 34 And i0 <= 36 Then gr1.DrawImage(PicSt1_Bzak0_3_Val02.Image, New Rectangle(New Point(ch_Teki1_1_GZ_B_V2_Val1_0_0_x(i0, i1) - 7, ch_Teki1_1_GZ_B_V2_Val1_0_0_y(i0, i1) - 21), New Size(14, 42)), New Rectangle(0, 0, 14, 42), GraphicsUnit.Pixel)
+                        gr1.Dispose()
+                        mtrxObj.Dispose()
                     End If
                 Next
             Next
@@ -130,6 +132,7 @@ Partial Public Class Form1
                         gr2 = Graphics.FromImage(CanvasWork)
                         gr2.Transform = mtrxObj
                         If i0 >= 16 And i0 <= 19 Then gr2.DrawImage(PicSt2_Bzak0_2_Val03.Image, New Rectangle(New Point(ch_Teki1_1_GZ_B_V2_Val1_0_0_x(i0, i1) - 10, ch_Teki1_1_GZ_B_V2_Val1_0_0_y(i0, i1) - 24), New Size(20, 48)), New Rectangle(0, 0, 20, 48), GraphicsUnit.Pixel)
+                        gr2.Dispose()
                     End If
                 Next
             Next
