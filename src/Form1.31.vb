@@ -54,6 +54,8 @@ Partial Public Class Form1
                         g.Transform = mtx
                         'イメージを描く
                         If ArrCount1 >= 28 And ArrCount1 <= 33 Then g.DrawImage(Me.PicSzak2_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(ArrCount1, ArrCount2) - 8), CInt(ch_Teki1_1_V36_Val0_0_0_y(ArrCount1, ArrCount2) - 22)), New Size(16, 44)), New Rectangle(New Point(0, 0), New Size(16, 44)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
 
@@ -76,6 +78,8 @@ Partial Public Class Form1
                         g.Transform = mtx
                         'イメージを描く
                         If ArrCount1 >= 43 And ArrCount1 <= 47 Then g.DrawImage(Me.PicSt1_Bzak1_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(ArrCount1, ArrCount2) - 7), CInt(ch_Teki1_1_V36_Val0_0_0_y(ArrCount1, ArrCount2) - 19)), New Size(14, 38)), New Rectangle(New Point(0, 0), New Size(14, 38)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
 
@@ -98,6 +102,8 @@ Partial Public Class Form1
                         g.Transform = mtx
                         'イメージを描く
                         g.DrawImage(Me.PicBoss01_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(ArrCount1, ArrCount2) - 10), CInt(ch_Teki1_1_V36_Val0_0_0_y(ArrCount1, ArrCount2) - 27)), New Size(20, 54)), New Rectangle(New Point(0, 0), New Size(20, 54)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
 
@@ -125,6 +131,8 @@ Partial Public Class Form1
                         g.Transform = mtx
                         'イメージを描く
                         g.DrawImage(Me.PicSzak3_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(ArrCount1, ArrCount2) - 8), CInt(ch_Teki1_1_V36_Val0_0_0_y(ArrCount1, ArrCount2) - 19)), New Size(16, 38)), New Rectangle(New Point(0, 0), New Size(16, 38)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
 
@@ -145,6 +153,8 @@ Partial Public Class Form1
                         g.Transform = mtx
                         'イメージを描く
                         g.DrawImage(Me.PicSt2_Bzak0_2_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(ArrCount1, ArrCount2) - 8), CInt(ch_Teki1_1_V36_Val0_0_0_y(ArrCount1, ArrCount2) - 22)), New Size(16, 44)), New Rectangle(New Point(0, 0), New Size(16, 44)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
 
@@ -167,6 +177,8 @@ Partial Public Class Form1
                         g.Transform = mtx
                         'イメージを描く
                         g.DrawImage(Me.PicSt2_Bzak1_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(ArrCount1, ArrCount2) - 7), CInt(ch_Teki1_1_V36_Val0_0_0_y(ArrCount1, ArrCount2) - 23)), New Size(14, 46)), New Rectangle(New Point(0, 0), New Size(14, 46)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
 
@@ -188,6 +200,8 @@ Partial Public Class Form1
                         g.Transform = mtx
                         'イメージを描く
                         g.DrawImage(Me.PicSzak3_Hou0_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(ArrCount1, ArrCount2) - 10), CInt(ch_Teki1_1_V36_Val0_0_0_y(ArrCount1, ArrCount2) - 25)), New Size(20, 50)), New Rectangle(New Point(0, 0), New Size(20, 50)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
 
@@ -209,6 +223,8 @@ Partial Public Class Form1
                         g.Transform = mtx
                         'イメージを描く
                         g.DrawImage(Me.PicBoss02_Val05.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(ArrCount1, ArrCount2) - 8), CInt(ch_Teki1_1_V36_Val0_0_0_y(ArrCount1, ArrCount2) - 19)), New Size(16, 38)), New Rectangle(New Point(0, 0), New Size(16, 38)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
 
@@ -241,6 +257,8 @@ Partial Public Class Form1
                         ' and 36 to 38 get the other. The ranges do not overlap, so each active
                         ' slot is drawn once.
                         If ArrCount1 >= 10 And ArrCount1 <= 25 Or ArrCount1 >= 36 And ArrCount1 <= 38 Then g.DrawImage(Me.PicSt3_Bzak0_4_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(ArrCount1, ArrCount2) - 6), CInt(ch_Teki1_1_V36_Val0_0_0_y(ArrCount1, ArrCount2) - 19)), New Size(12, 38)), New Rectangle(New Point(0, 0), New Size(12, 38)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
 
@@ -263,6 +281,8 @@ Partial Public Class Form1
                         g.Transform = mtx
                         'イメージを描く
                         g.DrawImage(Me.PicSt3_Tzak1_Hou0_1_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(ArrCount1, ArrCount2) - 10), CInt(ch_Teki1_1_V36_Val0_0_0_y(ArrCount1, ArrCount2) - 24)), New Size(20, 48)), New Rectangle(New Point(0, 0), New Size(20, 48)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
 
@@ -284,6 +304,8 @@ Partial Public Class Form1
                         g.Transform = mtx
                         'イメージを描く
                         g.DrawImage(Me.PicBoss03_Val05.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(ArrCount1, ArrCount2) - 8), CInt(ch_Teki1_1_V36_Val0_0_0_y(ArrCount1, ArrCount2) - 25)), New Size(16, 50)), New Rectangle(New Point(0, 0), New Size(16, 50)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
 
@@ -310,6 +332,8 @@ Partial Public Class Form1
                         g.Transform = mtx
                         'イメージを描く
                         g.DrawImage(Me.PicSzak5_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(ArrCount1, ArrCount2) - 7), CInt(ch_Teki1_1_V36_Val0_0_0_y(ArrCount1, ArrCount2) - 18)), New Size(14, 36)), New Rectangle(New Point(0, 0), New Size(14, 36)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
 
@@ -334,6 +358,8 @@ Partial Public Class Form1
                         ' This range and the one on the line above do not overlap, so each active
                         ' slot is drawn once, with the same image and offsets either way.
                         If ArrCount1 >= 28 And ArrCount1 <= 31 Then g.DrawImage(Me.PicSzak5_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(ArrCount1, ArrCount2) - 7), CInt(ch_Teki1_1_V36_Val0_0_0_y(ArrCount1, ArrCount2) - 18)), New Size(14, 36)), New Rectangle(New Point(0, 0), New Size(14, 36)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
 
@@ -355,6 +381,8 @@ Partial Public Class Form1
                         g.Transform = mtx
                         'イメージを描く
                         g.DrawImage(Me.PicBoss04_Val04.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(ArrCount1, ArrCount2) - 9), CInt(ch_Teki1_1_V36_Val0_0_0_y(ArrCount1, ArrCount2) - 24)), New Size(18, 48)), New Rectangle(New Point(0, 0), New Size(18, 48)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
 
@@ -385,6 +413,8 @@ Partial Public Class Form1
                         ' 16 to 19 are drawn here with a 14 by 42 sprite. Each is centred using
                         ' half its own size.
                         If ArrCount1 >= 16 And ArrCount1 <= 19 Then g.DrawImage(Me.PicSt5_Szak1_Hou0_0_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(ArrCount1, ArrCount2) - 7), CInt(ch_Teki1_1_V36_Val0_0_0_y(ArrCount1, ArrCount2) - 21)), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
 
@@ -408,6 +438,8 @@ Partial Public Class Form1
                         g.Transform = mtx
                         'イメージを描く
                         g.DrawImage(Me.PicBoss05_Val04.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(ArrCount1, ArrCount2) - 12), CInt(ch_Teki1_1_V36_Val0_0_0_y(ArrCount1, ArrCount2) - 28)), New Size(24, 56)), New Rectangle(New Point(0, 0), New Size(24, 56)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
 
