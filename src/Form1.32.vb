@@ -42,6 +42,8 @@ Partial Public Class Form1
 							' pixels above y, so the sprite reaches only 4 pixels below y.
 							g.DrawImage(PicSzak2_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2) - 8), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2) - 9 * 2)), New Size(8 * 2, 11 * 2)), New Rectangle(New Point(0, 0), New Size(8 * 2, 22 * 2)), GraphicsUnit.Pixel)
 						End If
+						g.Dispose()
+						mat.Dispose()
 					End If
 				Next ct2
 			Next ct1
@@ -58,6 +60,8 @@ Partial Public Class Form1
 							' it spins in place. Here a 14x38 sprite starts at (x-7, y-19).
 							g.DrawImage(PicSt1_Bzak1_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2) - 7), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2) - 19)), New Size(14, 38)), New Rectangle(New Point(0, 0), New Size(14, 38)), GraphicsUnit.Pixel)
 						End If
+						g.Dispose()
+						mat.Dispose()
 					End If
 				Next ct2
 			Next ct1
@@ -71,6 +75,8 @@ Partial Public Class Form1
 						g = Graphics.FromImage(CanvasWork)
 						g.Transform = mat
                         g.DrawImage(PicBoss01_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2) - 10), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2) - 27)), New Size(10 * 2, 27 * 2)), New Rectangle(New Point(0, 0), New Size(10 * 2, 27 * 2)), GraphicsUnit.Pixel)
+						g.Dispose()
+						mat.Dispose()
 					End If
 				Next ct2
 			Next ct1
@@ -86,6 +92,8 @@ Partial Public Class Form1
 						g = Graphics.FromImage(CanvasWork)
 						g.Transform = mat
                         g.DrawImage(PicSzak3_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2) - 8), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2) - 19)), New Size(8 * 2, 19 * 2)), New Rectangle(New Point(0, 0), New Size(8 * 2, 19 * 2)), GraphicsUnit.Pixel)
+						g.Dispose()
+						mat.Dispose()
 					End If
 				Next ct2
 			Next ct1
@@ -97,6 +105,8 @@ Partial Public Class Form1
 						g = Graphics.FromImage(CanvasWork)
 						g.Transform = mat
 						g.DrawImage(PicSt2_Bzak0_2_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2) - 8), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2) - 11 * 2)), New Size(8 * 2, 22 * 2)), New Rectangle(New Point(0, 0), New Size(8 * 2, 22 * 2)), GraphicsUnit.Pixel)
+						g.Dispose()
+						mat.Dispose()
 					End If
 				Next ct2
 			Next ct1
@@ -108,6 +118,8 @@ Partial Public Class Form1
 						g = Graphics.FromImage(CanvasWork)
 						g.Transform = mat
 						g.DrawImage(PicSt2_Bzak1_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2) - 7), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2) - 23)), New Size(7 * 2, 23 * 2)), New Rectangle(New Point(0, 0), New Size(7 * 2, 23 * 2)), GraphicsUnit.Pixel)
+						g.Dispose()
+						mat.Dispose()
 					End If
 				Next ct2
 			Next ct1
@@ -121,6 +133,8 @@ Partial Public Class Form1
 						' 25 - 5 gives a width of 20, and the offsets of 10 and 25 are half of
 						' 20x50, so the sprite is centred on (x, y).
 						g.DrawImage(PicSzak3_Hou0_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2) - 10), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2) - 25)), New Size(25 - 5, 25 * 2)), New Rectangle(New Point(0, 0), New Size(25 - 5, 25 * 2)), GraphicsUnit.Pixel)
+						g.Dispose()
+						mat.Dispose()
 					End If
 				Next ct2
 			Next ct1
@@ -132,6 +146,8 @@ Partial Public Class Form1
 						g = Graphics.FromImage(CanvasWork)
 						g.Transform = mat
 						g.DrawImage(PicBoss02_Val05.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2) - 8), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2) - 19)), New Size(16, 19 * 2)), New Rectangle(New Point(0, 0), New Size(16, 19 * 2)), GraphicsUnit.Pixel)
+						g.Dispose()
+						mat.Dispose()
 					End If
 				Next ct2
 			Next ct1
@@ -154,6 +170,8 @@ Partial Public Class Form1
 						If (((ct1 >= 10) And (ct1 <= 25)) Or ((ct1 >= 36) And (ct1 <= 38))) Then
 							g.DrawImage(PicSt3_Bzak0_4_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2) - 6), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2) - 19)), New Size(6 * 2, 19 * 2)), New Rectangle(New Point(0, 0), New Size(6 * 2, 19 * 2)), GraphicsUnit.Pixel)
 						End If
+						g.Dispose()
+						mat.Dispose()
 					End If
 				Next ct2
 			Next ct1
@@ -166,6 +184,8 @@ Partial Public Class Form1
 						g.Transform = mat
 						' 20x48 with offsets of 10 and 24 keeps the sprite centred on (x, y).
 						g.DrawImage(PicSt3_Tzak1_Hou0_1_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2) - 10), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2) - 24)), New Size(25 - 5, 25 + 23)), New Rectangle(New Point(0, 0), New Size(25 - 5, 25 + 23)), GraphicsUnit.Pixel)
+						g.Dispose()
+						mat.Dispose()
 					End If
 				Next ct2
 			Next ct1
@@ -177,6 +197,8 @@ Partial Public Class Form1
 						g = Graphics.FromImage(CanvasWork)
 						g.Transform = mat
 						g.DrawImage(PicBoss03_Val05.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2) - 8), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2) - 25)), New Size(8 * 2, 25 * 2)), New Rectangle(New Point(0, 0), New Size(8 * 2, 25 * 2)), GraphicsUnit.Pixel)
+						g.Dispose()
+						mat.Dispose()
 					End If
 				Next ct2
 			Next ct1
@@ -192,6 +214,8 @@ Partial Public Class Form1
 						g = Graphics.FromImage(CanvasWork)
 						g.Transform = mat
 						g.DrawImage(PicSzak5_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2) - 7), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2) - 9 * 2)), New Size(7 * 2, 18 * 2)), New Rectangle(New Point(0, 0), New Size(7 * 2, 18 * 2)), GraphicsUnit.Pixel)
+						g.Dispose()
+						mat.Dispose()
 					End If
 				Next ct2
 			Next ct1
@@ -208,6 +232,8 @@ Partial Public Class Form1
 						If ((ct1 >= 28) And (ct1 <= 31)) Then
 							g.DrawImage(PicSzak5_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2) - 7), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2) - 9 * 2)), New Size(7 * 2, 18 * 2)), New Rectangle(New Point(0, 0), New Size(7 * 2, 18 * 2)), GraphicsUnit.Pixel)
 						End If
+						g.Dispose()
+						mat.Dispose()
 					End If
 				Next ct2
 			Next ct1
@@ -219,6 +245,8 @@ Partial Public Class Form1
 						g = Graphics.FromImage(CanvasWork)
 						g.Transform = mat
                         g.DrawImage(PicBoss04_Val04.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2) - 9), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2) - 24)), New Size(9 * 2, 24 * 2)), New Rectangle(New Point(0, 0), New Size(9 * 2, 24 * 2)), GraphicsUnit.Pixel)
+						g.Dispose()
+						mat.Dispose()
 					End If
 				Next ct2
 			Next ct1
@@ -241,6 +269,8 @@ Partial Public Class Form1
 							' centred on (x, y).
 							g.DrawImage(PicSt5_Szak1_Hou0_0_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2) - 7), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2) - 10 - 11)), New Size(7 * 2, 21 * 2)), New Rectangle(New Point(0, 0), New Size(7 * 2, 21 * 2)), GraphicsUnit.Pixel)
 						End If
+						g.Dispose()
+						mat.Dispose()
 					End If
 				Next ct2
 			Next ct1
@@ -252,6 +282,8 @@ Partial Public Class Form1
 						g = Graphics.FromImage(CanvasWork)
 						g.Transform = mat
 						g.DrawImage(PicBoss05_Val04.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2) - 12), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2) - 28)), New Size(12 * 2, 28 * 2)), New Rectangle(New Point(0, 0), New Size(12 * 2, 28 * 2)), GraphicsUnit.Pixel)
+						g.Dispose()
+						mat.Dispose()
 					End If
 				Next ct2
 			Next ct1
