@@ -39,6 +39,8 @@ Partial Public Class Form1
                             ' without scaling.
                             g.DrawImage(Me.PicSzak2_Hou0_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i1, j1) - 24), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i1, j1) - 25)), New Size(48, 50)), New Rectangle(New Point(0, 0), New Size(48, 50)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next j1
             Next i1
@@ -56,6 +58,8 @@ Partial Public Class Form1
                         If i1 >= 37 And i1 <= 42 Then
                             g.DrawImage(Me.PicSt1_Bzak0_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i1, j1) - 19), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i1, j1) - 20)), New Size(38, 40)), New Rectangle(New Point(0, 0), New Size(38, 40)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next j1
             Next i1
@@ -75,6 +79,8 @@ Partial Public Class Form1
                         If i1 >= 20 And i1 <= 27 Then
                             g.DrawImage(Me.PicSzak3_Hou0_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i1, j1) - 17), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i1, j1) - 24)), New Size(34, 48)), New Rectangle(New Point(0, 0), New Size(34, 48)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next j1
             Next i1
@@ -91,6 +97,8 @@ Partial Public Class Form1
                         If i1 >= 34 And i1 <= 42 Then
                             g.DrawImage(Me.PicSzak3_Hou0_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i1, j1) - 17), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i1, j1) - 24)), New Size(34, 48)), New Rectangle(New Point(0, 0), New Size(34, 48)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next j1
             Next i1
@@ -119,6 +127,8 @@ Partial Public Class Form1
                         If (i1 >= 30 And i1 <= 38) Then
                             g.DrawImage(Me.PicSt3_Szak4_Hou0_4_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i1, j1) - 19), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i1, j1) - 20)), New Size(38, 40)), New Rectangle(New Point(0, 0), New Size(38, 40)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next j1
             Next i1
@@ -135,6 +145,8 @@ Partial Public Class Form1
                         If i1 >= 40 And i1 <= 45 Then
                             g.DrawImage(Me.PicSt3_Tzak1_Hou0_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i1, j1) - 28), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i1, j1) - 29)), New Size(56, 58)), New Rectangle(New Point(0, 0), New Size(56, 58)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next j1
             Next i1
@@ -153,6 +165,8 @@ Partial Public Class Form1
                         g.Transform = myMatrix
                         ' The 48x48 sprite is centered on (x, y).
                         g.DrawImage(Me.PicSt4_Szak5_Hou0_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i1, j1) - 24), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i1, j1) - 24)), New Size(48, 48)), New Rectangle(New Point(0, 0), New Size(48, 48)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next j1
             Next i1
@@ -167,6 +181,8 @@ Partial Public Class Form1
                         g.Transform = myMatrix
                         ' The 74x72 sprite is centered on (x, y) with offsets of 37 and 36.
                         g.DrawImage(Me.PicSt4_Szak7_Hou0_8_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i1, j1) - 37), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i1, j1) - 36)), New Size(74, 72)), New Rectangle(New Point(0, 0), New Size(74, 72)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next j1
             Next i1
@@ -197,6 +213,8 @@ Partial Public Class Form1
                         If i1 >= 4 And i1 <= 12 Then
                             g.DrawImage(Me.PicSt5_Szak1_Hou0_3_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i1, j1) - 20), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i1, j1) - 24)), New Size(40, 48)), New Rectangle(New Point(0, 0), New Size(40, 48)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next j1
             Next i1
