@@ -96,6 +96,8 @@ CanvasWork As Bitmap)
 									GraphicsUnit.Pixel)
 
 						End If
+						rg.Dispose()
+						m.Dispose()
 					End If
 
 
@@ -127,6 +129,8 @@ CanvasWork As Bitmap)
 									GraphicsUnit.Pixel)
 
 						End If
+						rg.Dispose()
+						m.Dispose()
 					End If
 
 					i2 += 1
@@ -156,6 +160,8 @@ CanvasWork As Bitmap)
 										New Size(18, 36)),
 									GraphicsUnit.Pixel)
 						End If 'i1 >= 43 And i1 <= 47
+						rg.Dispose()
+						m.Dispose()
 
 					End If 'ch_Teki1_1_Hou_L_V1_Val0_0_0_active(i1, i2) = 1
 
@@ -199,6 +205,8 @@ CanvasWork As Bitmap)
 										New Size(38, 50)),
 									GraphicsUnit.Pixel)
 						End If
+						rg.Dispose()
+						m.Dispose()
 
 					End If 'ch_Teki1_1_Hou_L_V1_Val0_0_0_active(i1, i2) = 1
 
@@ -230,6 +238,8 @@ CanvasWork As Bitmap)
 								New Rectangle(New Point(0, 0),
 									New Size(10, 38)),
 								GraphicsUnit.Pixel)
+						rg.Dispose()
+						m.Dispose()
 					End If 'ch_Teki1_1_Hou_L_V1_Val0_0_0_active(i1, i2) = 1
 
 					i2 += 1
@@ -260,6 +270,8 @@ CanvasWork As Bitmap)
 										New Size(38, 50)),
 									GraphicsUnit.Pixel)
 						End If
+						rg.Dispose()
+						m.Dispose()
 					End If 'ch_Teki1_1_Hou_L_V1_Val0_0_0_active(i1, i2) = 1
 
 					i2 += 1
@@ -291,6 +303,8 @@ CanvasWork As Bitmap)
 									New Rectangle(New Point(0, 0),
 										New Size(48, 48)),
 									GraphicsUnit.Pixel)
+						rg.Dispose()
+						m.Dispose()
 					End If
 
 					i2 += 1
@@ -318,6 +332,8 @@ CanvasWork As Bitmap)
 									New Rectangle(New Point(0, 0),
 										New Size(36, 50)),
 									GraphicsUnit.Pixel)
+						rg.Dispose()
+						m.Dispose()
 
 					End If
 					i2 += 1
@@ -353,6 +369,8 @@ CanvasWork As Bitmap)
 										New Size(20, 46)),
 									GraphicsUnit.Pixel)
 						End If
+						rg.Dispose()
+						m.Dispose()
 
 					End If
 
@@ -383,6 +401,8 @@ CanvasWork As Bitmap)
 										New Size(44, 44)),
 									GraphicsUnit.Pixel)
 						End If
+						rg.Dispose()
+						m.Dispose()
 					End If
 					i2 += 1
 				Loop
@@ -436,6 +456,8 @@ CanvasWork As Bitmap)
 										New Size(104, 82)),
 									GraphicsUnit.Pixel)
 						End If
+						rg.Dispose()
+						m.Dispose()
 					End If
 
 					i2 += 1
