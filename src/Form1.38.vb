@@ -34,6 +34,8 @@ Partial Public Class Form1
                             ' sprite is centred on the pivot. Change them together with the size.
                             g.DrawImage(PicSzak2_Hou0_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) - 17, ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) - 29), New Size(34, 58)), New Rectangle(New Point(0, 0), New Size(34, 58)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -49,6 +51,8 @@ Partial Public Class Form1
                         If Kazu0 >= 34 And Kazu0 <= 36 Then
                             g.DrawImage(PicSt1_Bzak0_5_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) - 7, ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) - 21), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -64,6 +68,8 @@ Partial Public Class Form1
                         If Kazu0 >= 43 And Kazu0 <= 47 Then
                             g.DrawImage(PicSt1_Bzak1_6_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) - 9, ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) - 18), New Size(18, 36)), New Rectangle(New Point(0, 0), New Size(18, 36)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -88,6 +94,8 @@ Partial Public Class Form1
                         If Kazu0 >= 43 And Kazu0 <= 46 Then
                             g.DrawImage(PicSt2_Bzak2_6_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) - 19, ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) - 25), New Size(38, 50)), New Rectangle(New Point(0, 0), New Size(38, 50)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -104,6 +112,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mat
                         g.DrawImage(PicSt3_Bzak0_13_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) - 5, ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) - 19), New Size(10, 38)), New Rectangle(New Point(0, 0), New Size(10, 38)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -117,6 +127,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mat
                         g.DrawImage(PicSt3_Bzak1_5_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) - 19, ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) - 25), New Size(38, 50)), New Rectangle(New Point(0, 0), New Size(38, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -133,6 +145,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mat
                         g.DrawImage(PicSt4_Szak5_Hou0_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) - 24, ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) - 24), New Size(48, 48)), New Rectangle(New Point(0, 0), New Size(48, 48)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -146,6 +160,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mat
                         g.DrawImage(PicSzak7_Hou02_Val01.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) - 18, ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) - 25), New Size(36, 50)), New Rectangle(New Point(0, 0), New Size(36, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -164,6 +180,8 @@ Partial Public Class Form1
                         If Kazu0 >= 26 And Kazu0 <= 29 Then
                             g.DrawImage(PicSt5_Tzak2_Sfs0_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) - 10, ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) - 23), New Size(20, 46)), New Rectangle(New Point(0, 0), New Size(20, 46)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -179,6 +197,8 @@ Partial Public Class Form1
                         If Kazu0 >= 40 And Kazu0 <= 43 Then
                             g.DrawImage(PicSt5_Szak2_Hou0_5_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) - 22, ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) - 22), New Size(44, 44)), New Rectangle(New Point(0, 0), New Size(44, 44)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -199,6 +219,8 @@ Partial Public Class Form1
                         If Kazu0 >= 48 And Kazu0 <= 53 Then
                             g.DrawImage(PicSt5_Szak2_Hou0_5_Val02.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) - 11, ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) - 21), New Size(22, 42)), New Rectangle(New Point(0, 0), New Size(22, 42)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -212,6 +234,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mat
                         g.DrawImage(PicSt5_Szak2_Hou0_5_Val01.Image, New Rectangle(New Point(ch_Teki1_1_Hou_R_V1_Val0_0_0_x(Kazu0, Kazu1) - 52, ch_Teki1_1_Hou_R_V1_Val0_0_0_y(Kazu0, Kazu1) - 41), New Size(104, 82)), New Rectangle(New Point(0, 0), New Size(104, 82)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -406,6 +430,8 @@ Partial Public Class Form1
                         g.Transform = mat
                         ' The offsets are half the 34x42 sprite, which centres it on the pivot.
                         g.DrawImage(PicSt5_Szak2_Robo0_12_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Arm_L_V1_Val0_0_0_x(Kazu0, Kazu1) - 17, ch_Teki1_1_Arm_L_V1_Val0_0_0_y(Kazu0, Kazu1) - 21), New Size(34, 42)), New Rectangle(New Point(0, 0), New Size(34, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
 
                     End If
                 Next Kazu1
