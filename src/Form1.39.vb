@@ -156,6 +156,8 @@ Partial Public Class Form1
                         ' only its own rotation.
                         g.Transform = m
                         g.DrawImage(PicSt5_Szak2_Robo0_12_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V1_Val0_0_0_x(i, j) - 17), CInt(ch_Teki1_1_Arm_R_V1_Val0_0_0_y(i, j) - 21)), New Size(34, 42)), New Rectangle(New Point(0, 0), New Size(34, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -294,6 +296,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = m
                         g.DrawImage(PicSt4_Szak5_Robo0_10_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_L_V3_Val0_0_0_x(i, j) - 17), CInt(ch_Teki1_1_Arm_L_V3_Val0_0_0_y(i, j) - 22)), New Size(34, 44)), New Rectangle(New Point(0, 0), New Size(34, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -422,6 +426,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = m
                         g.DrawImage(PicSt4_Szak5_Robo0_10_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V3_Val0_0_0_x(i, j) - 17), CInt(ch_Teki1_1_Arm_R_V3_Val0_0_0_y(i, j) - 22)), New Size(34, 44)), New Rectangle(New Point(0, 0), New Size(34, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
