@@ -221,6 +221,8 @@ Partial Public Class Form1
                         If Kazu0 >= 36 And Kazu0 <= 39 Then
                             g.DrawImage(PicSt4_Szak7_Robo0_11_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Arm_L_V5_Val0_0_0_x(Kazu0, Kazu1) - 22 / 2, ch_Teki1_1_Arm_L_V5_Val0_0_0_y(Kazu0, Kazu1) - 52 / 2), New Size(22, 52)), New Rectangle(New Point(0, 0), New Size(22, 52)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -403,6 +405,8 @@ Partial Public Class Form1
                         If Kazu0 >= 36 And Kazu0 <= 39 Then
                             g.DrawImage(PicSt4_Szak7_Robo0_11_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Arm_R_V5_Val0_0_0_x(Kazu0, Kazu1) - 22 / 2, ch_Teki1_1_Arm_R_V5_Val0_0_0_y(Kazu0, Kazu1) - 52 / 2), New Size(22, 52)), New Rectangle(New Point(0, 0), New Size(22, 52)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
