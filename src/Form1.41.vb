@@ -186,6 +186,8 @@ Partial Public Class Form1
 							New Size(9 * 2, 25 * 2)), _
 						New Rectangle(New Point(0, 0), New Size(9 * 2, 25 * 2)), _
 						GraphicsUnit.Pixel)
+						bmp__1.Dispose()
+						trans.Dispose()
 					End If
 				Next
 			Next
@@ -368,6 +370,8 @@ Partial Public Class Form1
 							New Size(9 * 2, 25 * 2)), _
 						New Rectangle(New Point(0, 0), New Size(9 * 2, 25 * 2)), _
 						GraphicsUnit.Pixel)
+						bmp__1.Dispose()
+						trans.Dispose()
 					End If
 				Next
 			Next
