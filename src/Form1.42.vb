@@ -28,6 +28,8 @@ Partial Public Class Form1
                     If (i >= 36 And i <= 39) Then
                         g.DrawImage(PicSt4_Szak7_Robo0_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(i, j) - 10), CInt(ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(i, j) - 24)), New Size(20, 48)), New Rectangle(New Point(0, 0), New Size(20, 48)), GraphicsUnit.Pixel)
                     End If
+                    g.Dispose()
+                    ma.Dispose()
                 End If
             Next
         Next
@@ -234,6 +236,8 @@ Partial Public Class Form1
                     If (i >= 36 And i <= 39) Then
                         g.DrawImage(PicSt4_Szak7_Robo0_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(i, j) - 10), CInt(ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(i, j) - 24)), New Size(20, 48)), New Rectangle(New Point(0, 0), New Size(20, 48)), GraphicsUnit.Pixel)
                     End If
+                    g.Dispose()
+                    ma.Dispose()
                 End If
             Next
         Next
@@ -423,6 +427,8 @@ Partial Public Class Form1
                     g = Graphics.FromImage(CanvasWork)
                     g.Transform = ma
                     g.DrawImage(PicSt4_Szak5_Robo0_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Setuno_L_V6_Val0_0_0_x(i, j) - 8), CInt(ch_Teki1_1_Setuno_L_V6_Val0_0_0_y(i, j) - 22)), New Size(16, 44)), New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
+                    g.Dispose()
+                    ma.Dispose()
                 End If
             Next
         Next
