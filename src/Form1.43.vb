@@ -140,6 +140,8 @@ Partial Public Class Form1
                         ' at (x−8, y−22).
                         g.DrawImage(PicSt4_Szak5_Robo0_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Setuno_R_V6_Val0_0_0_x(Kazu0, Kazu1) - 8), CInt(ch_Teki1_1_Setuno_R_V6_Val0_0_0_y(Kazu0, Kazu1) - 22)), New Size(16, 44)) _
                                     , New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
