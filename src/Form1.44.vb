@@ -39,6 +39,8 @@ Partial Public Class Form1
                         ' is the same size, so there is no scaling and only the image's top-left
                         ' 20x46 pixels are used.
                         g.DrawImage(PicSzak2_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i) - 10, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i) - 23), New Size(20, 46)), New Rectangle(New Point(0, 0), New Size(20, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtrx.Dispose()
                     End If
                 Next
             Next
@@ -65,6 +67,8 @@ Partial Public Class Form1
                         If j >= 37 And j <= 42 Then
                             g.DrawImage(PicSzak2_Hou0_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i) - 11, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i) - 24), New Size(22, 48)), New Rectangle(New Point(0, 0), New Size(22, 48)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mtrx.Dispose()
                     End If
                 Next
             Next
@@ -81,6 +85,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtrx
                         g.DrawImage(PicSzak3_Val04.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i) - 13, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i) - 23), New Size(26, 46)), New Rectangle(New Point(0, 0), New Size(26, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtrx.Dispose()
                     End If
                 Next
             Next
@@ -93,6 +99,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtrx
                         g.DrawImage(PicSzak3_Val04.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i) - 13, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i) - 23), New Size(26, 46)), New Rectangle(New Point(0, 0), New Size(26, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtrx.Dispose()
                     End If
                 Next
             Next
@@ -108,6 +116,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtrx
                         g.DrawImage(PicBoss02_Val06.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i) - 8, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i) - 25), New Size(16, 50)), New Rectangle(New Point(0, 0), New Size(16, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtrx.Dispose()
                     End If
                 Next
             Next
@@ -125,6 +135,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtrx
                         g.DrawImage(PicSt4_Szak5_Hou0_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i) - 9, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i) - 22), New Size(18, 44)), New Rectangle(New Point(0, 0), New Size(18, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtrx.Dispose()
                     End If
                 Next
             Next
@@ -149,6 +161,8 @@ Partial Public Class Form1
                         If j >= 40 And j <= 45 Then
                             g.DrawImage(PicSt3_Tzak1_Hou0_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i) - 10, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i) - 27), New Size(20, 54)), New Rectangle(New Point(0, 0), New Size(20, 54)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mtrx.Dispose()
                     End If
                 Next
             Next
@@ -163,6 +177,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtrx
                         g.DrawImage(PicBoss03_Val06.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i) - 8, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i) - 22), New Size(16, 44)), New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtrx.Dispose()
                     End If
                 Next
             Next
@@ -179,6 +195,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtrx
                         g.DrawImage(PicSt4_Szak5_Hou0_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i) - 9, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i) - 22), New Size(18, 44)), New Rectangle(New Point(0, 0), New Size(18, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtrx.Dispose()
                     End If
                 Next
             Next
@@ -192,6 +210,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtrx
                         g.DrawImage(PicSzak7_Hou01_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i) - 7, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i) - 20), New Size(14, 40)), New Rectangle(New Point(0, 0), New Size(14, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtrx.Dispose()
                     End If
                 Next
             Next
@@ -205,6 +225,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtrx
                         g.DrawImage(PicBoss04_Val05.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i) - 8, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i) - 24), New Size(16, 48)), New Rectangle(New Point(0, 0), New Size(16, 48)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtrx.Dispose()
                     End If
                 Next
             Next
@@ -221,6 +243,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtrx
                         g.DrawImage(PicSt5_Szak1_Hou0_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i) - 8, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i) - 21), New Size(16, 42)), New Rectangle(New Point(0, 0), New Size(16, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtrx.Dispose()
                     End If
                 Next
             Next
@@ -235,6 +259,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtrx
                         g.DrawImage(PicSt5_Szak2_Hou0_4_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i) - 8, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i) - 21), New Size(16, 42)), New Rectangle(New Point(0, 0), New Size(16, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtrx.Dispose()
                     End If
                 Next
             Next
@@ -248,6 +274,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtrx
                         g.DrawImage(PicBoss05_Val05.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i) - 7, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i) - 22), New Size(14, 44)), New Rectangle(New Point(0, 0), New Size(14, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtrx.Dispose()
                     End If
                 Next
             Next
