@@ -24,6 +24,8 @@ Partial Public Class Form1
                         ' e.g. 18x40 gives -9, -20. Source and destination are the same size, so
                         ' nothing is scaled. Change the offsets together with the size.
                         g.DrawImage(PicBoss01_Val04.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_L_Val0_0_0_x(j0, j1) - 9, ch_Teki1_1_V18_108_En_L_Val0_0_0_y(j0, j1) - 20), New Size(18, 40)), New Rectangle(New Point(0, 0), New Size(18, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -39,6 +41,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = m
                         g.DrawImage(PicBoss02_Val07.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_L_Val0_0_0_x(j0, j1) - 9, ch_Teki1_1_V18_108_En_L_Val0_0_0_y(j0, j1) - 24), New Size(18, 48)), New Rectangle(New Point(0, 0), New Size(18, 48)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -54,6 +58,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = m
                         g.DrawImage(PicSt3_Bzak0_6_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_L_Val0_0_0_x(j0, j1) - 7, ch_Teki1_1_V18_108_En_L_Val0_0_0_y(j0, j1) - 18), New Size(14, 36)), New Rectangle(New Point(0, 0), New Size(14, 36)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -66,6 +72,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = m
                         g.DrawImage(PicSt3_Szak4_Hou0_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_L_Val0_0_0_x(j0, j1) - 7, ch_Teki1_1_V18_108_En_L_Val0_0_0_y(j0, j1) - 20), New Size(14, 40)), New Rectangle(New Point(0, 0), New Size(14, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -78,6 +86,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = m
                         g.DrawImage(PicBoss03_Val07.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_L_Val0_0_0_x(j0, j1) - 7, ch_Teki1_1_V18_108_En_L_Val0_0_0_y(j0, j1) - 23), New Size(14, 46)), New Rectangle(New Point(0, 0), New Size(14, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -100,6 +110,8 @@ Partial Public Class Form1
                         If (j0 >= 36 And j0 <= 39) Then
                             g.DrawImage(PicSt4_Szak7_Robo0_11_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_L_Val0_0_0_x(j0, j1) - 9, ch_Teki1_1_V18_108_En_L_Val0_0_0_y(j0, j1) - 21), New Size(18, 42)), New Rectangle(New Point(0, 0), New Size(18, 42)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -112,6 +124,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = m
                         g.DrawImage(PicBoss04_Val06.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_L_Val0_0_0_x(j0, j1) - 9, ch_Teki1_1_V18_108_En_L_Val0_0_0_y(j0, j1) - 26), New Size(18, 52)), New Rectangle(New Point(0, 0), New Size(18, 52)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -127,6 +141,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = m
                         g.DrawImage(PicSt5_Szak1_Robo0_5_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_L_Val0_0_0_x(j0, j1) - 8, ch_Teki1_1_V18_108_En_L_Val0_0_0_y(j0, j1) - 23), New Size(16, 46)), New Rectangle(New Point(0, 0), New Size(16, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -139,6 +155,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = m
                         g.DrawImage(PicSt5_Szak2_Robo0_12_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_L_Val0_0_0_x(j0, j1) - 7, ch_Teki1_1_V18_108_En_L_Val0_0_0_y(j0, j1) - 23), New Size(14, 46)), New Rectangle(New Point(0, 0), New Size(14, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -151,6 +169,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = m
                         g.DrawImage(PicBoss04_Val06.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_L_Val0_0_0_x(j0, j1) - 11, ch_Teki1_1_V18_108_En_L_Val0_0_0_y(j0, j1) - 22), New Size(22, 44)), New Rectangle(New Point(0, 0), New Size(22, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
