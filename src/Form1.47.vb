@@ -77,6 +77,8 @@ Partial Public Class Form1
                     ' The 14 by 40 destination is centred on (x, y): 14/2 = 7 left and 40/2 = 20
                     ' up, matching the rotation pivot.
                     g.DrawImage(PicSt3_Szak4_Hou0_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) - 14 / 2), CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) - 40 / 2)), New Size(14, 40)), New Rectangle(New Point(0, 0), New Size(14, 40)), GraphicsUnit.Pixel)
+                    g.Dispose()
+                    m.Dispose()
                 End If
             Next
         End If
@@ -93,6 +95,8 @@ Partial Public Class Form1
                     ' 32/4 = 8 is half of 16, and 160/8 = 20 is half of 40, so the 16 by 40 sprite
                     ' is centred on (x, y).
                     g.DrawImage(PicBoss04_Val07.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) - 32 / 4), CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) - 160 / 8)), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
+                    g.Dispose()
+                    m.Dispose()
                 End If
             Next
         End If
@@ -109,6 +113,8 @@ Partial Public Class Form1
                         ' 14/2 = 7, and 92/4 = 23 is half of 46, so the 14 by 46 sprite is centred
                         ' on (x, y).
                         g.DrawImage(PicSt5_Szak1_Robo0_11_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) - 14 / 2), CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) - 92 / 4)), New Size(14, 46)), New Rectangle(New Point(0, 0), New Size(14, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -123,6 +129,8 @@ Partial Public Class Form1
                         ' 16/2 = 8, and 184/8 = 23 is half of 46, so the 16 by 46 sprite is
                         ' centred on (x, y).
                         g.DrawImage(PicSt5_Szak2_Robo0_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) - 16 / 2), CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) - 184 / 8)), New Size(16, 46)), New Rectangle(New Point(0, 0), New Size(16, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -137,6 +145,8 @@ Partial Public Class Form1
                     ' 40/4 = 10 and 192/8 = 24 are half of 20 and 48, so this sprite is centred on
                     ' (x, y).
                     g.DrawImage(PicBoss05_Val07.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) - 40 / 4), CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) - 192 / 8)), New Size(20, 48)), New Rectangle(New Point(0, 0), New Size(20, 48)), GraphicsUnit.Pixel)
+                    g.Dispose()
+                    m.Dispose()
                 End If
             Next
         End If
