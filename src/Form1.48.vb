@@ -31,6 +31,8 @@ Partial Public Class Form1
                         ' rectangle takes the same 18 by 40 from the image's top-left corner, so
                         ' the sprite size and drawn size must change together.
                         RotImg.DrawImage(PicBoss01_Val04.Image, New Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 18 / 2), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 40 / 2)), New Size(18, 40)), New Rectangle(New System.Drawing.Point(0, 0), New Size(18, 40)), GraphicsUnit.Pixel)
+                        RotImg.Dispose()
+                        RotMatrix.Dispose()
 
                     End If
                 Next j
@@ -47,6 +49,8 @@ Partial Public Class Form1
                         RotImg.Transform = RotMatrix
 
                         RotImg.DrawImage(PicBoss02_Val07.Image, New Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 18 / 2), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 48 / 2)), New Size(18, 48)), New Rectangle(New System.Drawing.Point(0, 0), New Size(18, 48)), GraphicsUnit.Pixel)
+                        RotImg.Dispose()
+                        RotMatrix.Dispose()
 
                     End If
                 Next j
@@ -65,6 +69,8 @@ Partial Public Class Form1
                         RotImg.Transform = RotMatrix
 
                         RotImg.DrawImage(PicSt3_Bzak0_6_Val00.Image, New Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 14 / 2), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 36 / 2)), New Size(14, 36)), New Rectangle(New System.Drawing.Point(0, 0), New Size(14, 36)), GraphicsUnit.Pixel)
+                        RotImg.Dispose()
+                        RotMatrix.Dispose()
 
                     End If
                 Next j
@@ -79,6 +85,8 @@ Partial Public Class Form1
                         RotImg.Transform = RotMatrix
 
                         RotImg.DrawImage(PicSt3_Szak4_Hou0_3_Val00.Image, New Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 14 / 2), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 40 / 2)), New Size(14, 40)), New Rectangle(New System.Drawing.Point(0, 0), New Size(14, 40)), GraphicsUnit.Pixel)
+                        RotImg.Dispose()
+                        RotMatrix.Dispose()
 
                     End If
                 Next j
@@ -93,6 +101,8 @@ Partial Public Class Form1
                         RotImg.Transform = RotMatrix
 
                         RotImg.DrawImage(PicBoss03_Val07.Image, New Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 14 / 2), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 46 / 2)), New Size(14, 46)), New Rectangle(New System.Drawing.Point(0, 0), New Size(14, 46)), GraphicsUnit.Pixel)
+                        RotImg.Dispose()
+                        RotMatrix.Dispose()
 
                     End If
                 Next j
@@ -113,6 +123,8 @@ Partial Public Class Form1
                         ' twice.
                         If ((i >= 32) And (i <= 35)) Then RotImg.DrawImage(PicSt4_Szak6_Robo0_9_Val01.Image, New Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 16 / 2), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 38 / 2)), New Size(16, 38)), New Rectangle(New System.Drawing.Point(0, 0), New Size(16, 38)), GraphicsUnit.Pixel)
                         If ((i >= 36) And (i <= 39)) Then RotImg.DrawImage(PicSt4_Szak7_Robo0_11_Val01.Image, New Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 18 / 2), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 42 / 2)), New Size(18, 42)), New Rectangle(New System.Drawing.Point(0, 0), New Size(18, 42)), GraphicsUnit.Pixel)
+                        RotImg.Dispose()
+                        RotMatrix.Dispose()
 
                     End If
                 Next j
@@ -127,6 +139,8 @@ Partial Public Class Form1
                         RotImg.Transform = RotMatrix
 
                         RotImg.DrawImage(PicBoss04_Val06.Image, New Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 18 / 2), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 52 / 2)), New Size(18, 52)), New Rectangle(New System.Drawing.Point(0, 0), New Size(18, 52)), GraphicsUnit.Pixel)
+                        RotImg.Dispose()
+                        RotMatrix.Dispose()
 
                     End If
                 Next j
@@ -143,6 +157,8 @@ Partial Public Class Form1
                         RotImg.Transform = RotMatrix
 
                         RotImg.DrawImage(PicSt5_Szak1_Robo0_5_Val01.Image, New Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 16 / 2), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 46 / 2)), New Size(16, 46)), New Rectangle(New System.Drawing.Point(0, 0), New Size(16, 46)), GraphicsUnit.Pixel)
+                        RotImg.Dispose()
+                        RotMatrix.Dispose()
 
                     End If
                 Next j
@@ -157,6 +173,8 @@ Partial Public Class Form1
                         RotImg.Transform = RotMatrix
 
                         RotImg.DrawImage(PicSt5_Szak2_Robo0_12_Val01.Image, New Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 14 / 2), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 46 / 2)), New Size(14, 46)), New Rectangle(New System.Drawing.Point(0, 0), New Size(14, 46)), GraphicsUnit.Pixel)
+                        RotImg.Dispose()
+                        RotMatrix.Dispose()
 
                     End If
                 Next j
@@ -171,6 +189,8 @@ Partial Public Class Form1
                         RotImg.Transform = RotMatrix
 
                         RotImg.DrawImage(PicBoss04_Val06.Image, New Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 22 / 2), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 44 / 2)), New Size(22, 44)), New Rectangle(New System.Drawing.Point(0, 0), New Size(22, 44)), GraphicsUnit.Pixel)
+                        RotImg.Dispose()
+                        RotMatrix.Dispose()
 
                     End If
                 Next j
