@@ -106,6 +106,8 @@ Partial Public Class Form1
                                         New Size(7 * 2, 10 * 4)), New Rectangle(New Point(0, 0),
                                                                                 New Size(7 * 2, 10 * 4)),
                                           GraphicsUnit.Pixel)
+                        D.Dispose()
+                        X.Dispose()
                     End If
                 Next
             Next
@@ -129,6 +131,8 @@ Partial Public Class Form1
                                         New Size(8 * 2, 10 * 4)), New Rectangle(New Point(0, 0),
                                                                                 New Size(8 * 2, 10 * 4)),
                                           GraphicsUnit.Pixel)
+                        D.Dispose()
+                        X.Dispose()
                     End If
                 Next
             Next
@@ -152,6 +156,8 @@ Partial Public Class Form1
                                         New Size(7 * 2, 23 * 2)), New Rectangle(New Point(0, 0),
                                                                                 New Size(7 * 2, 23 * 2)),
                                           GraphicsUnit.Pixel)
+                        D.Dispose()
+                        X.Dispose()
                     End If
                 Next
             Next
@@ -171,6 +177,8 @@ Partial Public Class Form1
                                         New Size(8 * 2, 23 * 2)), New Rectangle(New Point(0, 0),
                                                                                 New Size(8 * 2, 23 * 2)),
                                           GraphicsUnit.Pixel)
+                        D.Dispose()
+                        X.Dispose()
                     End If
                 Next
             Next
@@ -191,6 +199,8 @@ Partial Public Class Form1
                                         New Size(10 * 2, 12 * 4)), New Rectangle(New Point(0, 0),
                                                                                  New Size(10 * 2, 12 * 4)),
                                           GraphicsUnit.Pixel)
+                        D.Dispose()
+                        X.Dispose()
                     End If
                 Next
             Next
