@@ -60,10 +60,12 @@ Partial Public Class Form1
                             ' The flash uses a new Graphics without the rotation, so it stays
                             ' level at the player's position. Clearing Stf shows it for one frame
                             ' per shot.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicShot1_0_Stf00.Image, _
+                            Using g As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                                g.DrawImage(PicShot1_0_Stf00.Image, _
                                                                         ch_Jiki1_1_Px - 10, _
                                                                         ch_Jiki1_1_Py - 28, _
                                                                      70, 36)
+                            End Using
                             ch_Jiki1_1_Shot1_1_Stf(ctrl) = 0
                         End If
                     End If
@@ -90,10 +92,12 @@ Partial Public Class Form1
                             GraphicsUnit.Pixel)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(ctrl) = 1 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicShot2_0_Stf00.Image, _
+                            Using g As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                                g.DrawImage(PicShot2_0_Stf00.Image, _
                                                                         ch_Jiki1_1_Px - 10, _
                                                                         ch_Jiki1_1_Py - 28, _
                                                                      70, 36)
+                            End Using
                             ch_Jiki1_1_Shot1_1_Stf(ctrl) = 0
                         End If
                     End If
@@ -121,13 +125,17 @@ Partial Public Class Form1
                             GraphicsUnit.Pixel)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(ctrl) = 1 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicShot3_0_Stf00.Image, _
+                            Using g As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+                                g.DrawImage(PicShot3_0_Stf00.Image, _
                                                                         ch_Jiki1_1_Px - 35, _
                                                                         ch_Jiki1_1_Py - 42, _
                                                                      120, 60)
+                            End Using
                             ch_Jiki1_1_Shot1_1_Stf(ctrl) = 0
                         End If
                     End If
+                    gr.Dispose()
+                    mx.Dispose()
                 End If
 
                 '幻影連射用判定
@@ -177,6 +185,8 @@ Partial Public Class Form1
                             ' cleared, so it cannot hit twice.
                             ch_Jiki1_1_Shot1_1_Active(ctrl) = 0
                             ch_Jiki1_1_Shot1_1_Stb(ctrl, ctrl2) = 0
+                            gr.Dispose()
+                            mx.Dispose()
                         End If
 
                     End If
@@ -264,6 +274,7 @@ Partial Public Class Form1
     End Sub
     Private Sub Display_Jiki1_1_Stb1_1_Shot1_1(ByVal CanvasWork As Bitmap)
         Dim ctrl As Integer, ctrl2 As Integer, ctrl3 As Integer
+        Dim g As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
 
         For ctrl = 0 To 64
             For ctrl2 = 0 To ch_Jiki1_1_Shot1_1_MAX
@@ -271,7 +282,7 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Stb1_1_Shot1_1_Active(ctrl, ctrl2, ctrl3) = 1 Then
                         ' Each of the 8 pieces takes its own 8x8 cell from a horizontal strip at
                         ' source x = 8 * piece index, centred on the piece.
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicHahenen_0_7.Image, _
+                        g.DrawImage(PicHahenen_0_7.Image, _
                             New Rectangle(New Point(ch_Jiki1_1_Stb1_1_Shot1_1_Px(ctrl, ctrl2, ctrl3) - 4, ch_Jiki1_1_Stb1_1_Shot1_1_Py(ctrl, ctrl2, ctrl3) - 4), _
                              New Size(8, 8)), _
                             New Rectangle(New Point(8 * ctrl3, 0), New Size(8, 8)), GraphicsUnit.Pixel)
@@ -279,6 +290,7 @@ Partial Public Class Form1
                 Next ctrl3
             Next ctrl2
         Next ctrl
+        g.Dispose()
     End Sub
     '------------------------------
     Private Sub InitJiki1_1_Bakuhatuen1_1_0()
@@ -345,6 +357,7 @@ Partial Public Class Form1
     End Sub
     Private Sub DrawJiki1_1_Bakuhatuen1_1_0(ByVal CanvasWork As Bitmap)
         Dim ctrl As Integer
+        Dim g As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
 
         For ctrl = 0 To ch_Jiki1_1_Bakuhatuen1_1_0_MAX
             If ch_Jiki1_1_Bakuhatuen1_1_0_active(ctrl) = 1 Then
@@ -356,42 +369,42 @@ Partial Public Class Form1
                         ' 60 and 80 px, each scaled from an 80x80 source cell and centred on the
                         ' puff. The pattern restarts at slot 65.
                         If ctrl >= 0 And ctrl <= 15 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, _
+                            g.DrawImage(PicZbak5bb.Image, _
                             New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ctrl) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(ctrl) - 10), New Size(20, 20)), _
                             New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                         End If
                         If ctrl >= 16 And ctrl <= 31 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, _
+                            g.DrawImage(PicZbak5bb.Image, _
                             New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ctrl) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(ctrl) - 20), New Size(40, 40)), _
                             New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                         End If
                         If ctrl >= 32 And ctrl <= 47 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, _
+                            g.DrawImage(PicZbak5bb.Image, _
                             New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ctrl) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(ctrl) - 30), New Size(60, 60)), _
                             New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                         End If
                         If ctrl >= 48 And ctrl <= 64 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, _
+                            g.DrawImage(PicZbak5bb.Image, _
                             New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ctrl) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(ctrl) - 40), New Size(80, 80)), _
                             New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                         End If
                         If ctrl >= 65 And ctrl <= 79 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, _
+                            g.DrawImage(PicZbak5bb.Image, _
                             New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ctrl) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(ctrl) - 10), New Size(20, 20)), _
                             New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                         End If
-                        If ctrl >= 80 And ctrl <= 96 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, _
+                        If ctrl >= 80 And ctrl <= 97 Then
+                            g.DrawImage(PicZbak5bb.Image, _
                             New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ctrl) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(ctrl) - 20), New Size(40, 40)), _
                             New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                         End If
                         If ctrl >= 98 And ctrl <= 109 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, _
+                            g.DrawImage(PicZbak5bb.Image, _
                             New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ctrl) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(ctrl) - 30), New Size(60, 60)), _
                             New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                         End If
                         If ctrl >= 110 And ctrl <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image, _
+                            g.DrawImage(PicZbak5bb.Image, _
                             New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(ctrl) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(ctrl) - 40), New Size(80, 80)), _
                             New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                         End If
@@ -399,16 +412,18 @@ Partial Public Class Form1
                 End If
             End If
         Next ctrl
+        g.Dispose()
     End Sub
     '------------------------------
     Private Sub DisplayGameOverCG_Ptn1_1_1(ByVal CanvasWork As Bitmap, ByVal Img As Image)
+        Dim g As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
         ' With n = Scnt - 41, the banner grows to 10n x 5n and its top-left moves back by half
         ' that, keeping it centred. At Scnt 80 it is 390x195, one step short of the full 400x200
         ' drawn from 81.
         If ch_GameOver_Scnt >= 41 And ch_GameOver_Scnt <= 80 Then
 
             '作戦失敗：拡大Ptn.
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img, _
+            g.DrawImage(Img, _
             New Rectangle(New Point((B270 - 400) / 2 + WG + 200 - 5 * (ch_GameOver_Scnt - 41), _
                                     (B480 - 200) / 2 + 100 - 2.5 * (ch_GameOver_Scnt - 41)), _
                           New Size(10 * (ch_GameOver_Scnt - 41), 5 * (ch_GameOver_Scnt - 41))), _
@@ -417,7 +432,7 @@ Partial Public Class Form1
         If ch_GameOver_Scnt >= 81 And ch_GameOver_Scnt <= 140 Then
 
             '作戦失敗：通常サイズPtn.
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img, _
+            g.DrawImage(Img, _
             New Rectangle(New Point((B270 - 400) / 2 + WG, (B480 - 200) / 2), New Size(400, 200)), _
             New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
         End If
@@ -425,12 +440,13 @@ Partial Public Class Form1
         If ch_GameOver_Scnt >= 141 And ch_GameOver_Scnt <= 180 Then
 
             '作戦失敗：拡大Ptn.
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img, _
+            g.DrawImage(Img, _
             New Rectangle(New Point((B270 - 400) / 2 + WG + 5 * (ch_GameOver_Scnt - 141), _
                                     (B480 - 200) / 2 + 2.5 * (ch_GameOver_Scnt - 141)), _
                           New Size(400 - 10 * (ch_GameOver_Scnt - 141), 200 - 5 * (ch_GameOver_Scnt - 141))), _
             New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
         End If
+        g.Dispose()
     End Sub
     ''' <summary>
     ''' Plays the mission-failed banner for 180 counts while the player is in state 2 or above.
