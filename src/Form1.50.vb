@@ -201,6 +201,8 @@ Partial Public Class Form1
 						' The destination is centred on x, y (half of 14 × 46) and matches the
 						' source size, so the sprite is copied 1:1.
 						Canvas.DrawImage(PicSt5_Szak1_Robo0_8_Val04.Image, New Rectangle(New Point(ch_Teki1_1_YW_V2_Val0_0_0_x(i0, i1) - 7, ch_Teki1_1_YW_V2_Val0_0_0_y(i0, i1) - 23), New Size(14, 46)), New Rectangle(New Point(0, 0), New Size(14, 46)), GraphicsUnit.Pixel)
+						Canvas.Dispose()
+						m.Dispose()
 					End If
 					
 				Next i1
@@ -216,6 +218,8 @@ Partial Public Class Form1
 						Dim Canvas As Graphics = Graphics.FromImage(CanvasWork)
 						Canvas.Transform = m
 						Canvas.DrawImage(PicSt5_Szak1_Robo0_8_Val04.Image, New Rectangle(New Point(ch_Teki1_1_YW_V2_Val0_0_0_x(i0, i1) - 7, ch_Teki1_1_YW_V2_Val0_0_0_y(i0, i1) - 23), New Size(14, 46)), New Rectangle(New Point(0, 0), New Size(14, 46)), GraphicsUnit.Pixel)
+						Canvas.Dispose()
+						m.Dispose()
 					End If
 					
 				Next i1
@@ -237,6 +241,8 @@ Partial Public Class Form1
 						If 30 <= i0 And i0 <= 35 Then
 							Canvas.DrawImage(PicSt5_Tzak2_Sfs1_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_YW_V2_Val0_0_0_x(i0, i1) - 7, ch_Teki1_1_YW_V2_Val0_0_0_y(i0, i1) - 22), New Size(14, 44)), New Rectangle(New Point(0, 0), New Size(14, 44)), GraphicsUnit.Pixel)
 						End If
+						Canvas.Dispose()
+						m.Dispose()
 						
 					End If
 					
@@ -252,6 +258,8 @@ Partial Public Class Form1
 						Canvas.Transform = m
 						' This image is 18 px wide, hence the −9 offset.
 						Canvas.DrawImage(PicSt5_Szak2_Robo0_5_Val01.Image, New Rectangle(New Point(ch_Teki1_1_YW_V2_Val0_0_0_x(i0, i1) - 9, ch_Teki1_1_YW_V2_Val0_0_0_y(i0, i1) - 24), New Size(18, 48)), New Rectangle(New Point(0, 0), New Size(18, 48)), GraphicsUnit.Pixel)
+						Canvas.Dispose()
+						m.Dispose()
 					End If
 					
 				Next i1
