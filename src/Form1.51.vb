@@ -48,6 +48,8 @@ Partial Public Class Form1
                                         New Point(0, 0), New Size(16, 42)),
                                         System.Drawing.GraphicsUnit.Pixel)
                     End If
+                    g.Dispose()
+                    m.Dispose()
                 End If
             Next
         Next
