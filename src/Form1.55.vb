@@ -47,6 +47,8 @@ Partial Public Class Form1
                         g.Transform = mat
                         '■キャラ４A描画（敵キャラが消された場合は「キャラを描画Without消」）
                         g.DrawImage(PicSzak2_Hou0_4_Val00.Image, New Rectangle(New Point(CInt(-9 + ch_Teki1_1_BW_V2_Val0_0_0_x(d, e)), CInt(-24 + ch_Teki1_1_BW_V2_Val0_0_0_y(d, e))), New Size(18, 48)), New Rectangle(New Point(0, 0), New Size(18, 48)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
 
                     End If
                 Next
@@ -70,6 +72,8 @@ Partial Public Class Form1
                             '■キャラ５A描画（敵キャラが消された場合は「キャラを描画Without消」）
                             g.DrawImage(PicSzak2_Val02.Image, New Rectangle(New Point(CInt(-10 + ch_Teki1_1_BW_V2_Val0_0_0_x(d, e)), CInt(-22 + ch_Teki1_1_BW_V2_Val0_0_0_y(d, e))), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mat.Dispose()
 
                     End If
                 Next
@@ -92,6 +96,8 @@ Partial Public Class Form1
                             g.DrawImage(PicSt1_Bzak1_3_Val02.Image, New Rectangle(New Point(CInt(-9 + ch_Teki1_1_BW_V2_Val0_0_0_x(d, e)), CInt(-24 + ch_Teki1_1_BW_V2_Val0_0_0_y(d, e))), New Size(18, 48)), New Rectangle(New Point(0, 0), New Size(18, 48)), GraphicsUnit.Pixel)
 
                         End If
+                        g.Dispose()
+                        mat.Dispose()
 
                     End If
                 Next
@@ -112,6 +118,8 @@ Partial Public Class Form1
                         g.Transform = mat
                         '■敵キャラの描画（ボス01）
                         g.DrawImage(PicBoss01_Val05.Image, New Rectangle(New Point(CInt(-10 + ch_Teki1_1_BW_V2_Val0_0_0_x(d, e)), CInt(-24 + ch_Teki1_1_BW_V2_Val0_0_0_y(d, e))), New Size(20, 48)), New Rectangle(New Point(0, 0), New Size(20, 48)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
 
                     End If
                 Next
@@ -139,6 +147,8 @@ Partial Public Class Form1
                         g.Transform = mat
                         '■キャラ５B描画（敵キャラが消された場合は「キャラを描画Without消」）
                         g.DrawImage(PicSzak3_Val05.Image, New Rectangle(New Point(CInt(-10 + ch_Teki1_1_BW_V2_Val0_0_0_x(d, e)), CInt(-22 + ch_Teki1_1_BW_V2_Val0_0_0_y(d, e))), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
 
                     End If
                 Next
@@ -157,6 +167,8 @@ Partial Public Class Form1
                         g.Transform = mat
                         '■キャラ８B描画（敵キャラが消された場合は「キャラを描画Without消」）
                         g.DrawImage(PicSt2_Bzak1_3_Val01.Image, New Rectangle(New Point(CInt(-10 + ch_Teki1_1_BW_V2_Val0_0_0_x(d, e)), CInt(-23 + ch_Teki1_1_BW_V2_Val0_0_0_y(d, e))), New Size(20, 46)), New Rectangle(New Point(0, 0), New Size(20, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
 
                     End If
                 Next
@@ -176,6 +188,8 @@ Partial Public Class Form1
                         g.Transform = mat
                         '■キャラ１B描画（敵キャラが消された場合は「キャラを描画Without消」）
                         g.DrawImage(PicSt2_Bzak1_3_Val01.Image, New Rectangle(New Point(CInt(-10 + ch_Teki1_1_BW_V2_Val0_0_0_x(d, e)), CInt(-23 + ch_Teki1_1_BW_V2_Val0_0_0_y(d, e))), New Size(20, 46)), New Rectangle(New Point(0, 0), New Size(20, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
 
                     End If
                 Next
@@ -194,6 +208,8 @@ Partial Public Class Form1
                         g.Transform = mat
                         '■敵キャラの描画（ボス02）
                         g.DrawImage(PicBoss02_Val08.Image, New Rectangle(New Point(CInt(-11 + ch_Teki1_1_BW_V2_Val0_0_0_x(d, e)), CInt(-25 + ch_Teki1_1_BW_V2_Val0_0_0_y(d, e))), New Size(22, 50)), New Rectangle(New Point(0, 0), New Size(22, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
 
                     End If
                 Next
@@ -226,6 +242,8 @@ Partial Public Class Form1
                         ' happens after the offset is added. A half-pixel position can therefore
                         ' put the centre one pixel away from the rotation point.
                         g.DrawImage(PicSt2_Bzak1_3_Val01.Image, New Rectangle(New Point(CInt(-10 + ch_Teki1_1_BW_V2_Val0_0_0_x(d, e)), CInt(-23 + ch_Teki1_1_BW_V2_Val0_0_0_y(d, e))), New Size(20, 46)), New Rectangle(New Point(0, 0), New Size(20, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
 
                     End If
                 Next
@@ -262,6 +280,8 @@ Partial Public Class Form1
                         If (40 <= d) And (d <= 45) Then
                             g.DrawImage(PicSt3_Tzak1_Hou0_1_Val02.Image, New Rectangle(New Point(CInt(-9 + ch_Teki1_1_BW_V2_Val0_0_0_x(d, e)), CInt(-25 + ch_Teki1_1_BW_V2_Val0_0_0_y(d, e))), New Size(18, 50)), New Rectangle(New Point(0, 0), New Size(18, 50)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mat.Dispose()
 
                     End If
                 Next
@@ -280,6 +300,8 @@ Partial Public Class Form1
                         g.Transform = mat
                         '■敵キャラの描画（ボス03）
                         g.DrawImage(PicBoss03_Val08.Image, New Rectangle(New Point(CInt(-8 + ch_Teki1_1_BW_V2_Val0_0_0_x(d, e)), CInt(-24 + ch_Teki1_1_BW_V2_Val0_0_0_y(d, e))), New Size(16, 48)), New Rectangle(New Point(0, 0), New Size(16, 48)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
 
                     End If
                 Next
@@ -314,6 +336,8 @@ Partial Public Class Form1
                         If (13 <= d) And (d <= 15) Then
                             g.DrawImage(PicSt4_Szak5_Robo0_4_Val00.Image, New Rectangle(New Point(CInt(-9 + ch_Teki1_1_BW_V2_Val0_0_0_x(d, e)), CInt(-22 + ch_Teki1_1_BW_V2_Val0_0_0_y(d, e))), New Size(18, 44)), New Rectangle(New Point(0, 0), New Size(18, 44)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
 
@@ -345,6 +369,8 @@ Partial Public Class Form1
                             g.DrawImage(PicSt4_Szak7_Robo0_7_Val01.Image, New Rectangle(New Point(CInt(-9 + ch_Teki1_1_BW_V2_Val0_0_0_x(d, e)), CInt(-24 + ch_Teki1_1_BW_V2_Val0_0_0_y(d, e))), New Size(18, 48)), New Rectangle(New Point(0, 0), New Size(18, 48)), GraphicsUnit.Pixel)
 
                         End If
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
 
@@ -362,6 +388,8 @@ Partial Public Class Form1
                         g.Transform = mat
                         '■敵キャラの描画（ボス04）
                         g.DrawImage(PicBoss04_Val08.Image, New Rectangle(New Point(CInt(-8 + ch_Teki1_1_BW_V2_Val0_0_0_x(d, e)), CInt(-23 + ch_Teki1_1_BW_V2_Val0_0_0_y(d, e))), New Size(16, 46)), New Rectangle(New Point(0, 0), New Size(16, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
 
                     End If
                 Next
@@ -394,6 +422,8 @@ Partial Public Class Form1
                             ' This image is 14 wide, so the x offset is -7 to keep it centred.
                             g.DrawImage(PicSt5_Szak1_Op0_2_Val00.Image, New Rectangle(New Point(CInt(-7 + ch_Teki1_1_BW_V2_Val0_0_0_x(d, e)), CInt(-22 + ch_Teki1_1_BW_V2_Val0_0_0_y(d, e))), New Size(14, 44)), New Rectangle(New Point(0, 0), New Size(14, 44)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
 
@@ -422,6 +452,8 @@ Partial Public Class Form1
                             g.DrawImage(PicSt5_Tzak2_Sfs0_3_Val01.Image, New Rectangle(New Point(CInt(-8 + ch_Teki1_1_BW_V2_Val0_0_0_x(d, e)), CInt(-24 + ch_Teki1_1_BW_V2_Val0_0_0_y(d, e))), New Size(16, 48)), New Rectangle(New Point(0, 0), New Size(16, 48)), GraphicsUnit.Pixel)
 
                         End If
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
 
@@ -440,6 +472,8 @@ Partial Public Class Form1
                         g.Transform = mat
                         '■キャラ19B1描画（敵キャラが消された場合は「キャラを描画Without消」）
                         g.DrawImage(PicSt5_Szak2_Robo0_8_Val01.Image, New Rectangle(New Point(CInt(-10 + ch_Teki1_1_BW_V2_Val0_0_0_x(d, e)), CInt(-26 + ch_Teki1_1_BW_V2_Val0_0_0_y(d, e))), New Size(20, 52)), New Rectangle(New Point(0, 0), New Size(20, 52)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
 
                     End If
                 Next
@@ -459,6 +493,8 @@ Partial Public Class Form1
                         g.Transform = mat
                         '■敵キャラの描画（ボス05）
                         g.DrawImage(PicBoss05_Val08.Image, New Rectangle(New Point(CInt(-12 + ch_Teki1_1_BW_V2_Val0_0_0_x(d, e)), CInt(-26 + ch_Teki1_1_BW_V2_Val0_0_0_y(d, e))), New Size(24, 52)), New Rectangle(New Point(0, 0), New Size(24, 52)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
 
                     End If
                 Next
