@@ -5,6 +5,7 @@ Partial Public Class Form1
         ' This is the stage-2 drawing. For any other m_Back_No, nothing is drawn and no explosion
         ' is advanced here.
         If m_Back_No <> 2 Then Exit Sub
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
         Dim i As Integer
         ' All 57 slots, 0 to 56, are visited every frame. Each slot's enemy type is fixed by its
@@ -23,7 +24,7 @@ Partial Public Class Form1
                         ' The flame's bottom edge stays at Py - 8 and its height is 5 * BkfCnt1_1,
                         ' so it grows upward from the hull. For example, BkfCnt1_1 = 3 gives a
                         ' 15-pixel flame from Py - 23 to Py - 8.
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak3_Bkf00.Image, _
                             ch_Teki1_1_Px(i) + 4, _
                             ch_Teki1_1_Py(i) - 25 + 17 - 5 * ch_Teki1_1_BkfCnt1_1(i), _
@@ -32,13 +33,13 @@ Partial Public Class Form1
                         ' The two side flames sit at Px + 11 - 19 and Px + 11 + 19. Each is 8
                         ' wide, so they are mirrored about Px + 15. Their bottom edge stays at Py
                         ' + 2 while the height is 10 * BkfCnt1_1.
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak3_Bkf01.Image, _
                             ch_Teki1_1_Px(i) + 11 - 19, _
                             ch_Teki1_1_Py(i) - 25 + 27 - 10 * ch_Teki1_1_BkfCnt1_1(i), _
                             8, 10 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak3_Bkf01.Image, _
                             ch_Teki1_1_Px(i) + 11 + 19, _
                             ch_Teki1_1_Py(i) - 25 + 27 - 10 * ch_Teki1_1_BkfCnt1_1(i), _
@@ -46,7 +47,7 @@ Partial Public Class Form1
                         )
                         ' The body is drawn after its flames so it covers their roots. Px and Py
                         ' are 25 pixels in from the sprite's top-left corner, not its centre.
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak3.Image, _
                             ch_Teki1_1_Px(i) - 25, _
                             ch_Teki1_1_Py(i) - 25, _
@@ -63,8 +64,8 @@ Partial Public Class Form1
                         mx1.RotateAt(180 + ch_Teki1_1_Mr1_1(i), New System.Drawing.Point(ch_Teki1_1_Px(i) + 15, ch_Teki1_1_Py(i) + 15))
                         g1 = System.Drawing.Graphics.FromImage(CanvasWork)
                         ' The transform lives only on g1, so all four parts of this group rotate
-                        ' together. Each FromImage call elsewhere returns a new Graphics with an
-                        ' identity transform, which is why parts drawn that way are never rotated.
+                        ' together. The parts drawn through g, which keeps the
+                        ' identity transform, are never rotated.
                         g1.Transform = mx1
                         g1.DrawImage( _
                             PicSzak3_Bkf00.Image, _
@@ -90,6 +91,8 @@ Partial Public Class Form1
                             ch_Teki1_1_Py(i) - 25, _
                             80, 80 _
                         )
+                        g1.Dispose()
+                        mx1.Dispose()
                     End If
                     ' Slots 13-15 are drawn exactly like 10-12, with the same 180 + Mr1_1 rotation
                     ' and the same parts.
@@ -123,6 +126,8 @@ Partial Public Class Form1
                             ch_Teki1_1_Py(i) - 25, _
                             80, 80 _
                         )
+                        g2.Dispose()
+                        mx2.Dispose()
                     End If
                     If i >= 16 And i <= 19 Then
                         ' This runs before any part is placed. Every group that reads Rt1_2, Rt1_3
@@ -133,25 +138,25 @@ Partial Public Class Form1
                         ' 0.5 px per step each way, and Rt1_3 lowers them by 2.5 px per step. With
                         ' Rt1_2 = 10 and Rt1_3 = 4, the left leg is at x = Px - 40, the right at
                         ' Px + 20, and both are at y = Py + 14.
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak0_1.Image, _
                             CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i)), _
                             CInt(ch_Teki1_1_Py(i) - 25 + 54 - 25 + 2.5 * ch_Teki1_1_Rt1_3(i)), _
                             50, 60 _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak0_1.Image, _
                             CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i)), _
                             CInt(ch_Teki1_1_Py(i) - 25 + 54 - 25 + 2.5 * ch_Teki1_1_Rt1_3(i)), _
                             50, 60 _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak0_0_Bkf00.Image, _
                             ch_Teki1_1_Px(i) + 7, _
                             ch_Teki1_1_Py(i) - 25 + 14 - 7 * ch_Teki1_1_BkfCnt1_1(i), _
                             16, 7 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak4.Image, _
                             ch_Teki1_1_Px(i) - 25, _
                             ch_Teki1_1_Py(i) - 25, _
@@ -160,7 +165,7 @@ Partial Public Class Form1
                         ' Adding 33 + 33 puts this 14-wide flame at the right, inner edge of the
                         ' left pod. For the right pod, 33 - 33 puts it at the left, inner edge.
                         ' Both flame centres are mirrored about Px + 15.
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak0_0_Bkf01.Image, _
                             CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) + 33 + 33), _
                             ch_Teki1_1_Py(i) - 25 - 26 + 17 - 10 * ch_Teki1_1_BkfCnt1_1(i), _
@@ -169,19 +174,19 @@ Partial Public Class Form1
                         ' The pods spread by 1.4 px per Rt1_2 step each way and stay mirrored
                         ' about Px + 15. With Rt1_2 = 10, the left pod is at Px - 79 and the right
                         ' at Px + 29, centres Px - 39 and Px + 69.
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak4.Image, _
                             CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26, _
                             80, 80 _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak0_0_Bkf01.Image, _
                             CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 33 - 33), _
                             ch_Teki1_1_Py(i) - 25 - 26 + 17 - 10 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 10 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak4.Image, _
                             CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26, _
@@ -203,6 +208,8 @@ Partial Public Class Form1
                             ch_Teki1_1_Py(i) - 25 - 26 - 44 + 17 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
+                        g4.Dispose()
+                        mx4.Dispose()
                         Dim mx5 As New System.Drawing.Drawing2D.Matrix
                         Dim g5 As System.Drawing.Graphics
                         mx5.RotateAt(16, New System.Drawing.Point(ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i) + 33 + 7, ch_Teki1_1_Py(i) - 25 - 26 - 44 + 17))
@@ -214,7 +221,9 @@ Partial Public Class Form1
                             ch_Teki1_1_Py(i) - 25 - 26 - 44 + 17 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g5.Dispose()
+                        mx5.Dispose()
+                        g.DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
                             CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i) + 33), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44 + 17 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
@@ -224,7 +233,7 @@ Partial Public Class Form1
                         ' left edge moves out by 1.4 * Rt1_2 + 4.5 * Rt1_3. With Rt1_2 = 10 and
                         ' Rt1_3 = 4, that puts the left arm at Px - 97 and the right one at Px +
                         ' 47, still mirrored about Px + 15.
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak0_2.Image, _
                             CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44, _
@@ -245,6 +254,8 @@ Partial Public Class Form1
                             ch_Teki1_1_Py(i) - 25 - 26 - 44 + 17 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
+                        g6.Dispose()
+                        mx6.Dispose()
                         Dim mx7 As New System.Drawing.Drawing2D.Matrix
                         Dim g7 As System.Drawing.Graphics
                         mx7.RotateAt(-16, New System.Drawing.Point(ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i) + 33 + 7, ch_Teki1_1_Py(i) - 25 - 26 - 44 + 17))
@@ -256,13 +267,15 @@ Partial Public Class Form1
                             ch_Teki1_1_Py(i) - 25 - 26 - 44 + 17 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g7.Dispose()
+                        mx7.Dispose()
+                        g.DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
                             CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i) + 33), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44 + 17 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak0_2.Image, _
                             CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44, _
@@ -273,7 +286,7 @@ Partial Public Class Form1
                     ' like every other enemy here. It is drawn unrotated before the turret.
                     If i >= 20 And i <= 23 Then
                         Call Teki1_1_Kaihei9_10(i)
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak3_Hou0_0.Image, _
                             ch_Teki1_1_Px(i) - 25, _
                             ch_Teki1_1_Py(i) - 48, _
@@ -314,13 +327,15 @@ Partial Public Class Form1
                                 40, 56 _
                             )
                         End If
+                        g8.Dispose()
+                        mx8.Dispose()
 
                     End If
                     ' This is the mirror of slots 20-23, with the turret angle negated. Base,
                     ' turret pivot and muzzle placement are otherwise identical.
                     If i >= 24 And i <= 27 Then
                         Call Teki1_1_Kaihei9_10(i)
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak3_Hou0_0.Image, _
                             ch_Teki1_1_Px(i) - 25, _
                             ch_Teki1_1_Py(i) - 48, _
@@ -352,55 +367,57 @@ Partial Public Class Form1
                                 40, 56 _
                             )
                         End If
+                        g9.Dispose()
+                        mx9.Dispose()
 
                     End If
                     ' Unlike slots 16-19, the Bzak0_2 arms here carry no flames. Instead, the
                     ' Bzak1_3 parts above them get three fanned flames each.
                     If i >= 28 And i <= 33 Then
                         Call Teki1_1_Kaihei2_6(i) 'âÒï˙âÒêî
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak0_1.Image, _
                             CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i)), _
                             CInt(ch_Teki1_1_Py(i) - 25 + 54 - 25 + 2.5 * ch_Teki1_1_Rt1_3(i)), _
                             50, 60 _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak0_1.Image, _
                             CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i)), _
                             CInt(ch_Teki1_1_Py(i) - 25 + 54 - 25 + 2.5 * ch_Teki1_1_Rt1_3(i)), _
                             50, 60 _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak0_0_Bkf00.Image, _
                             ch_Teki1_1_Px(i) + 7, _
                             ch_Teki1_1_Py(i) - 25 + 14 - 7 * ch_Teki1_1_BkfCnt1_1(i), _
                             16, 7 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak4.Image, _
                             ch_Teki1_1_Px(i) - 25, _
                             ch_Teki1_1_Py(i) - 25, _
                             80, 80 _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak0_0_Bkf01.Image, _
                             CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) + 33 + 33), _
                             ch_Teki1_1_Py(i) - 25 - 26 + 17 - 10 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 10 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak4.Image, _
                             CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26, _
                             80, 80 _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak0_0_Bkf01.Image, _
                             CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 33 - 33), _
                             ch_Teki1_1_Py(i) - 25 - 26 + 17 - 10 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 10 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak4.Image, _
                             CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26, _
@@ -409,13 +426,13 @@ Partial Public Class Form1
                         ' In this group both Bzak0_2 arms are drawn before the Bzak1_3 flames and
                         ' parts, so the Bzak1_3 parts lie over the arms. Slots 16-19 instead put
                         ' the flames on the Bzak0_2 arms.
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak0_2.Image, _
                             CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44, _
                             80, 160 _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak0_2.Image, _
                             CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44, _
@@ -436,6 +453,8 @@ Partial Public Class Form1
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
+                        g3.Dispose()
+                        mx3.Dispose()
                         Dim mx4 As New System.Drawing.Drawing2D.Matrix
                         Dim g4 As System.Drawing.Graphics
                         mx4.RotateAt(16, New System.Drawing.Point(ch_Teki1_1_Px(i) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(i) + 38 + 7, ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27))
@@ -447,7 +466,9 @@ Partial Public Class Form1
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g4.Dispose()
+                        mx4.Dispose()
+                        g.DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
                             CInt(ch_Teki1_1_Px(i) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(i) + 38), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
@@ -456,7 +477,7 @@ Partial Public Class Form1
                         ' The left and right Bzak1_3 parts, at Px - 75 - 0.5 * Rt1_2 and Px + 15 +
                         ' 0.5 * Rt1_2, are 90 wide. Their centres are therefore mirrored about Px
                         ' + 15.
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak1_3.Image, _
                             CInt(ch_Teki1_1_Px(i) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i), _
@@ -473,6 +494,8 @@ Partial Public Class Form1
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
+                        g5.Dispose()
+                        mx5.Dispose()
                         Dim mx6 As New System.Drawing.Drawing2D.Matrix
                         Dim g6 As System.Drawing.Graphics
                         mx6.RotateAt(-16, New System.Drawing.Point(ch_Teki1_1_Px(i) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(i) + 38 + 7, ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27))
@@ -484,13 +507,15 @@ Partial Public Class Form1
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g6.Dispose()
+                        mx6.Dispose()
+                        g.DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
                             CInt(ch_Teki1_1_Px(i) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(i) + 38), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak1_3.Image, _
                             CInt(ch_Teki1_1_Px(i) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i), _
@@ -500,7 +525,7 @@ Partial Public Class Form1
                     ' Slots 34-36 repeat slots 20-23 unchanged.
                     If i >= 34 And i <= 36 Then
                         Call Teki1_1_Kaihei9_10(i)
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak3_Hou0_0.Image, _
                             ch_Teki1_1_Px(i) - 25, _
                             ch_Teki1_1_Py(i) - 48, _
@@ -532,12 +557,14 @@ Partial Public Class Form1
                                 40, 56 _
                             )
                         End If
+                        g8.Dispose()
+                        mx8.Dispose()
 
                     End If
                     ' Slots 37-39 repeat slots 24-27 unchanged.
                     If i >= 37 And i <= 39 Then
                         Call Teki1_1_Kaihei9_10(i)
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak3_Hou0_0.Image, _
                             ch_Teki1_1_Px(i) - 25, _
                             ch_Teki1_1_Py(i) - 48, _
@@ -569,6 +596,8 @@ Partial Public Class Form1
                                 40, 56 _
                             )
                         End If
+                        g9.Dispose()
+                        mx9.Dispose()
 
                     End If
                     If i >= 40 And i <= 42 Then
@@ -579,13 +608,13 @@ Partial Public Class Form1
                         ' The Hou0_3 legs are 60 wide at Px - 45 - Rt1_2 and Px + 15 + Rt1_2. They
                         ' are mirrored about Px + 15 and move 1 px outward per Rt1_2 step, faster
                         ' than the 0.5 of the Bzak legs.
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak3_Hou0_3.Image, _
                             ch_Teki1_1_Px(i) - 15 - 30 - ch_Teki1_1_Rt1_2(i), _
                             ch_Teki1_1_Py(i) - 48 + 78 - 20 + 2 * ch_Teki1_1_Rt1_3(i), _
                             60, 80 _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak3_Hou0_3.Image, _
                             ch_Teki1_1_Px(i) - 15 + 30 + ch_Teki1_1_Rt1_2(i), _
                             ch_Teki1_1_Py(i) - 48 + 78 - 20 + 2 * ch_Teki1_1_Rt1_3(i), _
@@ -593,25 +622,25 @@ Partial Public Class Form1
                         )
                         ' This central flame is 22 wide at Px + 4, so it is centred on Px + 15.
                         ' Its bottom edge stays at Py - 36 as it grows by 9 px per BkfCnt1_1 step.
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak3_Hou0_0_Bkf00.Image, _
                             ch_Teki1_1_Px(i) + 4, _
                             ch_Teki1_1_Py(i) - 48 + 12 - 9 * ch_Teki1_1_BkfCnt1_1(i), _
                             22, 9 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak3_Hou0_0.Image, _
                             ch_Teki1_1_Px(i) - 25, _
                             ch_Teki1_1_Py(i) - 48, _
                             80, 126 _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak3_Hou0_4.Image, _
                             CInt(ch_Teki1_1_Px(i) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 48 - 42, _
                             80, 120 _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak3_Hou0_4.Image, _
                             CInt(ch_Teki1_1_Px(i) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 48 - 42, _
@@ -621,7 +650,7 @@ Partial Public Class Form1
                         ' The outer Hou0_5 part moves out by 0.7 * Rt1_2 + 4.7 * Rt1_3 from Px -
                         ' 85. Its right twin starts at Px + 15, so they mirror about Px + 15. The
                         ' top is fixed at Py - 151.
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak3_Hou0_5.Image, _
                             CInt(ch_Teki1_1_Px(i) - 35 - 50 - 0.7 * ch_Teki1_1_Rt1_2(i) - 4.7 * ch_Teki1_1_Rt1_3(i)), _
                             ch_Teki1_1_Py(i) - 48 - 42 - 61, _
@@ -661,9 +690,11 @@ Partial Public Class Form1
                                 26, 56 _
                             )
                         End If
+                        g10.Dispose()
+                        mx10.Dispose()
 
 
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak3_Hou0_5.Image, _
                             CInt(ch_Teki1_1_Px(i) - 35 + 50 + 0.7 * ch_Teki1_1_Rt1_2(i) + 4.7 * ch_Teki1_1_Rt1_3(i)), _
                             ch_Teki1_1_Py(i) - 48 - 42 - 61, _
@@ -698,6 +729,8 @@ Partial Public Class Form1
                                 26, 56 _
                             )
                         End If
+                        g11.Dispose()
+                        mx11.Dispose()
 
 
                         ' The central turret is drawn after both side guns, so it lies above them
@@ -728,6 +761,8 @@ Partial Public Class Form1
                                 40, 56 _
                             )
                         End If
+                        g12.Dispose()
+                        mx12.Dispose()
 
                         Dim mx13 As New System.Drawing.Drawing2D.Matrix
                         Dim g13 As System.Drawing.Graphics
@@ -744,10 +779,12 @@ Partial Public Class Form1
                              ch_Teki1_1_Py(i) - 48 - 42 - 61 - 97 + 34 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                              26, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                          )
+                        g13.Dispose()
+                        mx13.Dispose()
                         ' The left and right upper parts use separate bitmaps, Hou0_6 and Hou0_7,
                         ' but share the Hou0_6_Bkf00 flame. Each flame is drawn before its part so
                         ' the part covers the flame's base.
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak3_Hou0_6.Image, _
                             CInt(ch_Teki1_1_Px(i) - 48 - 63 - 0.7 * ch_Teki1_1_Rt1_2(i) - 1.1 * ch_Teki1_1_Rt1_3(i)), _
                             ch_Teki1_1_Py(i) - 48 - 42 - 61 - 97, _
@@ -768,7 +805,9 @@ Partial Public Class Form1
                              ch_Teki1_1_Py(i) - 48 - 42 - 61 - 97 + 34 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                              26, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                          )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g14.Dispose()
+                        mx14.Dispose()
+                        g.DrawImage( _
                             PicSzak3_Hou0_7.Image, _
                             CInt(ch_Teki1_1_Px(i) - 48 + 63 + 0.7 * ch_Teki1_1_Rt1_2(i) + 1.1 * ch_Teki1_1_Rt1_3(i)), _
                             ch_Teki1_1_Py(i) - 48 - 42 - 61 - 97, _
@@ -781,61 +820,61 @@ Partial Public Class Form1
                     If i >= 43 And i <= 46 Then
                         Call Teki1_1_Kaihei2_6(i) 'âÒï˙âÒêî
                         Call Teki1_1_Kaihei9_10(i)
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak0_1.Image, _
                             CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i)), _
                             CInt(ch_Teki1_1_Py(i) - 25 + 54 - 25 + 2.5 * ch_Teki1_1_Rt1_3(i)), _
                             50, 60 _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak0_1.Image, _
                             CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i)), _
                             CInt(ch_Teki1_1_Py(i) - 25 + 54 - 25 + 2.5 * ch_Teki1_1_Rt1_3(i)), _
                             50, 60 _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak0_0_Bkf00.Image, _
                             ch_Teki1_1_Px(i) + 7, _
                             ch_Teki1_1_Py(i) - 25 + 14 - 7 * ch_Teki1_1_BkfCnt1_1(i), _
                             16, 7 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak4.Image, _
                             ch_Teki1_1_Px(i) - 25, _
                             ch_Teki1_1_Py(i) - 25, _
                             80, 80 _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak0_0_Bkf01.Image, _
                             CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) + 33 + 33), _
                             ch_Teki1_1_Py(i) - 25 - 26 + 17 - 10 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 10 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak4.Image, _
                             CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26, _
                             80, 80 _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak0_0_Bkf01.Image, _
                             CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 33 - 33), _
                             ch_Teki1_1_Py(i) - 25 - 26 + 17 - 10 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 10 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSzak4.Image, _
                             CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26, _
                             80, 80 _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak0_2.Image, _
                             CInt(ch_Teki1_1_Px(i) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44, _
                             80, 160 _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak0_2.Image, _
                             CInt(ch_Teki1_1_Px(i) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44, _
@@ -852,6 +891,8 @@ Partial Public Class Form1
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
+                        g3.Dispose()
+                        mx3.Dispose()
                         Dim mx4 As New System.Drawing.Drawing2D.Matrix
                         Dim g4 As System.Drawing.Graphics
                         mx4.RotateAt(16, New System.Drawing.Point(ch_Teki1_1_Px(i) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(i) + 38 + 7, ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27))
@@ -863,13 +904,15 @@ Partial Public Class Form1
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g4.Dispose()
+                        mx4.Dispose()
+                        g.DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
                             CInt(ch_Teki1_1_Px(i) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(i) + 38), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak1_3.Image, _
                             CInt(ch_Teki1_1_Px(i) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i), _
@@ -886,6 +929,8 @@ Partial Public Class Form1
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
+                        g5.Dispose()
+                        mx5.Dispose()
                         Dim mx6 As New System.Drawing.Drawing2D.Matrix
                         Dim g6 As System.Drawing.Graphics
                         mx6.RotateAt(-16, New System.Drawing.Point(ch_Teki1_1_Px(i) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(i) + 38 + 7, ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27))
@@ -897,20 +942,22 @@ Partial Public Class Form1
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g6.Dispose()
+                        mx6.Dispose()
+                        g.DrawImage( _
                             PicSt2_Bzak0_2_Bkf00.Image, _
                             CInt(ch_Teki1_1_Px(i) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(i) + 38), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i) + 27 - 16 * ch_Teki1_1_BkfCnt1_1(i), _
                             14, 16 * ch_Teki1_1_BkfCnt1_1(i) _
                         )
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak1_3.Image, _
                             CInt(ch_Teki1_1_Px(i) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 154 + 40 - 4 * ch_Teki1_1_Rt1_3(i), _
                             90, 200 _
                         )
                         'L
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak2_4.Image, _
                             CInt(ch_Teki1_1_Px(i) - 35 - 50 - 1.4 * ch_Teki1_1_Rt1_2(i) - 4.5 * ch_Teki1_1_Rt1_3(i) - 5.9 * ch_Teki1_1_Rt1_4(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44 - 65, _
@@ -949,10 +996,12 @@ Partial Public Class Form1
                                 38, 58 _
                             )
                         End If
+                        g15.Dispose()
+                        mx15.Dispose()
 
                         ' The right Bzak2_4 arm starts at Px + 15 plus the same three counter
                         ' terms, mirroring the left arm about Px + 15.
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                        g.DrawImage( _
                             PicSt2_Bzak2_4.Image, _
                             CInt(ch_Teki1_1_Px(i) - 35 + 50 + 1.4 * ch_Teki1_1_Rt1_2(i) + 4.5 * ch_Teki1_1_Rt1_3(i) + 5.9 * ch_Teki1_1_Rt1_4(i)), _
                             ch_Teki1_1_Py(i) - 25 - 26 - 44 - 65, _
@@ -986,6 +1035,8 @@ Partial Public Class Form1
                                 38, 58 _
                             )
                         End If
+                        g16.Dispose()
+                        mx16.Dispose()
 
 
                     End If
@@ -1011,6 +1062,7 @@ Partial Public Class Form1
         Next i
 
 
+        g.Dispose()
     End Sub
 
 

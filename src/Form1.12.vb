@@ -14,6 +14,7 @@ Partial Public Class Form1
     ''' whole pixels.
     ''' </summary>
     Private Sub DisplayTeki_0_56_St3(ByVal CanvasWork As Bitmap)
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
         '=================================================
         '　コマンド面５　
         '=================================================
@@ -35,7 +36,7 @@ Partial Public Class Form1
                             Teki1_1_Kaihei9_10(Index1)
                             ' This frame is drawn unrotated and before the rotated group, so the
                             ' rotated parts appear on top of it.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Szak6_Hou0_0.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25, ch_Teki1_1_Py(Index1) - 25 - 32, 80, 136))
+                            g.DrawImage(PicSt3_Szak6_Hou0_0.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25, ch_Teki1_1_Py(Index1) - 25 - 32, 80, 136))
                             '↓回転
                             Dim my_matrix As New System.Drawing.Drawing2D.Matrix()
                             Dim x_my_graphics2 As System.Drawing.Graphics
@@ -47,7 +48,7 @@ Partial Public Class Form1
                             my_matrix.RotateAt(Angle9, New Point(ch_Teki1_1_Px(Index1) + 15, ch_Teki1_1_Py(Index1) + 15))
                             x_my_graphics2 = System.Drawing.Graphics.FromImage(CanvasWork)
                             ' The rotation is set only on this Graphics object. Every other draw
-                            ' calls Graphics.FromImage again for a fresh object, so the rotation
+                            ' goes through g, which keeps the identity transform, so the rotation
                             ' never carries over to unrotated parts.
                             x_my_graphics2.Transform = my_matrix
                             'ジェットゲージ
@@ -68,6 +69,8 @@ Partial Public Class Form1
                             Else
                                 x_my_graphics2.DrawImage(PicSt3_Szak6_Hou0_2.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 4, ch_Teki1_1_Py(Index1) - 25 + 67, 38, 86))
                             End If
+                            x_my_graphics2.Dispose()
+                            my_matrix.Dispose()
                         End If
                         '------------------------- 背面パーツ左右11バー ----------------------------------
                         If Index1 >= 10 And Index1 <= 25 Then
@@ -84,59 +87,59 @@ Partial Public Class Form1
                             Teki1_1_Kaihei9_10(Index1)
                             If Index1 >= 13 And Index1 <= 25 Then
                                 'バー
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak0_1.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 45 - 60 - (1.4 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 + 44 + 19 + 29 - 20 + (2 * ch_Teki1_1_Rt1_3(Index1)), 120, 40))
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak0_2.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 45 + 60 + (1.4 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 + 44 + 19 + 29 - 20 + (2 * ch_Teki1_1_Rt1_3(Index1)), 120, 40))
+                                g.DrawImage(PicSt3_Bzak0_1.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 45 - 60 - (1.4 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 + 44 + 19 + 29 - 20 + (2 * ch_Teki1_1_Rt1_3(Index1)), 120, 40))
+                                g.DrawImage(PicSt3_Bzak0_2.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 45 + 60 + (1.4 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 + 44 + 19 + 29 - 20 + (2 * ch_Teki1_1_Rt1_3(Index1)), 120, 40))
                             End If
                             ' Layering follows draw order. These back rectangles must be drawn
                             ' before PicSzak6 so the connecting piece covers them.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak0_0.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 10 - 25 - (0.5 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 + 44 + 19, 50, 50)) '後ろの長方形
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak0_0.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 10 + 25 + (0.5 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 + 44 + 19, 50, 50)) '後ろの長方形
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak0_0.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 10, ch_Teki1_1_Py(Index1) - 25 + 44, 50, 50)) '後ろの長方形
+                            g.DrawImage(PicSt3_Bzak0_0.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 10 - 25 - (0.5 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 + 44 + 19, 50, 50)) '後ろの長方形
+                            g.DrawImage(PicSt3_Bzak0_0.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 10 + 25 + (0.5 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 + 44 + 19, 50, 50)) '後ろの長方形
+                            g.DrawImage(PicSt3_Bzak0_0.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 10, ch_Teki1_1_Py(Index1) - 25 + 44, 50, 50)) '後ろの長方形
                             '肩2珠
                             If Index1 >= 13 And Index1 <= 25 Then
                                 '二本指
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak0_3.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 20 - 35 - (0.9 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 + 44 + 19 + 29 - 16 - 50 + (5 * ch_Teki1_1_Rt1_3(Index1)), 70, 200))
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak0_3.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 20 + 35 + (0.9 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 + 44 + 19 + 29 - 16 - 50 + (5 * ch_Teki1_1_Rt1_3(Index1)), 70, 200))
+                                g.DrawImage(PicSt3_Bzak0_3.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 20 - 35 - (0.9 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 + 44 + 19 + 29 - 16 - 50 + (5 * ch_Teki1_1_Rt1_3(Index1)), 70, 200))
+                                g.DrawImage(PicSt3_Bzak0_3.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 20 + 35 + (0.9 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 + 44 + 19 + 29 - 16 - 50 + (5 * ch_Teki1_1_Rt1_3(Index1)), 70, 200))
                             End If
                             'ＫＭＷの左右を繋ぐ背面部分
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak6.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25, ch_Teki1_1_Py(Index1) - 25, 80, 80))
+                            g.DrawImage(PicSzak6.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25, ch_Teki1_1_Py(Index1) - 25, 80, 80))
                             '左製品パーツ背部縦バー
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak0_0_0_Bkf00.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 - 40 - ch_Teki1_1_Rt1_2(Index1) + 36 + 26, ch_Teki1_1_Py(Index1) - 25 - 27 + 8 - (8 * ch_Teki1_1_BkfCnt1_1(Index1)), 8, 8 * ch_Teki1_1_BkfCnt1_1(Index1)))
+                            g.DrawImage(PicSt3_Bzak0_0_0_Bkf00.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 - 40 - ch_Teki1_1_Rt1_2(Index1) + 36 + 26, ch_Teki1_1_Py(Index1) - 25 - 27 + 8 - (8 * ch_Teki1_1_BkfCnt1_1(Index1)), 8, 8 * ch_Teki1_1_BkfCnt1_1(Index1)))
                             ' The vertical gauge drawn just before sits 62 pixels in from this
                             ' part's left edge. Its bottom at Py - 44 lies 8 pixels inside this
                             ' part, so the part hides that end.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak6.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 - 40 - ch_Teki1_1_Rt1_2(Index1), ch_Teki1_1_Py(Index1) - 25 - 27, 80, 80))
+                            g.DrawImage(PicSzak6.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 - 40 - ch_Teki1_1_Rt1_2(Index1), ch_Teki1_1_Py(Index1) - 25 - 27, 80, 80))
                             '右製品パーツ背部縦バー
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak0_0_0_Bkf00.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 + 40 + ch_Teki1_1_Rt1_2(Index1) + 36 - 26, ch_Teki1_1_Py(Index1) - 25 - 27 + 8 - (8 * ch_Teki1_1_BkfCnt1_1(Index1)), 8, 8 * ch_Teki1_1_BkfCnt1_1(Index1)))
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak6.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 + 40 + ch_Teki1_1_Rt1_2(Index1), ch_Teki1_1_Py(Index1) - 25 - 27, 80, 80))
+                            g.DrawImage(PicSt3_Bzak0_0_0_Bkf00.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 + 40 + ch_Teki1_1_Rt1_2(Index1) + 36 - 26, ch_Teki1_1_Py(Index1) - 25 - 27 + 8 - (8 * ch_Teki1_1_BkfCnt1_1(Index1)), 8, 8 * ch_Teki1_1_BkfCnt1_1(Index1)))
+                            g.DrawImage(PicSzak6.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 + 40 + ch_Teki1_1_Rt1_2(Index1), ch_Teki1_1_Py(Index1) - 25 - 27, 80, 80))
                             ''左の武器の上のでっぱり
                             If Index1 >= 20 And Index1 <= 25 Then
                                 ' Only these parts also move with Rt1_4. The left and right x
                                 ' offsets still mirror about Px + 15.
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak0_8.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 19 - 34 - ch_Teki1_1_Rt1_2(Index1) - (3.8 * ch_Teki1_1_Rt1_3(Index1)) - 13 - 39 - ch_Teki1_1_Rt1_4(Index1), ch_Teki1_1_Py(Index1) - 25 - 27 - 43 + 30 - 93, 68, 154))
+                                g.DrawImage(PicSt3_Bzak0_8.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 19 - 34 - ch_Teki1_1_Rt1_2(Index1) - (3.8 * ch_Teki1_1_Rt1_3(Index1)) - 13 - 39 - ch_Teki1_1_Rt1_4(Index1), ch_Teki1_1_Py(Index1) - 25 - 27 - 43 + 30 - 93, 68, 154))
                                 ''右の武器の上のでっぱり
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak0_9.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 19 + 34 + ch_Teki1_1_Rt1_2(Index1) + (3.8 * ch_Teki1_1_Rt1_3(Index1)) + 13 + 39 + ch_Teki1_1_Rt1_4(Index1), ch_Teki1_1_Py(Index1) - 25 - 27 - 43 + 30 - 93, 68, 154))
+                                g.DrawImage(PicSt3_Bzak0_9.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 19 + 34 + ch_Teki1_1_Rt1_2(Index1) + (3.8 * ch_Teki1_1_Rt1_3(Index1)) + 13 + 39 + ch_Teki1_1_Rt1_4(Index1), ch_Teki1_1_Py(Index1) - 25 - 27 - 43 + 30 - 93, 68, 154))
                                 ''左の付け根四角
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak0_6.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 65 - 80 - ch_Teki1_1_Rt1_2(Index1) - (3.8 * ch_Teki1_1_Rt1_3(Index1)) - 13, ch_Teki1_1_Py(Index1) - 25 - 27 - 43 + 30, 160, 80))
+                                g.DrawImage(PicSt3_Bzak0_6.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 65 - 80 - ch_Teki1_1_Rt1_2(Index1) - (3.8 * ch_Teki1_1_Rt1_3(Index1)) - 13, ch_Teki1_1_Py(Index1) - 25 - 27 - 43 + 30, 160, 80))
                                 ''右の付け根四角
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak0_7.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 65 + 80 + ch_Teki1_1_Rt1_2(Index1) + (3.8 * ch_Teki1_1_Rt1_3(Index1)) + 13, ch_Teki1_1_Py(Index1) - 25 - 27 - 43 + 30, 160, 80))
+                                g.DrawImage(PicSt3_Bzak0_7.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 65 + 80 + ch_Teki1_1_Rt1_2(Index1) + (3.8 * ch_Teki1_1_Rt1_3(Index1)) + 13, ch_Teki1_1_Py(Index1) - 25 - 27 - 43 + 30, 160, 80))
                             End If
                             '左の四角
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak0_4_Bkf00.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 - 40 - ch_Teki1_1_Rt1_2(Index1) - (3.8 * ch_Teki1_1_Rt1_3(Index1)) + 6 + 34 - (3.4 * ch_Teki1_1_BkfCnt1_1(Index1)), ch_Teki1_1_Py(Index1) - 25 - 27 - 43 + 57 - (21 * ch_Teki1_1_BkfCnt1_1(Index1)), 6.8 * ch_Teki1_1_BkfCnt1_1(Index1), 21 * ch_Teki1_1_BkfCnt1_1(Index1)))
+                            g.DrawImage(PicSt3_Bzak0_4_Bkf00.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 - 40 - ch_Teki1_1_Rt1_2(Index1) - (3.8 * ch_Teki1_1_Rt1_3(Index1)) + 6 + 34 - (3.4 * ch_Teki1_1_BkfCnt1_1(Index1)), ch_Teki1_1_Py(Index1) - 25 - 27 - 43 + 57 - (21 * ch_Teki1_1_BkfCnt1_1(Index1)), 6.8 * ch_Teki1_1_BkfCnt1_1(Index1), 21 * ch_Teki1_1_BkfCnt1_1(Index1)))
                             ' The gauge above is centred on this part's middle column (x offset
                             ' 40, minus half its 6.8-per-step width). Its bottom stays at Py - 38.
                             ' For example, BkfCnt1_1 = 5 gives a 34 x 105 gauge.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak0_4.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 - 40 - ch_Teki1_1_Rt1_2(Index1) - (3.8 * ch_Teki1_1_Rt1_3(Index1)), ch_Teki1_1_Py(Index1) - 25 - 27 - 43, 80, 160))
+                            g.DrawImage(PicSt3_Bzak0_4.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 - 40 - ch_Teki1_1_Rt1_2(Index1) - (3.8 * ch_Teki1_1_Rt1_3(Index1)), ch_Teki1_1_Py(Index1) - 25 - 27 - 43, 80, 160))
                             '右の四角
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak0_4_Bkf00.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 + 40 + ch_Teki1_1_Rt1_2(Index1) + (3.8 * ch_Teki1_1_Rt1_3(Index1)) + 6 + 34 - (3.4 * ch_Teki1_1_BkfCnt1_1(Index1)), ch_Teki1_1_Py(Index1) - 25 - 27 - 43 + 57 - (21 * ch_Teki1_1_BkfCnt1_1(Index1)), 6.8 * ch_Teki1_1_BkfCnt1_1(Index1), 21 * ch_Teki1_1_BkfCnt1_1(Index1)))
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak0_4.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 + 40 + ch_Teki1_1_Rt1_2(Index1) + (3.8 * ch_Teki1_1_Rt1_3(Index1)), ch_Teki1_1_Py(Index1) - 25 - 27 - 43, 80, 160))
+                            g.DrawImage(PicSt3_Bzak0_4_Bkf00.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 + 40 + ch_Teki1_1_Rt1_2(Index1) + (3.8 * ch_Teki1_1_Rt1_3(Index1)) + 6 + 34 - (3.4 * ch_Teki1_1_BkfCnt1_1(Index1)), ch_Teki1_1_Py(Index1) - 25 - 27 - 43 + 57 - (21 * ch_Teki1_1_BkfCnt1_1(Index1)), 6.8 * ch_Teki1_1_BkfCnt1_1(Index1), 21 * ch_Teki1_1_BkfCnt1_1(Index1)))
+                            g.DrawImage(PicSt3_Bzak0_4.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 + 40 + ch_Teki1_1_Rt1_2(Index1) + (3.8 * ch_Teki1_1_Rt1_3(Index1)), ch_Teki1_1_Py(Index1) - 25 - 27 - 43, 80, 160))
                             If Index1 >= 16 And Index1 <= 25 Then
                                 '左の下※はＪ字のごとく曲がった四角
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak0_5_Bkf00.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 30 - 45 - (0.5 * ch_Teki1_1_Rt1_3(Index1)) + 10 + 35 - (3.5 * ch_Teki1_1_BkfCnt1_1(Index1)), ch_Teki1_1_Py(Index1) - 25 - 27 - 43 - 136 + 87 - (20 * ch_Teki1_1_BkfCnt1_1(Index1)), 7 * ch_Teki1_1_BkfCnt1_1(Index1), 20 * ch_Teki1_1_BkfCnt1_1(Index1)))
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak0_5.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 30 - 45 - (0.5 * ch_Teki1_1_Rt1_3(Index1)), ch_Teki1_1_Py(Index1) - 25 - 27 - 43 - 136, 90, 200))
+                                g.DrawImage(PicSt3_Bzak0_5_Bkf00.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 30 - 45 - (0.5 * ch_Teki1_1_Rt1_3(Index1)) + 10 + 35 - (3.5 * ch_Teki1_1_BkfCnt1_1(Index1)), ch_Teki1_1_Py(Index1) - 25 - 27 - 43 - 136 + 87 - (20 * ch_Teki1_1_BkfCnt1_1(Index1)), 7 * ch_Teki1_1_BkfCnt1_1(Index1), 20 * ch_Teki1_1_BkfCnt1_1(Index1)))
+                                g.DrawImage(PicSt3_Bzak0_5.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 30 - 45 - (0.5 * ch_Teki1_1_Rt1_3(Index1)), ch_Teki1_1_Py(Index1) - 25 - 27 - 43 - 136, 90, 200))
                                 '右の下※はＪ字のごとく曲がった四角
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak0_5_Bkf00.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 30 + 45 + (0.5 * ch_Teki1_1_Rt1_3(Index1)) + 10 + 35 - (3.5 * ch_Teki1_1_BkfCnt1_1(Index1)), ch_Teki1_1_Py(Index1) - 25 - 27 - 43 - 136 + 87 - (20 * ch_Teki1_1_BkfCnt1_1(Index1)), 7 * ch_Teki1_1_BkfCnt1_1(Index1), 20 * ch_Teki1_1_BkfCnt1_1(Index1)))
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak0_5.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 30 + 45 + (0.5 * ch_Teki1_1_Rt1_3(Index1)), ch_Teki1_1_Py(Index1) - 25 - 27 - 43 - 136, 90, 200))
+                                g.DrawImage(PicSt3_Bzak0_5_Bkf00.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 30 + 45 + (0.5 * ch_Teki1_1_Rt1_3(Index1)) + 10 + 35 - (3.5 * ch_Teki1_1_BkfCnt1_1(Index1)), ch_Teki1_1_Py(Index1) - 25 - 27 - 43 - 136 + 87 - (20 * ch_Teki1_1_BkfCnt1_1(Index1)), 7 * ch_Teki1_1_BkfCnt1_1(Index1), 20 * ch_Teki1_1_BkfCnt1_1(Index1)))
+                                g.DrawImage(PicSt3_Bzak0_5.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 30 + 45 + (0.5 * ch_Teki1_1_Rt1_3(Index1)), ch_Teki1_1_Py(Index1) - 25 - 27 - 43 - 136, 90, 200))
                             End If
                             'Ｊ字左の上
                             Dim my_matrix As New System.Drawing.Drawing2D.Matrix()
@@ -160,6 +163,8 @@ Partial Public Class Form1
                             Else
                                 x_my_graphics2.DrawImage(PicSt3_Bzak0_13.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 - 40 - ch_Teki1_1_Rt1_2(Index1) - (3.8 * ch_Teki1_1_Rt1_3(Index1)) + 20 + 14, ch_Teki1_1_Py(Index1) - 25 - 27 - 43 + 5 + 52, 12, 38))
                             End If
+                            x_my_graphics2.Dispose()
+                            my_matrix.Dispose()
                             'Ｊ字右の上
                             Dim my_matrix2 As New System.Drawing.Drawing2D.Matrix()
                             Dim x_my_graphics21 As System.Drawing.Graphics
@@ -176,6 +181,8 @@ Partial Public Class Form1
                             Else
                                 x_my_graphics21.DrawImage(PicSt3_Bzak0_13.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 + 40 + ch_Teki1_1_Rt1_2(Index1) + (3.8 * ch_Teki1_1_Rt1_3(Index1)) + 20 + 14, ch_Teki1_1_Py(Index1) - 25 - 27 - 43 + 5 + 52, 12, 38))
                             End If
+                            x_my_graphics21.Dispose()
+                            my_matrix2.Dispose()
                             '右ボムカバー
                             Dim my_matrix3 As New System.Drawing.Drawing2D.Matrix()
                             Dim x_my_graphics3 As System.Drawing.Graphics
@@ -196,6 +203,8 @@ Partial Public Class Form1
                             Else
                                 x_my_graphics3.DrawImage(PicSt3_Bzak0_11.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 15, ch_Teki1_1_Py(Index1) - 25 - 5 + 62, 60, 96))
                             End If
+                            x_my_graphics3.Dispose()
+                            my_matrix3.Dispose()
                         End If
                         '------------------------- 背面パーツ左右４バー下配置えび拡張付き ----------------------------------
                         If Index1 >= 30 And Index1 <= 35 Then
@@ -203,10 +212,10 @@ Partial Public Class Form1
                             Teki1_1_Kaihei9_10(Index1)
                             '.DrawImageのDrawImage(Image, X座標, Y座標, Image幅, Image高さ)
                             '↓バーの拡張部分
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Szak4_Hou0_1.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 10 - 25 - (0.3 * ch_Teki1_1_Rt1_3(Index1)), ch_Teki1_1_Py(Index1) - 25 + 41, 50, 80))
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Szak4_Hou0_1.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 10 + 25 + (0.3 * ch_Teki1_1_Rt1_3(Index1)), ch_Teki1_1_Py(Index1) - 25 + 41, 50, 80))
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Szak4_Hou0_2.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 10 - 25 - (0.6 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 - 47, 50, 80))
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Szak4_Hou0_2.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 10 + 25 + (0.6 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 - 47, 50, 80))
+                            g.DrawImage(PicSt3_Szak4_Hou0_1.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 10 - 25 - (0.3 * ch_Teki1_1_Rt1_3(Index1)), ch_Teki1_1_Py(Index1) - 25 + 41, 50, 80))
+                            g.DrawImage(PicSt3_Szak4_Hou0_1.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 10 + 25 + (0.3 * ch_Teki1_1_Rt1_3(Index1)), ch_Teki1_1_Py(Index1) - 25 + 41, 50, 80))
+                            g.DrawImage(PicSt3_Szak4_Hou0_2.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 10 - 25 - (0.6 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 - 47, 50, 80))
+                            g.DrawImage(PicSt3_Szak4_Hou0_2.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 10 + 25 + (0.6 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 - 47, 50, 80))
                             'ジェットゲージ
                             Dim my_matrix As New System.Drawing.Drawing2D.Matrix()
                             Dim x_my_graphics As System.Drawing.Graphics
@@ -227,6 +236,8 @@ Partial Public Class Form1
                             Else
                                 x_my_graphics.DrawImage(PicSt3_Szak4_Hou0_4.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 3, ch_Teki1_1_Py(Index1) - 25 + 72, 36, 76))
                             End If
+                            x_my_graphics.Dispose()
+                            my_matrix.Dispose()
                         End If
                         '------------------------- 背面パーツ左右４バー下配置えび拡張付き ----------------------------------
                         If Index1 >= 36 And Index1 <= 38 Then
@@ -247,6 +258,8 @@ Partial Public Class Form1
                             Else
                                 x_my_graphics.DrawImage(PicSt3_Szak4_Hou0_4.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 3, ch_Teki1_1_Py(Index1) - 25 + 72, 36, 76))
                             End If
+                            x_my_graphics.Dispose()
+                            my_matrix.Dispose()
                         End If
 
                         '----------------------------- 機械タイプその他の原型機 ----------------------------
@@ -255,24 +268,24 @@ Partial Public Class Form1
                             Teki1_1_Kaihei9_10(Index1)
                             'ジェットゲージ
                             '奥ジェット部分
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Szak4_Hou0_3_Bkf00.Image, New Rectangle(ch_Teki1_1_Px(Index1) + 8, ch_Teki1_1_Py(Index1) - 25 + 11 - (7 * ch_Teki1_1_BkfCnt1_1(Index1)), 14, 7 * ch_Teki1_1_BkfCnt1_1(Index1)))
+                            g.DrawImage(PicSt3_Szak4_Hou0_3_Bkf00.Image, New Rectangle(ch_Teki1_1_Px(Index1) + 8, ch_Teki1_1_Py(Index1) - 25 + 11 - (7 * ch_Teki1_1_BkfCnt1_1(Index1)), 14, 7 * ch_Teki1_1_BkfCnt1_1(Index1)))
                             '本体
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak4.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25, ch_Teki1_1_Py(Index1) - 25, 80, 80))
+                            g.DrawImage(PicSzak4.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25, ch_Teki1_1_Py(Index1) - 25, 80, 80))
                             '奥ジェット部分
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Szak4_Hou0_3_Bkf00.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 - 40 - (2 * ch_Teki1_1_Rt1_2(Index1)) + 33, ch_Teki1_1_Py(Index1) - 25 - 60 + 18 - (9 * ch_Teki1_1_BkfCnt1_1(Index1)), 14, 9 * ch_Teki1_1_BkfCnt1_1(Index1)))
+                            g.DrawImage(PicSt3_Szak4_Hou0_3_Bkf00.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 - 40 - (2 * ch_Teki1_1_Rt1_2(Index1)) + 33, ch_Teki1_1_Py(Index1) - 25 - 60 + 18 - (9 * ch_Teki1_1_BkfCnt1_1(Index1)), 14, 9 * ch_Teki1_1_BkfCnt1_1(Index1)))
                             ' The gauge 33 pixels in, 14 wide, is centred on this 80-wide side
                             ' part. Its bottom stays at Py - 67 and it grows 9 pixels per step.
                             ' The side parts move out 2 pixels per Rt1_2 step, twice the rate of
                             ' the brackets' 2.2 only in name; check both if retuning.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak1_1.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 - 40 - (2 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 - 60, 80, 200))
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Szak4_Hou0_3_Bkf00.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 + 40 + (2 * ch_Teki1_1_Rt1_2(Index1)) + 33, ch_Teki1_1_Py(Index1) - 25 - 60 + 18 - (9 * ch_Teki1_1_BkfCnt1_1(Index1)), 14, 9 * ch_Teki1_1_BkfCnt1_1(Index1)))
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak1_1.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 + 40 + (2 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 - 60, 80, 200))
+                            g.DrawImage(PicSt3_Bzak1_1.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 - 40 - (2 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 - 60, 80, 200))
+                            g.DrawImage(PicSt3_Szak4_Hou0_3_Bkf00.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 + 40 + (2 * ch_Teki1_1_Rt1_2(Index1)) + 33, ch_Teki1_1_Py(Index1) - 25 - 60 + 18 - (9 * ch_Teki1_1_BkfCnt1_1(Index1)), 14, 9 * ch_Teki1_1_BkfCnt1_1(Index1)))
+                            g.DrawImage(PicSt3_Bzak1_1.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 25 + 40 + (2 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 - 60, 80, 200))
                             'Ｕ字バーの右左
                             '左右の固定具
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak1_2.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 109 - 124 - (2.2 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 - 60 + 3, 248, 140))
+                            g.DrawImage(PicSt3_Bzak1_2.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 109 - 124 - (2.2 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 - 60 + 3, 248, 140))
                             ' The 248-wide brackets are mirrored about Px + 15. For example, with
                             ' Rt1_2 = 0 their centres are Px - 109 and Px + 139.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Bzak1_3.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 109 + 124 + (2.2 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 - 60 + 3, 248, 140))
+                            g.DrawImage(PicSt3_Bzak1_3.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 109 + 124 + (2.2 * ch_Teki1_1_Rt1_2(Index1)), ch_Teki1_1_Py(Index1) - 25 - 60 + 3, 248, 140))
                             'Ｕ字バー左上
                             '    .DrawImageのDrawImage(Image, X座標, Y座標, Image幅, Image高さ)
                             Dim my_matrix8 As New System.Drawing.Drawing2D.Matrix()
@@ -293,6 +306,8 @@ Partial Public Class Form1
                             Else
                                 x_my_graphics8.DrawImage(PicSt3_Bzak1_5.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 15 - 30 - (2.2 * ch_Teki1_1_Rt1_2(Index1)) - 70 + 9, ch_Teki1_1_Py(Index1) - 25 - 60 + 3 + 37 + 62, 42, 70))
                             End If
+                            x_my_graphics8.Dispose()
+                            my_matrix8.Dispose()
                             'Ｕ字バー右上
                             '    .DrawImageのDrawImage(Image, X座標, Y座標, Image幅, Image高さ)
                             Dim my_matrix9 As New System.Drawing.Drawing2D.Matrix()
@@ -314,6 +329,8 @@ Partial Public Class Form1
                             Else
                                 x_my_graphics9.DrawImage(PicSt3_Bzak1_5.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 15 + 30 + (2.2 * ch_Teki1_1_Rt1_2(Index1)) + 70 + 9, ch_Teki1_1_Py(Index1) - 25 - 60 + 3 + 37 + 62, 42, 70))
                             End If
+                            x_my_graphics9.Dispose()
+                            my_matrix9.Dispose()
                         End If
                         '----------------------------- 機械タイプその他の原型機　ペタと横バー ----------------------------
                         If Index1 >= 40 And Index1 <= 42 Then
@@ -321,8 +338,8 @@ Partial Public Class Form1
                             ' This gauge and the tall part at 251 are drawn without rotation. The
                             ' same gauge image is drawn again inside the rotated group, 75 pixels
                             ' lower.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tzak1_Hou0_0_Bkf00.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 14, ch_Teki1_1_Py(Index1) - 65 - 75 + 47 - (16 * ch_Teki1_1_BkfCnt1_1(Index1)), 58, 16 * ch_Teki1_1_BkfCnt1_1(Index1)))
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tzak1_Hou0_0.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 85, ch_Teki1_1_Py(Index1) - 65 - 75, 200, 302))
+                            g.DrawImage(PicSt3_Tzak1_Hou0_0_Bkf00.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 14, ch_Teki1_1_Py(Index1) - 65 - 75 + 47 - (16 * ch_Teki1_1_BkfCnt1_1(Index1)), 58, 16 * ch_Teki1_1_BkfCnt1_1(Index1)))
+                            g.DrawImage(PicSt3_Tzak1_Hou0_0.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 85, ch_Teki1_1_Py(Index1) - 65 - 75, 200, 302))
                             Dim my_matrix As New System.Drawing.Drawing2D.Matrix()
                             Dim x_my_graphics As System.Drawing.Graphics
                             Dim Angle9! = 1.5 * ch_Teki1_1_Rt1_10(Index1)
@@ -338,19 +355,21 @@ Partial Public Class Form1
                             Else
                                 x_my_graphics.DrawImage(PicSt3_Tzak1_Hou0_2.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 23, ch_Teki1_1_Py(Index1) - 65 + 132, 76, 200))
                             End If
+                            x_my_graphics.Dispose()
+                            my_matrix.Dispose()
 
                         End If
                         '----------------------------- 機械タイプその他の上陸用舟艇 ----------------------------
                         If Index1 >= 43 And Index1 <= 45 Then
                             'ジェットゲージ
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tzak1_Hou0_0_Bkf00.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 14, ch_Teki1_1_Py(Index1) - 65 + 47 - (16 * ch_Teki1_1_BkfCnt1_1(Index1)), 58, 16 * ch_Teki1_1_BkfCnt1_1(Index1)))
+                            g.DrawImage(PicSt3_Tzak1_Hou0_0_Bkf00.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 14, ch_Teki1_1_Py(Index1) - 65 + 47 - (16 * ch_Teki1_1_BkfCnt1_1(Index1)), 58, 16 * ch_Teki1_1_BkfCnt1_1(Index1)))
                             ' This range uses PicTzak1 for the body and draws everything
                             ' unrotated. It calls none of the Teki1_1_Kaihei routines.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicTzak1.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 85, ch_Teki1_1_Py(Index1) - 65, 200, 160))  '灰色
+                            g.DrawImage(PicTzak1.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 85, ch_Teki1_1_Py(Index1) - 65, 200, 160))  '灰色
                             If ch_Teki1_1_Py(Index1) >= 80 And ch_Teki1_1_Py(Index1) <= B480 - 100 Then
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tzak1_Hou0_2.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 23, ch_Teki1_1_Py(Index1) - 65 + 132 - Rnd.Next(12), 76, 200))
+                                g.DrawImage(PicSt3_Tzak1_Hou0_2.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 23, ch_Teki1_1_Py(Index1) - 65 + 132 - Rnd.Next(12), 76, 200))
                             Else
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tzak1_Hou0_2.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 23, ch_Teki1_1_Py(Index1) - 65 + 132, 76, 200))
+                                g.DrawImage(PicSt3_Tzak1_Hou0_2.Image, New Rectangle(ch_Teki1_1_Px(Index1) - 23, ch_Teki1_1_Py(Index1) - 65 + 132, 76, 200))
                             End If
                         End If
                         '----------------------------- 機械タイプ前面キロビット艇 ----------------------------
@@ -367,6 +386,7 @@ Partial Public Class Form1
                 End If
             Next
         End If
+        g.Dispose()
     End Sub
 #End Region
 #End Region

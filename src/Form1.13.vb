@@ -54,6 +54,8 @@ Partial Public Class Form1
                                 Gh.DrawImage(PicSzak5_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) + 5, ch_Teki1_1_Py(i) - 25 + 7 - 9 * ch_Teki1_1_BkfCnt1_1(i)), New Size(20, 9 * ch_Teki1_1_BkfCnt1_1(i))), New Rectangle(New Point(0, 0), New Size(20, 68)), GraphicsUnit.Pixel)
                             End If
                             Gh.DrawImage(PicSzak5.Image, ch_Teki1_1_Px(i) - 25, ch_Teki1_1_Py(i) - 25, 80, 80)
+                            Gh.Dispose()
+                            matrix.Dispose()
                         End If
 
                         If i >= 4 And i <= 12 Then
@@ -67,14 +69,18 @@ Partial Public Class Form1
                             ' 0.6 * Rt1_2 and the right one adds it, so they spread apart or close
                             ' in symmetrically. With Rt1_2 = 10 each moves 6 px outward.
                             Gh1.DrawImage(PicSt4_Szak5_Hou0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 45, 50, 80)
+                            Gh1.Dispose()
                             Gh2 = Graphics.FromImage(CanvasWork)
                             Gh2.DrawImage(PicSt4_Szak5_Hou0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 45, 50, 80)
+                            Gh2.Dispose()
                             Gh3 = Graphics.FromImage(CanvasWork)
                             ' The upper pair moves by Rt1_3 instead of Rt1_2, so it can shift
                             ' independently of the lower pair.
                             Gh3.DrawImage(PicSt4_Szak5_Hou0_1.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 25 - 52, 50, 80)
+                            Gh3.Dispose()
                             Gh4 = Graphics.FromImage(CanvasWork)
                             Gh4.DrawImage(PicSt4_Szak5_Hou0_1.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 25 - 52, 50, 80)
+                            Gh4.Dispose()
                             ' Slots 4-9 and 10-12 differ only in the sign of the turret rotation:
                             ' -1.5 * Rt1_10 here and +1.5 * Rt1_10 for 10-12. The two groups
                             ' therefore turn opposite ways for the same value.
@@ -100,6 +106,8 @@ Partial Public Class Form1
                                 Else
                                     Gh_2.DrawImage(PicSt4_Szak5_Hou0_3.Image, ch_Teki1_1_Px(i) - 12, ch_Teki1_1_Py(i) - 25 + 69, 54, 90)
                                 End If
+                                Gh_2.Dispose()
+                                matrix_3.Dispose()
                             End If
                             If i >= 10 And i <= 12 Then
                                 Dim Gh_5 As Graphics
@@ -116,6 +124,8 @@ Partial Public Class Form1
                                 Else
                                     Gh_5.DrawImage(PicSt4_Szak5_Hou0_3.Image, ch_Teki1_1_Px(i) - 12, ch_Teki1_1_Py(i) - 25 + 69, 54, 90)
                                 End If
+                                Gh_5.Dispose()
+                                matrix_4.Dispose()
                             End If
                         End If
 
@@ -133,6 +143,8 @@ Partial Public Class Form1
                             Gh_1 = Graphics.FromImage(CanvasWork)
                             Gh_1.Transform = matrix_1
                             Gh_1.DrawImage(PicSt4_Szak5_Robo0_2.Image, CInt(ch_Teki1_1_Px(i) - 31 - 46 - 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 40 + 29 - 50 + 5 * ch_Teki1_1_Rt1_3(i), 92, 106)
+                            Gh_1.Dispose()
+                            matrix_1.Dispose()
 
                             Dim Gh_12 As Graphics
                             Dim matrix_13 As New System.Drawing.Drawing2D.Matrix
@@ -140,14 +152,18 @@ Partial Public Class Form1
                             Gh_12 = Graphics.FromImage(CanvasWork)
                             Gh_12.Transform = matrix_13
                             Gh_12.DrawImage(PicSt4_Szak5_Robo0_3.Image, CInt(ch_Teki1_1_Px(i) - 31 + 46 + 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 40 + 29 - 50 + 5 * ch_Teki1_1_Rt1_3(i), 92, 106)
+                            Gh_12.Dispose()
+                            matrix_13.Dispose()
 
                             Dim Gh_2, Gh_3 As Graphics
                             ' These parts use fresh Graphics objects, so they stay upright while
                             ' the neighbouring pieces swing.
                             Gh_2 = Graphics.FromImage(CanvasWork)
                             Gh_2.DrawImage(PicSt4_Szak5_Robo0_1.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.7 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 40 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 50, 70)
+                            Gh_2.Dispose()
                             Gh_3 = Graphics.FromImage(CanvasWork)
                             Gh_3.DrawImage(PicSt4_Szak5_Robo0_1.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.7 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 40 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 50, 70)
+                            Gh_3.Dispose()
 
                             Dim Gh_5 As Graphics
                             Dim matrix_2 As New System.Drawing.Drawing2D.Matrix
@@ -160,6 +176,8 @@ Partial Public Class Form1
                                 Gh_5.DrawImage(PicSzak5_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) + 5, ch_Teki1_1_Py(i) - 25 + 7 - 9 * ch_Teki1_1_BkfCnt1_1(i)), New Size(20, 9 * ch_Teki1_1_BkfCnt1_1(i))), New Rectangle(New Point(0, 0), New Size(20, 68)), GraphicsUnit.Pixel)
                             End If
                             Gh_5.DrawImage(PicSzak5.Image, ch_Teki1_1_Px(i) - 25, ch_Teki1_1_Py(i) - 25, 80, 80)
+                            Gh_5.Dispose()
+                            matrix_2.Dispose()
 
                             Dim Gh_6, Gh_7, Gh_8, Gh_9 As Graphics
                             Gh_6 = Graphics.FromImage(CanvasWork)
@@ -167,15 +185,19 @@ Partial Public Class Form1
                             ' 0.7 factors used for the inner parts, so the outer pieces separate
                             ' faster.
                             Gh_6.DrawImage(PicSzak5.Image, ch_Teki1_1_Px(i) - 25 - 40 - ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 - 22, 80, 80)
+                            Gh_6.Dispose()
                             Gh_7 = Graphics.FromImage(CanvasWork)
                             Gh_7.DrawImage(PicSzak5.Image, ch_Teki1_1_Px(i) - 25 + 40 + ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 - 22, 80, 80)
+                            Gh_7.Dispose()
 
                             Gh_8 = Graphics.FromImage(CanvasWork)
                             ' Offsets stack from the inside out: Rt1_2 sets the base travel and
                             ' 0.7 * Rt1_3 adds the next joint's travel on top.
                             Gh_8.DrawImage(PicSt4_Szak5_Robo0_8.Image, CInt(ch_Teki1_1_Px(i) - 31 - 46 - ch_Teki1_1_Rt1_2(i) - 0.7 * ch_Teki1_1_Rt1_3(i) - 63), ch_Teki1_1_Py(i) - 25 - 22 - 43 + 72, 92, 106)
+                            Gh_8.Dispose()
                             Gh_9 = Graphics.FromImage(CanvasWork)
                             Gh_9.DrawImage(PicSt4_Szak5_Robo0_9.Image, CInt(ch_Teki1_1_Px(i) - 31 + 46 + ch_Teki1_1_Rt1_2(i) + 0.7 * ch_Teki1_1_Rt1_3(i) + 63), ch_Teki1_1_Py(i) - 25 - 22 - 43 + 72, 92, 106)
+                            Gh_9.Dispose()
 
                             Dim Gh_10_1 As Graphics
                             Dim matrix_10_1 As New System.Drawing.Drawing2D.Matrix
@@ -185,6 +207,8 @@ Partial Public Class Form1
                             Gh_10_1 = Graphics.FromImage(CanvasWork)
                             Gh_10_1.Transform = matrix_10_1
                             Gh_10_1.DrawImage(PicSt4_Szak5_Robo0_10.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - ch_Teki1_1_Rt1_2(i) - 0.7 * ch_Teki1_1_Rt1_3(i) - 108), ch_Teki1_1_Py(i) - 25 - 22 - 43 + 72 + 43, 50, 200)
+                            Gh_10_1.Dispose()
+                            matrix_10_1.Dispose()
 
                             Dim Gh_10_2 As Graphics
                             Dim matrix_10_2 As New System.Drawing.Drawing2D.Matrix
@@ -192,6 +216,8 @@ Partial Public Class Form1
                             Gh_10_2 = Graphics.FromImage(CanvasWork)
                             Gh_10_2.Transform = matrix_10_2
                             Gh_10_2.DrawImage(PicSt4_Szak5_Robo0_10.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + ch_Teki1_1_Rt1_2(i) + 0.7 * ch_Teki1_1_Rt1_3(i) + 108), ch_Teki1_1_Py(i) - 25 - 22 - 43 + 72 + 43, 50, 200)
+                            Gh_10_2.Dispose()
+                            matrix_10_2.Dispose()
 
                             Dim Gh_4_1 As Graphics
                             Dim matrix_4_1 As New System.Drawing.Drawing2D.Matrix
@@ -202,6 +228,8 @@ Partial Public Class Form1
                             Gh_4_1 = Graphics.FromImage(CanvasWork)
                             Gh_4_1.Transform = matrix_4_1
                             Gh_4_1.DrawImage(PicSt4_Szak5_Robo0_4.Image, CInt(ch_Teki1_1_Px(i) - 105 - 120 - ch_Teki1_1_Rt1_2(i) - 0.7 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 25 - 22 - 43, 240, 100)
+                            Gh_4_1.Dispose()
+                            matrix_4_1.Dispose()
 
                             Dim Gh_4_2 As Graphics
                             Dim matrix_4_2 As New System.Drawing.Drawing2D.Matrix
@@ -209,6 +237,8 @@ Partial Public Class Form1
                             Gh_4_2 = Graphics.FromImage(CanvasWork)
                             Gh_4_2.Transform = matrix_4_2
                             Gh_4_2.DrawImage(PicSt4_Szak5_Robo0_5.Image, CInt(ch_Teki1_1_Px(i) - 105 + 120 + ch_Teki1_1_Rt1_2(i) + 0.7 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 25 - 22 - 43, 240, 100)
+                            Gh_4_2.Dispose()
+                            matrix_4_2.Dispose()
 
                             Dim Gh_6_1 As Graphics
                             Dim matrix_6_1 As New System.Drawing.Drawing2D.Matrix
@@ -218,6 +248,8 @@ Partial Public Class Form1
                             Gh_6_1 = Graphics.FromImage(CanvasWork)
                             Gh_6_1.Transform = matrix_6_1
                             Gh_6_1.DrawImage(PicSt4_Szak5_Robo0_6.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 25 - 25, 60, 70)
+                            Gh_6_1.Dispose()
+                            matrix_6_1.Dispose()
 
                             Dim Gh_7_1 As Graphics
                             Dim matrix_7_1 As New System.Drawing.Drawing2D.Matrix
@@ -232,6 +264,8 @@ Partial Public Class Form1
                             ' below the part's top. With BkfCnt1_1 = 2 it is 18.8 by 32 px.
                             Gh_7_1.DrawImage(PicSt4_Szak5_Robo0_7_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 35 - 50 - ch_Teki1_1_Rt1_2(i) - 0.7 * ch_Teki1_1_Rt1_3(i) - 0.8 * ch_Teki1_1_Rt1_4(i) + 3 + 47 - 4.7 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 25 - 22 - 43 - 50 + 22 - 16 * ch_Teki1_1_BkfCnt1_1(i), CInt(9.4 * ch_Teki1_1_BkfCnt1_1(i)), 16 * ch_Teki1_1_BkfCnt1_1(i))
                             Gh_7_1.DrawImage(PicSt4_Szak5_Robo0_7.Image, CInt(ch_Teki1_1_Px(i) - 35 - 50 - ch_Teki1_1_Rt1_2(i) - 0.7 * ch_Teki1_1_Rt1_3(i) - 0.8 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 25 - 22 - 43 - 50, 100, 240)
+                            Gh_7_1.Dispose()
+                            matrix_7_1.Dispose()
 
                             Dim Gh_7_2 As Graphics
                             Dim matrix_7_2 As New System.Drawing.Drawing2D.Matrix
@@ -240,6 +274,8 @@ Partial Public Class Form1
                             Gh_7_2.Transform = matrix_7_2
                             Gh_7_2.DrawImage(PicSt4_Szak5_Robo0_7_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 35 + 50 + ch_Teki1_1_Rt1_2(i) + 0.7 * ch_Teki1_1_Rt1_3(i) + 0.8 * ch_Teki1_1_Rt1_4(i) + 3 + 47 - 4.7 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 25 - 22 - 43 - 50 + 22 - 16 * ch_Teki1_1_BkfCnt1_1(i), CInt(9.4 * ch_Teki1_1_BkfCnt1_1(i)), 16 * ch_Teki1_1_BkfCnt1_1(i))
                             Gh_7_2.DrawImage(PicSt4_Szak5_Robo0_7.Image, CInt(ch_Teki1_1_Px(i) - 35 + 50 + ch_Teki1_1_Rt1_2(i) + 0.7 * ch_Teki1_1_Rt1_3(i) + 0.8 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 25 - 22 - 43 - 50, 100, 240)
+                            Gh_7_2.Dispose()
+                            matrix_7_2.Dispose()
 
 
                         End If
@@ -266,6 +302,8 @@ Partial Public Class Form1
                             Else
                                 Gh_11.DrawImage(PicSzak7_Hou02.Image, ch_Teki1_1_Px(i) - 3, ch_Teki1_1_Py(i) - 19 + 54, 36, 64)
                             End If
+                            Gh_11.Dispose()
+                            matrix2.Dispose()
 
                         End If
 
@@ -288,6 +326,8 @@ Partial Public Class Form1
                             Else
                                 Gh_17.DrawImage(PicSzak7_Hou02.Image, ch_Teki1_1_Px(i) - 3, ch_Teki1_1_Py(i) - 19 + 54, 36, 64)
                             End If
+                            Gh_17.Dispose()
+                            matrix.Dispose()
                         End If
 
                         If i >= 28 And i <= 31 Then
@@ -296,20 +336,26 @@ Partial Public Class Form1
                             Dim Gh_17, Gh_18, Gh_19, Gh_20, Gh_21, Gh_22, Gh_23, Gh_24, Gh_25 As Graphics
                             Gh_17 = Graphics.FromImage(CanvasWork)
                             Gh_17.DrawImage(PicSt4_Szak7_Hou0_7.Image, CInt(ch_Teki1_1_Px(i) - 22 - 37 - 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 48 - 26 - 39, 74, 68)
+                            Gh_17.Dispose()
                             Gh_18 = Graphics.FromImage(CanvasWork)
                             Gh_18.DrawImage(PicSt4_Szak7_Hou0_7.Image, CInt(ch_Teki1_1_Px(i) - 22 + 37 + 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 48 - 26 - 39, 74, 68)
+                            Gh_18.Dispose()
 
                             Gh_19 = Graphics.FromImage(CanvasWork)
                             Gh_19.DrawImage(PicSt4_Szak7_Hou0_3.Image, CInt(ch_Teki1_1_Px(i) - 20 - 35 - 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 48 + 42, 70, 160)
+                            Gh_19.Dispose()
                             Gh_20 = Graphics.FromImage(CanvasWork)
                             Gh_20.DrawImage(PicSt4_Szak7_Hou0_3.Image, CInt(ch_Teki1_1_Px(i) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 48 + 42, 70, 160)
+                            Gh_20.Dispose()
 
                             Gh_21 = Graphics.FromImage(CanvasWork)
                             ' This flame and base are drawn without a transform, unlike slots
                             ' 20-27, so they do not turn.
                             Gh_21.DrawImage(PicSzak7_Hou01_Bkf00.Image, ch_Teki1_1_Px(i) + 2, ch_Teki1_1_Py(i) - 48 + 7 - 8 * ch_Teki1_1_BkfCnt1_1(i), 26, 8 * ch_Teki1_1_BkfCnt1_1(i))
+                            Gh_21.Dispose()
                             Gh_22 = Graphics.FromImage(CanvasWork)
                             Gh_22.DrawImage(PicSzak7_Hou00.Image, ch_Teki1_1_Px(i) - 22, ch_Teki1_1_Py(i) - 48, 74, 126)
+                            Gh_22.Dispose()
 
                             Gh_23 = Graphics.FromImage(CanvasWork)
                             ' The flame is centred on the middle of the 160-wide part (80 = 42 +
@@ -317,22 +363,30 @@ Partial Public Class Form1
                             ' below that part's top. It is drawn before the part, so the part
                             ' covers its base.
                             Gh_23.DrawImage(PicSt4_Szak7_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 65 - 80 - 0.8 * ch_Teki1_1_Rt1_2(i) - 2.7 * ch_Teki1_1_Rt1_3(i) + 42 + 38 - 3.8 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 32 - 18 * ch_Teki1_1_BkfCnt1_1(i), CInt(7.6 * ch_Teki1_1_BkfCnt1_1(i)), 18 * ch_Teki1_1_BkfCnt1_1(i))
+                            Gh_23.Dispose()
                             Gh_24 = Graphics.FromImage(CanvasWork)
                             Gh_24.DrawImage(PicSt4_Szak7_Hou0_6.Image, CInt(ch_Teki1_1_Px(i) - 65 - 80 - 0.8 * ch_Teki1_1_Rt1_2(i) - 2.7 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118, 160, 200)
+                            Gh_24.Dispose()
                             Gh_25 = Graphics.FromImage(CanvasWork)
                             Gh_25.DrawImage(PicSt4_Szak7_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 65 + 80 + 0.8 * ch_Teki1_1_Rt1_2(i) + 2.7 * ch_Teki1_1_Rt1_3(i) + 42 + 38 - 3.8 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 32 - 18 * ch_Teki1_1_BkfCnt1_1(i), CInt(7.6 * ch_Teki1_1_BkfCnt1_1(i)), 18 * ch_Teki1_1_BkfCnt1_1(i))
+                            Gh_25.Dispose()
                             Gh_25 = Graphics.FromImage(CanvasWork)
                             Gh_25.DrawImage(PicSt4_Szak7_Hou0_6.Image, CInt(ch_Teki1_1_Px(i) - 65 + 80 + 0.8 * ch_Teki1_1_Rt1_2(i) + 2.7 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118, 160, 200)
+                            Gh_25.Dispose()
 
                             Gh_25 = Graphics.FromImage(CanvasWork)
                             Gh_25.DrawImage(PicSt4_Szak7_Hou0_5.Image, CInt(ch_Teki1_1_Px(i) - 22 - 37 - 0.8 * ch_Teki1_1_Rt1_2(i) - 2.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 48 - 26 - 20, 74, 150)
+                            Gh_25.Dispose()
                             Gh_25 = Graphics.FromImage(CanvasWork)
                             Gh_25.DrawImage(PicSt4_Szak7_Hou0_5.Image, CInt(ch_Teki1_1_Px(i) - 22 + 37 + 0.8 * ch_Teki1_1_Rt1_2(i) + 2.6 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 48 - 26 - 20, 74, 150)
+                            Gh_25.Dispose()
 
                             Gh_25 = Graphics.FromImage(CanvasWork)
                             Gh_25.DrawImage(PicSt4_Szak7_Hou0_4.Image, CInt(ch_Teki1_1_Px(i) - 22 - 37 - 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 48 - 26, 74, 68)
+                            Gh_25.Dispose()
                             Gh_25 = Graphics.FromImage(CanvasWork)
                             Gh_25.DrawImage(PicSt4_Szak7_Hou0_4.Image, CInt(ch_Teki1_1_Px(i) - 22 + 37 + 0.8 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 48 - 26, 74, 68)
+                            Gh_25.Dispose()
 
                             Dim Gh_32_1 As Graphics
                             Dim matrix32_1 As New System.Drawing.Drawing2D.Matrix
@@ -349,6 +403,8 @@ Partial Public Class Form1
                             Else
                                 Gh_32_1.DrawImage(PicSt4_Szak7_Hou0_8.Image, ch_Teki1_1_Px(i) - 22, ch_Teki1_1_Py(i) - 19 + 46, 74, 92)
                             End If
+                            Gh_32_1.Dispose()
+                            matrix32_1.Dispose()
 
                             Dim Gh_32_2 As Graphics
                             Dim matrix32_2 As New System.Drawing.Drawing2D.Matrix
@@ -365,6 +421,8 @@ Partial Public Class Form1
                             Else
                                 Gh_32_2.DrawImage(PicSzak7_Hou02.Image, CInt(ch_Teki1_1_Px(i) - 65 - 80 - 0.8 * ch_Teki1_1_Rt1_2(i) - 2.7 * ch_Teki1_1_Rt1_3(i) + 43 + 19), ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 82 + 56, 36, 64)
                             End If
+                            Gh_32_2.Dispose()
+                            matrix32_2.Dispose()
 
                             Dim Gh_32_3 As Graphics
                             Dim matrix32_3 As New System.Drawing.Drawing2D.Matrix
@@ -379,6 +437,8 @@ Partial Public Class Form1
                             Else
                                 Gh_32_3.DrawImage(PicSzak7_Hou02.Image, CInt(ch_Teki1_1_Px(i) - 65 + 80 + 0.8 * ch_Teki1_1_Rt1_2(i) + 2.7 * ch_Teki1_1_Rt1_3(i) + 43 + 19), ch_Teki1_1_Py(i) - 48 - 26 - 20 - 118 + 82 + 56, 36, 64)
                             End If
+                            Gh_32_3.Dispose()
+                            matrix32_3.Dispose()
 
                         End If
 
@@ -394,6 +454,8 @@ Partial Public Class Form1
                             Gh_8_1 = Graphics.FromImage(CanvasWork)
                             Gh_8_1.Transform = matrix8_1
                             Gh_8_1.DrawImage(PicSt4_Szak6_Robo0_2.Image, CInt(ch_Teki1_1_Px(i) - 26 - 41 - 0.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 47 + 23 - 50 + 5 * ch_Teki1_1_Rt1_3(i), 82, 122)
+                            Gh_8_1.Dispose()
+                            matrix8_1.Dispose()
 
                             Dim Gh_8_2 As Graphics
                             Dim matrix8_2 As New System.Drawing.Drawing2D.Matrix
@@ -401,12 +463,16 @@ Partial Public Class Form1
                             Gh_8_2 = Graphics.FromImage(CanvasWork)
                             Gh_8_2.Transform = matrix8_2
                             Gh_8_2.DrawImage(PicSt4_Szak6_Robo0_3.Image, CInt(ch_Teki1_1_Px(i) - 26 + 41 + 0.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 47 + 23 - 50 + 5 * ch_Teki1_1_Rt1_3(i), 82, 122)
+                            Gh_8_2.Dispose()
+                            matrix8_2.Dispose()
 
                             Dim Gh_9, Gh_10 As Graphics
                             Gh_9 = Graphics.FromImage(CanvasWork)
                             Gh_9.DrawImage(PicSt4_Szak6_Robo0_1.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 47 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 60, 70)
+                            Gh_9.Dispose()
                             Gh_10 = Graphics.FromImage(CanvasWork)
                             Gh_10.DrawImage(PicSt4_Szak6_Robo0_1.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 47 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 60, 70)
+                            Gh_10.Dispose()
 
                             Dim Gh_17 As Graphics
                             Dim matrix3 As New System.Drawing.Drawing2D.Matrix
@@ -420,12 +486,16 @@ Partial Public Class Form1
                                 Gh_17.DrawImage(PicSt4_Szak6_Robo0_0_Bkf00.Image, ch_Teki1_1_Px(i) + 2, ch_Teki1_1_Py(i) - 25 + 37 - 10 * ch_Teki1_1_BkfCnt1_1(i), 26, 10 * ch_Teki1_1_BkfCnt1_1(i))
                             End If
                             Gh_17.DrawImage(PicSzak6.Image, ch_Teki1_1_Px(i) - 25, ch_Teki1_1_Py(i) - 25, 80, 80)
+                            Gh_17.Dispose()
+                            matrix3.Dispose()
 
                             Dim Gh_SpBakuhatuen1_1_0_MAX_2, Gh_SpBakuhatuen1_1_0_MAX_3 As Graphics
                             Gh_SpBakuhatuen1_1_0_MAX_2 = Graphics.FromImage(CanvasWork)
                             Gh_SpBakuhatuen1_1_0_MAX_2.DrawImage(PicSzak6.Image, ch_Teki1_1_Px(i) - 25 - 40 - ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 - 33, 80, 80)
+                            Gh_SpBakuhatuen1_1_0_MAX_2.Dispose()
                             Gh_SpBakuhatuen1_1_0_MAX_3 = Graphics.FromImage(CanvasWork)
                             Gh_SpBakuhatuen1_1_0_MAX_3.DrawImage(PicSzak6.Image, ch_Teki1_1_Px(i) - 25 + 40 + ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 - 33, 80, 80)
+                            Gh_SpBakuhatuen1_1_0_MAX_3.Dispose()
 
 
                             Dim Gh_13_1 As Graphics
@@ -438,6 +508,8 @@ Partial Public Class Form1
                             Gh_13_1 = Graphics.FromImage(CanvasWork)
                             Gh_13_1.Transform = matrix13_1
                             Gh_13_1.DrawImage(PicSt4_Szak6_Robo0_9.Image, CInt(ch_Teki1_1_Px(i) - 54 - 69 - ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 30), ch_Teki1_1_Py(i) - 25 - 33 - 32 + 52 + 31, 138, 158)
+                            Gh_13_1.Dispose()
+                            matrix13_1.Dispose()
 
                             Dim Gh_13_2 As Graphics
                             Dim matrix13_2 As New System.Drawing.Drawing2D.Matrix
@@ -445,12 +517,16 @@ Partial Public Class Form1
                             Gh_13_2 = Graphics.FromImage(CanvasWork)
                             Gh_13_2.Transform = matrix13_2
                             Gh_13_2.DrawImage(PicSt4_Szak6_Robo0_10.Image, CInt(ch_Teki1_1_Px(i) - 54 + 69 + ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 30), ch_Teki1_1_Py(i) - 25 - 33 - 32 + 52 + 31, 138, 158)
+                            Gh_13_2.Dispose()
+                            matrix13_2.Dispose()
 
                             Dim Gh_15, Gh_14 As Graphics
                             Gh_15 = Graphics.FromImage(CanvasWork)
                             Gh_15.DrawImage(PicSt4_Szak6_Robo0_8.Image, CInt(ch_Teki1_1_Px(i) - 5 - 20 - ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i) - 42), ch_Teki1_1_Py(i) - 25 - 33 - 32 + 52, 40, 80)
+                            Gh_15.Dispose()
                             Gh_14 = Graphics.FromImage(CanvasWork)
                             Gh_14.DrawImage(PicSt4_Szak6_Robo0_8.Image, CInt(ch_Teki1_1_Px(i) - 5 + 20 + ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i) + 42), ch_Teki1_1_Py(i) - 25 - 33 - 32 + 52, 40, 80)
+                            Gh_14.Dispose()
 
                             Dim Gh_10_1 As Graphics
                             Dim matrix10_1 As New System.Drawing.Drawing2D.Matrix
@@ -460,6 +536,8 @@ Partial Public Class Form1
                             Gh_10_1 = Graphics.FromImage(CanvasWork)
                             Gh_10_1.Transform = matrix10_1
                             Gh_10_1.DrawImage(PicSt4_Szak6_Robo0_5.Image, CInt(ch_Teki1_1_Px(i) - 65 - 80 - ch_Teki1_1_Rt1_2(i) - 3.1 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 25 - 33 - 32, 160, 80)
+                            Gh_10_1.Dispose()
+                            matrix10_1.Dispose()
 
                             Dim Gh_11_1 As Graphics
                             Dim matrix11_1 As New System.Drawing.Drawing2D.Matrix
@@ -467,6 +545,8 @@ Partial Public Class Form1
                             Gh_11_1 = Graphics.FromImage(CanvasWork)
                             Gh_11_1.Transform = matrix11_1
                             Gh_11_1.DrawImage(PicSt4_Szak6_Robo0_6.Image, CInt(ch_Teki1_1_Px(i) - 65 + 80 + ch_Teki1_1_Rt1_2(i) + 3.1 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 25 - 33 - 32, 160, 80)
+                            Gh_11_1.Dispose()
+                            matrix11_1.Dispose()
 
                             Dim Gh_11_2 As Graphics
                             Dim matrix11_2 As New System.Drawing.Drawing2D.Matrix
@@ -476,6 +556,8 @@ Partial Public Class Form1
                             Gh_11_2 = Graphics.FromImage(CanvasWork)
                             Gh_11_2.Transform = matrix11_2
                             Gh_11_2.DrawImage(PicSt4_Szak6_Robo0_4.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 25 - 20, 50, 60)
+                            Gh_11_2.Dispose()
+                            matrix11_2.Dispose()
 
                             Dim Gh_16 As Graphics
                             Dim matrix_16 As New System.Drawing.Drawing2D.Matrix
@@ -488,6 +570,8 @@ Partial Public Class Form1
                             Gh_16.Transform = matrix_16
                             Gh_16.DrawImage(PicSt4_Szak6_Robo0_7_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 30 - 45 - ch_Teki1_1_Rt1_2(i) - ch_Teki1_1_Rt1_3(i) + 19 + 26 - 2.6 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX + 93 - 20 * ch_Teki1_1_BkfCnt1_1(i), CInt(5.2 * ch_Teki1_1_BkfCnt1_1(i)), 20 * ch_Teki1_1_BkfCnt1_1(i))
                             Gh_16.DrawImage(PicSt4_Szak6_Robo0_7.Image, ch_Teki1_1_Px(i) - 30 - 45 - ch_Teki1_1_Rt1_2(i) - ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 90, 220)
+                            Gh_16.Dispose()
+                            matrix_16.Dispose()
 
                             Dim Gh_18 As Graphics
                             Dim matrix_18 As New System.Drawing.Drawing2D.Matrix
@@ -496,6 +580,8 @@ Partial Public Class Form1
                             Gh_18.Transform = matrix_18
                             Gh_18.DrawImage(PicSt4_Szak6_Robo0_7_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 30 + 45 + ch_Teki1_1_Rt1_2(i) + ch_Teki1_1_Rt1_3(i) + 19 + 26 - 2.6 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX + 93 - 20 * ch_Teki1_1_BkfCnt1_1(i), CInt(5.2 * ch_Teki1_1_BkfCnt1_1(i)), 20 * ch_Teki1_1_BkfCnt1_1(i))
                             Gh_18.DrawImage(PicSt4_Szak6_Robo0_7.Image, ch_Teki1_1_Px(i) - 30 + 45 + ch_Teki1_1_Rt1_2(i) + ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 90, 220)
+                            Gh_18.Dispose()
+                            matrix_18.Dispose()
 
 
                         End If
@@ -512,6 +598,8 @@ Partial Public Class Form1
                             Gh_2_1 = Graphics.FromImage(CanvasWork)
                             Gh_2_1.Transform = matrix2_1
                             Gh_2_1.DrawImage(PicSt4_Szak7_Robo0_2.Image, CInt(ch_Teki1_1_Px(i) - 23 - 38 - 1.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 33 + 45 - 50 + 5 * ch_Teki1_1_Rt1_3(i), 76, 110)
+                            Gh_2_1.Dispose()
+                            matrix2_1.Dispose()
 
                             Dim Gh_2_2 As Graphics
                             Dim matrix2_2 As New System.Drawing.Drawing2D.Matrix
@@ -519,25 +607,32 @@ Partial Public Class Form1
                             Gh_2_2 = Graphics.FromImage(CanvasWork)
                             Gh_2_2.Transform = matrix2_2
                             Gh_2_2.DrawImage(PicSt4_Szak7_Robo0_3.Image, CInt(ch_Teki1_1_Px(i) - 23 + 38 + 1.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 33 + 45 - 50 + 5 * ch_Teki1_1_Rt1_3(i), 76, 110)
+                            Gh_2_2.Dispose()
+                            matrix2_2.Dispose()
 
                             Dim Gh_3, Gh_4 As Graphics
                             Gh_3 = Graphics.FromImage(CanvasWork)
                             Gh_3.DrawImage(PicSt4_Szak7_Robo0_1.Image, CInt(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 33 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 60, 70)
+                            Gh_3.Dispose()
                             Gh_4 = Graphics.FromImage(CanvasWork)
                             Gh_4.DrawImage(PicSt4_Szak7_Robo0_1.Image, CInt(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 25 + 33 - 30 + 3 * ch_Teki1_1_Rt1_3(i), 60, 70)
+                            Gh_4.Dispose()
 
                             Dim Gh_4_1 As Graphics
                             Gh_4_1 = Graphics.FromImage(CanvasWork)
                             ' This is drawn with no transform after the parts above, so it covers
                             ' them where they overlap.
                             Gh_4_1.DrawImage(PicSzak7.Image, ch_Teki1_1_Px(i) - 22, ch_Teki1_1_Py(i) - 19, 74, 68)
+                            Gh_4_1.Dispose()
 
                             Dim Gh_4_2 As Graphics
                             Gh_4_2 = Graphics.FromImage(CanvasWork)
                             Gh_4_2.DrawImage(PicSt4_Szak7_Robo0_12.Image, CInt(ch_Teki1_1_Px(i) + 5 - 10 - ch_Teki1_1_Rt1_2(i) - 5.2 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 19 - 38 + 40, 20, 78)
+                            Gh_4_2.Dispose()
 
                             Gh_4_2 = Graphics.FromImage(CanvasWork)
                             Gh_4_2.DrawImage(PicSt4_Szak7_Robo0_12.Image, CInt(ch_Teki1_1_Px(i) + 5 + 10 + ch_Teki1_1_Rt1_2(i) + 5.2 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 19 - 38 + 40, 20, 78)
+                            Gh_4_2.Dispose()
 
                             Dim Gh5_2_1 As Graphics
                             Dim matrix5_2_1 As New System.Drawing.Drawing2D.Matrix
@@ -547,6 +642,8 @@ Partial Public Class Form1
                             Gh5_2_1 = Graphics.FromImage(CanvasWork)
                             Gh5_2_1.Transform = matrix5_2_1
                             Gh5_2_1.DrawImage(PicSt4_Szak7_Robo0_12.Image, CInt(ch_Teki1_1_Px(i) + 5 - 10 - ch_Teki1_1_Rt1_2(i) - 5.2 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 19 - 38 + 40 + 52, 20, 78)
+                            Gh5_2_1.Dispose()
+                            matrix5_2_1.Dispose()
 
 
                             Dim Gh5_2_2 As Graphics
@@ -555,13 +652,17 @@ Partial Public Class Form1
                             Gh5_2_2 = Graphics.FromImage(CanvasWork)
                             Gh5_2_2.Transform = matrix5_2_2
                             Gh5_2_2.DrawImage(PicSt4_Szak7_Robo0_12.Image, CInt(ch_Teki1_1_Px(i) + 5 + 10 + ch_Teki1_1_Rt1_2(i) + 5.2 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 19 - 38 + 40 + 52, 20, 78)
+                            Gh5_2_2.Dispose()
+                            matrix5_2_2.Dispose()
 
 
                             Dim Gh_5 As Graphics
                             Gh_5 = Graphics.FromImage(CanvasWork)
                             Gh_5.DrawImage(PicSzak7.Image, ch_Teki1_1_Px(i) - 22 - 37 - ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 19 - 38, 74, 68)
+                            Gh_5.Dispose()
                             Gh_5 = Graphics.FromImage(CanvasWork)
                             Gh_5.DrawImage(PicSzak7.Image, ch_Teki1_1_Px(i) - 22 + 37 + ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 19 - 38, 74, 68)
+                            Gh_5.Dispose()
 
                             Dim Gh5_1 As Graphics
                             Dim matrix5_1 As New System.Drawing.Drawing2D.Matrix
@@ -575,6 +676,8 @@ Partial Public Class Form1
                             Gh5_1.DrawImage(PicSt4_Szak7_Robo0_4_Bkf00.Image, ch_Teki1_1_Px(i) + 1, ch_Teki1_1_Py(i) - 19 - 58 + 11 - 8 * ch_Teki1_1_BkfCnt1_1(i), 28, 8 * ch_Teki1_1_BkfCnt1_1(i))
                             Gh5_1.DrawImage(PicSt4_Szak7_Robo0_4.Image, ch_Teki1_1_Px(i) - 20, ch_Teki1_1_Py(i) - 19 - 58, 70, 80)
                             Gh5_1.DrawImage(PicSt4_Szak7_Robo0_5.Image, ch_Teki1_1_Px(i) - 16, ch_Teki1_1_Py(i) - 19 - 58 - 31, 62, 74)
+                            Gh5_1.Dispose()
+                            matrix5_1.Dispose()
 
                             Dim Gh_5_1 As Graphics
                             Dim matrix7_1 As New System.Drawing.Drawing2D.Matrix
@@ -584,6 +687,8 @@ Partial Public Class Form1
                             Gh_5_1 = Graphics.FromImage(CanvasWork)
                             Gh_5_1.Transform = matrix7_1
                             Gh_5_1.DrawImage(PicSt4_Szak7_Robo0_11.Image, CInt(ch_Teki1_1_Px(i) - 35 - 50 - ch_Teki1_1_Rt1_2(i) - 6.2 * ch_Teki1_1_Rt1_3(i) - 4.2 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 19 - 38 - 54 - 1 + 43 + 60, 100, 250)
+                            Gh_5_1.Dispose()
+                            matrix7_1.Dispose()
 
                             Dim Gh_6_1 As Graphics
                             Dim matrix6_1 As New System.Drawing.Drawing2D.Matrix
@@ -591,14 +696,18 @@ Partial Public Class Form1
                             Gh_6_1 = Graphics.FromImage(CanvasWork)
                             Gh_6_1.Transform = matrix6_1
                             Gh_6_1.DrawImage(PicSt4_Szak7_Robo0_11.Image, CInt(ch_Teki1_1_Px(i) - 35 + 50 + ch_Teki1_1_Rt1_2(i) + 6.2 * ch_Teki1_1_Rt1_3(i) + 4.2 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 19 - 38 - 54 - 1 + 43 + 60, 100, 250)
+                            Gh_6_1.Dispose()
+                            matrix6_1.Dispose()
 
                             Dim Gh_6_2_1 As Graphics
                             Gh_6_2_1 = Graphics.FromImage(CanvasWork)
                             Gh_6_2_1.DrawImage(PicSt4_Szak7_Robo0_10.Image, CInt(ch_Teki1_1_Px(i) - 22 - 37 - ch_Teki1_1_Rt1_2(i) - 6.2 * ch_Teki1_1_Rt1_3(i) - 5.4 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 19 - 38 - 54 - 1 + 43, 74, 150)
+                            Gh_6_2_1.Dispose()
 
                             Dim Gh_6_2_2 As Graphics
                             Gh_6_2_2 = Graphics.FromImage(CanvasWork)
                             Gh_6_2_2.DrawImage(PicSt4_Szak7_Robo0_10.Image, CInt(ch_Teki1_1_Px(i) - 22 + 37 + ch_Teki1_1_Rt1_2(i) + 6.2 * ch_Teki1_1_Rt1_3(i) + 5.4 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 19 - 38 - 54 - 1 + 43, 74, 150)
+                            Gh_6_2_2.Dispose()
 
                             Dim Gh_7_1 As Graphics
                             Dim matrix7_1_1 As New System.Drawing.Drawing2D.Matrix
@@ -608,6 +717,8 @@ Partial Public Class Form1
                             Gh_7_1 = Graphics.FromImage(CanvasWork)
                             Gh_7_1.Transform = matrix7_1_1
                             Gh_7_1.DrawImage(PicSt4_Szak7_Robo0_8.Image, CInt(ch_Teki1_1_Px(i) - 60 - 75 - ch_Teki1_1_Rt1_2(i) - 6.2 * ch_Teki1_1_Rt1_3(i) - 4.2 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 19 - 38 - 54 - 1, 150, 74)
+                            Gh_7_1.Dispose()
+                            matrix7_1_1.Dispose()
 
                             Dim Gh_7_1_1 As Graphics
                             Dim matrix7_2_1 As New System.Drawing.Drawing2D.Matrix
@@ -615,12 +726,16 @@ Partial Public Class Form1
                             Gh_7_1_1 = Graphics.FromImage(CanvasWork)
                             Gh_7_1_1.Transform = matrix7_2_1
                             Gh_7_1_1.DrawImage(PicSt4_Szak7_Robo0_9.Image, CInt(ch_Teki1_1_Px(i) - 60 + 75 + ch_Teki1_1_Rt1_2(i) + 6.2 * ch_Teki1_1_Rt1_3(i) + 4.2 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 19 - 38 - 54 - 1, 150, 74)
+                            Gh_7_1_1.Dispose()
+                            matrix7_2_1.Dispose()
 
                             Dim Gh_7_1_2 As Graphics
                             Gh_7_1_2 = Graphics.FromImage(CanvasWork)
                             Gh_7_1_2.DrawImage(PicSt4_Szak7_Robo0_6.Image, CInt(ch_Teki1_1_Px(i) - 22 - 37 - ch_Teki1_1_Rt1_2(i) - 6.2 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 19 - 38 - 54, 74, 150)
+                            Gh_7_1_2.Dispose()
                             Gh_7_1_2 = Graphics.FromImage(CanvasWork)
                             Gh_7_1_2.DrawImage(PicSt4_Szak7_Robo0_6.Image, CInt(ch_Teki1_1_Px(i) - 22 + 37 + ch_Teki1_1_Rt1_2(i) + 6.2 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 19 - 38 - 54, 74, 150)
+                            Gh_7_1_2.Dispose()
 
                             Dim Gh_7_1_3, Gh_7_1_4 As Graphics
                             Dim matrix7_1_3 As New System.Drawing.Drawing2D.Matrix
@@ -633,6 +748,8 @@ Partial Public Class Form1
                             Gh_7_1_3.Transform = matrix7_1_3
                             Gh_7_1_3.DrawImage(PicSt4_Szak7_Robo0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 22 - 37 - ch_Teki1_1_Rt1_2(i) - 1.3 * ch_Teki1_1_Rt1_3(i) + 31 + 27), ch_Teki1_1_Py(i) - 19 - 38 - 112 + 26 - 9 * ch_Teki1_1_BkfCnt1_1(i), 12, 9 * ch_Teki1_1_BkfCnt1_1(i))
                             Gh_7_1_3.DrawImage(PicSt4_Szak7_Robo0_6.Image, CInt(ch_Teki1_1_Px(i) - 22 - 37 - ch_Teki1_1_Rt1_2(i) - 1.3 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 19 - 38 - 112, 74, 150)
+                            Gh_7_1_3.Dispose()
+                            matrix7_1_3.Dispose()
 
                             Dim matrix7_2_3 As New System.Drawing.Drawing2D.Matrix
                             matrix7_2_3.RotateAt(0.8 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 22 + 37 + ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i) + 37, ch_Teki1_1_Py(i) - 19 - 38 - 112 + 75))
@@ -640,6 +757,8 @@ Partial Public Class Form1
                             Gh_7_1_4.Transform = matrix7_2_3
                             Gh_7_1_4.DrawImage(PicSt4_Szak7_Robo0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 22 + 37 + ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i) + 31 - 27), ch_Teki1_1_Py(i) - 19 - 38 - 112 + 26 - 9 * ch_Teki1_1_BkfCnt1_1(i), 12, 9 * ch_Teki1_1_BkfCnt1_1(i))
                             Gh_7_1_4.DrawImage(PicSt4_Szak7_Robo0_6.Image, CInt(ch_Teki1_1_Px(i) - 22 + 37 + ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 19 - 38 - 112, 74, 150)
+                            Gh_7_1_4.Dispose()
+                            matrix7_2_3.Dispose()
 
                             Dim Gh_7_1_5_1, Gh_7_1_5_2 As Graphics
                             Dim matrix7_1_5 As New System.Drawing.Drawing2D.Matrix
@@ -652,6 +771,8 @@ Partial Public Class Form1
                             Gh_7_1_5_1.Transform = matrix7_1_5
                             Gh_7_1_5_1.DrawImage(PicSt4_Szak7_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 55 - 70 - ch_Teki1_1_Rt1_2(i) - 1.3 * ch_Teki1_1_Rt1_3(i) - 2.5 * ch_Teki1_1_Rt1_4(i) + 32 + 38 - 3.8 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 19 - 38 - 112 - 130 + 47 - 19 * ch_Teki1_1_BkfCnt1_1(i), CInt(7.6 * ch_Teki1_1_BkfCnt1_1(i)), 19 * ch_Teki1_1_BkfCnt1_1(i))
                             Gh_7_1_5_1.DrawImage(PicSt4_Szak7_Robo0_7.Image, CInt(ch_Teki1_1_Px(i) - 55 - 70 - ch_Teki1_1_Rt1_2(i) - 1.3 * ch_Teki1_1_Rt1_3(i) - 2.5 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 19 - 38 - 112 - 130, 140, 250)
+                            Gh_7_1_5_1.Dispose()
+                            matrix7_1_5.Dispose()
 
                             Dim matrix7_2_5_2 As New System.Drawing.Drawing2D.Matrix
                             matrix7_2_5_2.RotateAt(1.5 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 55 + 70 + ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i) + 2.5 * ch_Teki1_1_Rt1_4(i) + 70, ch_Teki1_1_Py(i) - 19 - 38 - 112 - 130 + 125))
@@ -659,6 +780,8 @@ Partial Public Class Form1
                             Gh_7_1_5_2.Transform = matrix7_2_5_2
                             Gh_7_1_5_2.DrawImage(PicSt4_Szak7_Hou0_6_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 55 + 70 + ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i) + 2.5 * ch_Teki1_1_Rt1_4(i) + 32 + 38 - 3.8 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 19 - 38 - 112 - 130 + 47 - 19 * ch_Teki1_1_BkfCnt1_1(i), CInt(7.6 * ch_Teki1_1_BkfCnt1_1(i)), 19 * ch_Teki1_1_BkfCnt1_1(i))
                             Gh_7_1_5_2.DrawImage(PicSt4_Szak7_Robo0_7.Image, CInt(ch_Teki1_1_Px(i) - 55 + 70 + ch_Teki1_1_Rt1_2(i) + 1.3 * ch_Teki1_1_Rt1_3(i) + 2.5 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 19 - 38 - 112 - 130, 140, 250)
+                            Gh_7_1_5_2.Dispose()
+                            matrix7_2_5_2.Dispose()
 
                         End If
                         ' Slot 56 is drawn by DisplayTeki_56_St4, which receives the canvas and

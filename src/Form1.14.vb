@@ -7,6 +7,7 @@ Partial Public Class Form1
     ''' changes which part shows on top.
     ''' </summary>
     Private Sub DisplayTeki_0_56_St5(ByVal CanvasWork As Bitmap)
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
         ' For any other m_Back_No the method returns without drawing anything.
         If m_Back_No = 5 Then '第五面(0面相当)の場合
@@ -30,7 +31,7 @@ Partial Public Class Form1
                             Dim Grp As Graphics = Nothing
                             ' Graphics.FromImage returns a new Graphics with an identity
                             ' transform, so this rotation reaches only what is drawn through Grp.
-                            ' Parts drawn through their own FromImage call are never rotated.
+                            ' Parts drawn through g are never rotated.
                             Dim Mat As New System.Drawing.Drawing2D.Matrix '画像の変形のためのMatrixオブジェクトの作成
                             ' RotateAt takes degrees and turns clockwise on screen, because y
                             ' grows downward. The pivot (Px + 15, Py + 15) is the centre of the
@@ -68,6 +69,8 @@ Partial Public Class Form1
                             ' and this one on Px + 39, each 24 px from the board centre at Px +
                             ' 15.
                             Grp.DrawImage(PicSt5_Szak1_Op0_3.Image, ch_Teki1_1_Px(Num) - 1 + 16 + 8, ch_Teki1_1_Py(Num) - 15 - 50, 32, 68) '服
+                            Grp.Dispose()
+                            Mat.Dispose()
 
                         End If
 
@@ -81,18 +84,18 @@ Partial Public Class Form1
                             ' offset below reads Rt1_2, Rt1_3 and Rt1_10 as they stand after those
                             ' calls.
                             Teki1_1_Kaihei9_10(Num) '蘇生開放（足開放）-002-09-10
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 - 86, 50, 120)
+                            g.DrawImage(PicSt5_Szak1_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 - 86, 50, 120)
                             ' The arms move apart by 0.5 * Rt1_2 each and stay centred on Px + 15.
                             ' Rt1_2 = 20 pushes each arm 10 px outward.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 - 86, 50, 120)
+                            g.DrawImage(PicSt5_Szak1_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 - 86, 50, 120)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 + 25, 50, 120)
+                            g.DrawImage(PicSt5_Szak1_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 + 25, 50, 120)
                             ' The legs use the same spread as the arms but are driven by Rt1_3.
                             ' They sit 111 px lower than the arms (Py + 10 against Py - 101).
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 + 25, 50, 120)
+                            g.DrawImage(PicSt5_Szak1_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 + 25, 50, 120)
 
                             '胴体
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Op0_0_Bkf00.Image, _
+                            g.DrawImage(PicSt5_Szak1_Op0_0_Bkf00.Image, _
                             New Rectangle(New Point(ch_Teki1_1_Px(Num) + 4, ch_Teki1_1_Py(Num) - 15 + 25 - 9 * ch_Teki1_1_BkfCnt1_1(Num)), New Size(22, 9 * ch_Teki1_1_BkfCnt1_1(Num))), _
                             New Rectangle(New Point(0, 0), New Size(28, 44)), GraphicsUnit.Pixel)
 
@@ -137,6 +140,8 @@ Partial Public Class Form1
                             Else
                                 Grp.DrawImage(PicSt5_Szak1_Hou0_3.Image, ch_Teki1_1_Px(Num) - 5, ch_Teki1_1_Py(Num) - 15 + 50, 40, 70) '服
                             End If
+                            Grp.Dispose()
+                            Mat.Dispose()
 
                         End If
 
@@ -148,52 +153,52 @@ Partial Public Class Form1
                             Teki1_1_Kaihei2_8(Num) '蘇生開放(腕開放)-002-02-08
 
                             '両肩
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_2.Image, CInt(ch_Teki1_1_Px(Num) - 34 - 49 - 0.5 * ch_Teki1_1_Rt1_2(Num) - 0.8 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 + 39 + 25 - 50 + 5 * ch_Teki1_1_Rt1_3(Num), 98, 108)
+                            g.DrawImage(PicSt5_Szak1_Robo0_2.Image, CInt(ch_Teki1_1_Px(Num) - 34 - 49 - 0.5 * ch_Teki1_1_Rt1_2(Num) - 0.8 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 + 39 + 25 - 50 + 5 * ch_Teki1_1_Rt1_3(Num), 98, 108)
                             ' Mirrors the left shoulder about Px + 15. Both shoulders move down 5
                             ' px per Rt1_3 step. Each also moves outward by 0.5 * Rt1_2 + 0.8 *
                             ' Rt1_3.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_3.Image, CInt(ch_Teki1_1_Px(Num) - 34 + 49 + 0.5 * ch_Teki1_1_Rt1_2(Num) + 0.8 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 + 39 + 25 - 50 + 5 * ch_Teki1_1_Rt1_3(Num), 98, 108)
+                            g.DrawImage(PicSt5_Szak1_Robo0_3.Image, CInt(ch_Teki1_1_Px(Num) - 34 + 49 + 0.5 * ch_Teki1_1_Rt1_2(Num) + 0.8 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 + 39 + 25 - 50 + 5 * ch_Teki1_1_Rt1_3(Num), 98, 108)
 
                             '前足
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_1.Image, CInt(ch_Teki1_1_Px(Num) - 15 - 30 - 0.5 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 + 39 - 30 + 3 * ch_Teki1_1_Rt1_3(Num), 50, 60)
+                            g.DrawImage(PicSt5_Szak1_Robo0_1.Image, CInt(ch_Teki1_1_Px(Num) - 15 - 30 - 0.5 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 + 39 - 30 + 3 * ch_Teki1_1_Rt1_3(Num), 50, 60)
                             ' The front legs drop 3 px per Rt1_3 step, slower than the shoulders'
                             ' 5.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_1.Image, CInt(ch_Teki1_1_Px(Num) - 15 + 30 + 0.5 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 + 39 - 30 + 3 * ch_Teki1_1_Rt1_3(Num), 50, 60)
+                            g.DrawImage(PicSt5_Szak1_Robo0_1.Image, CInt(ch_Teki1_1_Px(Num) - 15 + 30 + 0.5 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 + 39 - 30 + 3 * ch_Teki1_1_Rt1_3(Num), 50, 60)
 
                             '座席とセーラー服　胴体
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak1.Image, ch_Teki1_1_Px(Num) - 15, ch_Teki1_1_Py(Num) - 15, 60, 60)
+                            g.DrawImage(PicSzak1.Image, ch_Teki1_1_Px(Num) - 15, ch_Teki1_1_Py(Num) - 15, 60, 60)
 
                             '後ろのペタン足
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_4.Image, CInt(ch_Teki1_1_Px(Num) - 15 - 30 - 1.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 - 72, 60, 120)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_4.Image, CInt(ch_Teki1_1_Px(Num) - 15 + 30 + 1.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 - 72, 60, 120)
+                            g.DrawImage(PicSt5_Szak1_Robo0_4.Image, CInt(ch_Teki1_1_Px(Num) - 15 - 30 - 1.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 - 72, 60, 120)
+                            g.DrawImage(PicSt5_Szak1_Robo0_4.Image, CInt(ch_Teki1_1_Px(Num) - 15 + 30 + 1.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 - 72, 60, 120)
 
                             '後ろのくつした
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_11.Image, CInt(ch_Teki1_1_Px(Num) - 19 - 34 - 1.6 * ch_Teki1_1_Rt1_2(Num) - 68 - 24), ch_Teki1_1_Py(Num) - 15 - 72 + 3 + 32 + 50, 68, 204)
+                            g.DrawImage(PicSt5_Szak1_Robo0_11.Image, CInt(ch_Teki1_1_Px(Num) - 19 - 34 - 1.6 * ch_Teki1_1_Rt1_2(Num) - 68 - 24), ch_Teki1_1_Py(Num) - 15 - 72 + 3 + 32 + 50, 68, 204)
                             ' The socks sit 24 px further out and 50 px lower than the shorts
                             ' pieces drawn next. The shorts paint over the socks where they
                             ' overlap.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_12.Image, CInt(ch_Teki1_1_Px(Num) - 19 + 34 + 1.6 * ch_Teki1_1_Rt1_2(Num) + 68 + 24), ch_Teki1_1_Py(Num) - 15 - 72 + 3 + 32 + 50, 68, 204)
+                            g.DrawImage(PicSt5_Szak1_Robo0_12.Image, CInt(ch_Teki1_1_Px(Num) - 19 + 34 + 1.6 * ch_Teki1_1_Rt1_2(Num) + 68 + 24), ch_Teki1_1_Py(Num) - 15 - 72 + 3 + 32 + 50, 68, 204)
 
                             '後ろのパンツ
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_9.Image, CInt(ch_Teki1_1_Px(Num) - 19 - 34 - 1.6 * ch_Teki1_1_Rt1_2(Num) - 68), ch_Teki1_1_Py(Num) - 15 - 72 + 3 + 32, 68, 140)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_10.Image, CInt(ch_Teki1_1_Px(Num) - 19 + 34 + 1.6 * ch_Teki1_1_Rt1_2(Num) + 68), ch_Teki1_1_Py(Num) - 15 - 72 + 3 + 32, 68, 140)
+                            g.DrawImage(PicSt5_Szak1_Robo0_9.Image, CInt(ch_Teki1_1_Px(Num) - 19 - 34 - 1.6 * ch_Teki1_1_Rt1_2(Num) - 68), ch_Teki1_1_Py(Num) - 15 - 72 + 3 + 32, 68, 140)
+                            g.DrawImage(PicSt5_Szak1_Robo0_10.Image, CInt(ch_Teki1_1_Px(Num) - 19 + 34 + 1.6 * ch_Teki1_1_Rt1_2(Num) + 68), ch_Teki1_1_Py(Num) - 15 - 72 + 3 + 32, 68, 140)
 
                             '背もたれ
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_5.Image, CInt(ch_Teki1_1_Px(Num) - 105 - 120 - 1.6 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 - 72 + 3, 240, 80)
+                            g.DrawImage(PicSt5_Szak1_Robo0_5.Image, CInt(ch_Teki1_1_Px(Num) - 105 - 120 - 1.6 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 - 72 + 3, 240, 80)
                             ' The backrest halves are 240 wide and centred on Px - 105 and Px +
                             ' 135, which is 120 px either side of Px + 15 before the 1.6 * Rt1_2
                             ' spread.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_6.Image, CInt(ch_Teki1_1_Px(Num) - 105 + 120 + 1.6 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 - 72 + 3, 240, 80)
+                            g.DrawImage(PicSt5_Szak1_Robo0_6.Image, CInt(ch_Teki1_1_Px(Num) - 105 + 120 + 1.6 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 15 - 72 + 3, 240, 80)
 
                             '前髪
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_7.Image, ch_Teki1_1_Px(Num) - 10, ch_Teki1_1_Py(Num) - 15 - 37, 50, 60)
+                            g.DrawImage(PicSt5_Szak1_Robo0_7.Image, ch_Teki1_1_Px(Num) - 10, ch_Teki1_1_Py(Num) - 15 - 37, 50, 60)
 
                             '髪飾り
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_8.Image, CInt(ch_Teki1_1_Px(Num) - 30 - 45 - 1.6 * ch_Teki1_1_Rt1_2(Num) - 1.8 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 - 72 + 3 - 138, 90, 300)
+                            g.DrawImage(PicSt5_Szak1_Robo0_8.Image, CInt(ch_Teki1_1_Px(Num) - 30 - 45 - 1.6 * ch_Teki1_1_Rt1_2(Num) - 1.8 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 - 72 + 3 - 138, 90, 300)
                             ' The hair pieces are the tallest parts of this figure (300) and start
                             ' at Py - 222. They are drawn last, so they lie over everything else
                             ' on it.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Robo0_8.Image, CInt(ch_Teki1_1_Px(Num) - 30 + 45 + 1.6 * ch_Teki1_1_Rt1_2(Num) + 1.8 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 - 72 + 3 - 138, 90, 300)
+                            g.DrawImage(PicSt5_Szak1_Robo0_8.Image, CInt(ch_Teki1_1_Px(Num) - 30 + 45 + 1.6 * ch_Teki1_1_Rt1_2(Num) + 1.8 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 15 - 72 + 3 - 138, 90, 300)
 
                         End If
 
@@ -202,20 +207,20 @@ Partial Public Class Form1
                         If Num >= 16 And Num <= 19 Then 'ステージ05ザコの場合
 
                             '胴体　ステージ05(0面相当)専用パーツ
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Op0_0_Bkf00.Image, _
+                            g.DrawImage(PicSt5_Szak1_Op0_0_Bkf00.Image, _
                             New Rectangle(New Point(ch_Teki1_1_Px(Num) + 4, ch_Teki1_1_Py(Num) - 15 + 25 - 9 * ch_Teki1_1_BkfCnt1_1(Num)), New Size(22, 9 * ch_Teki1_1_BkfCnt1_1(Num))), _
                             New Rectangle(New Point(0, 0), New Size(28, 44)), GraphicsUnit.Pixel)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak1.Image, ch_Teki1_1_Px(Num) - 15, ch_Teki1_1_Py(Num) - 15, 60, 60)
+                            g.DrawImage(PicSzak1.Image, ch_Teki1_1_Px(Num) - 15, ch_Teki1_1_Py(Num) - 15, 60, 60)
 
                             If ch_Teki1_1_Py(Num) >= 80 And ch_Teki1_1_Py(Num) <= B480 - 100 Then
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Hou0_3.Image, ch_Teki1_1_Px(Num) - 5, ch_Teki1_1_Py(Num) - 15 + 50 - Rnd.Next(12), 40, 70) '服
+                                g.DrawImage(PicSt5_Szak1_Hou0_3.Image, ch_Teki1_1_Px(Num) - 5, ch_Teki1_1_Py(Num) - 15 + 50 - Rnd.Next(12), 40, 70) '服
                             Else
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Hou0_3.Image, ch_Teki1_1_Px(Num) - 5, ch_Teki1_1_Py(Num) - 15 + 50, 40, 70) '服
+                                g.DrawImage(PicSt5_Szak1_Hou0_3.Image, ch_Teki1_1_Px(Num) - 5, ch_Teki1_1_Py(Num) - 15 + 50, 40, 70) '服
                             End If
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Op0_2.Image, ch_Teki1_1_Px(Num) - 1 - 16 - 8, ch_Teki1_1_Py(Num) - 15 - 50, 32, 68) '服
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak1_Op0_3.Image, ch_Teki1_1_Px(Num) - 1 + 16 + 8, ch_Teki1_1_Py(Num) - 15 - 50, 32, 68) '服
+                            g.DrawImage(PicSt5_Szak1_Op0_2.Image, ch_Teki1_1_Px(Num) - 1 - 16 - 8, ch_Teki1_1_Py(Num) - 15 - 50, 32, 68) '服
+                            g.DrawImage(PicSt5_Szak1_Op0_3.Image, ch_Teki1_1_Px(Num) - 1 + 16 + 8, ch_Teki1_1_Py(Num) - 15 - 50, 32, 68) '服
 
                         End If
 
@@ -245,6 +250,8 @@ Partial Public Class Form1
 
                             Grp.DrawImage(PicSt5_Szak1_Op0_2.Image, ch_Teki1_1_Px(Num) - 1 - 16 - 8, ch_Teki1_1_Py(Num) - 15 - 50, 32, 68) '服
                             Grp.DrawImage(PicSt5_Szak1_Op0_3.Image, ch_Teki1_1_Px(Num) - 1 + 16 + 8, ch_Teki1_1_Py(Num) - 15 - 50, 32, 68) '服
+                            Grp.Dispose()
+                            Mat.Dispose()
 
                         End If
 
@@ -273,6 +280,8 @@ Partial Public Class Form1
 
                             Grp.DrawImage(PicSt5_Szak1_Op0_2.Image, ch_Teki1_1_Px(Num) - 1 - 16 - 8, ch_Teki1_1_Py(Num) - 15 - 50, 32, 68) '服
                             Grp.DrawImage(PicSt5_Szak1_Op0_3.Image, ch_Teki1_1_Px(Num) - 1 + 16 + 8, ch_Teki1_1_Py(Num) - 15 - 50, 32, 68) '服
+                            Grp.Dispose()
+                            Mat.Dispose()
 
                         End If
 
@@ -284,8 +293,8 @@ Partial Public Class Form1
                             Teki1_1_Kaihei9_10(Num) '蘇生開放（足開放）-002-09-10
 
                             '脚
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Tzak2_Sfs0_4.Image, ch_Teki1_1_Px(Num) - 84, ch_Teki1_1_Py(Num) - 65 - 85, 198, 198)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Tzak2_Sfs0_0.Image, ch_Teki1_1_Px(Num) - 72, ch_Teki1_1_Py(Num) - 65, 174, 160)
+                            g.DrawImage(PicSt5_Tzak2_Sfs0_4.Image, ch_Teki1_1_Px(Num) - 84, ch_Teki1_1_Py(Num) - 65 - 85, 198, 198)
+                            g.DrawImage(PicSt5_Tzak2_Sfs0_0.Image, ch_Teki1_1_Px(Num) - 72, ch_Teki1_1_Py(Num) - 65, 174, 160)
 
                             Dim Grp1 As Graphics = Nothing
                             Dim Mat1 As New System.Drawing.Drawing2D.Matrix '画像の変形のためのMatrixオブジェクトの作成
@@ -297,6 +306,8 @@ Partial Public Class Form1
                             Grp1.Transform = Mat1
 
                             Grp1.DrawImage(PicSt5_Tzak2_Sfs0_1.Image, ch_Teki1_1_Px(Num) - 3 - 18 - 6, ch_Teki1_1_Py(Num) - 65 + 127, 36, 212)
+                            Grp1.Dispose()
+                            Mat1.Dispose()
 
 
 
@@ -309,13 +320,15 @@ Partial Public Class Form1
                             Grp2.Transform = Mat2
 
                             Grp2.DrawImage(PicSt5_Tzak2_Sfs0_2.Image, ch_Teki1_1_Px(Num) - 3 + 18 + 6, ch_Teki1_1_Py(Num) - 65 + 127, 36, 212)
+                            Grp2.Dispose()
+                            Mat2.Dispose()
 
 
                             '体
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Tzak2_Sfs0_3.Image, ch_Teki1_1_Px(Num) - 27, ch_Teki1_1_Py(Num) - 65 - 164, 84, 212)
+                            g.DrawImage(PicSt5_Tzak2_Sfs0_3.Image, ch_Teki1_1_Px(Num) - 27, ch_Teki1_1_Py(Num) - 65 - 164, 84, 212)
                             ' The same image as the first leg piece is drawn again 65 px higher,
                             ' this time on top of both swinging legs.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Tzak2_Sfs0_4.Image, ch_Teki1_1_Px(Num) - 84, ch_Teki1_1_Py(Num) - 65 - 150, 198, 198)
+                            g.DrawImage(PicSt5_Tzak2_Sfs0_4.Image, ch_Teki1_1_Px(Num) - 84, ch_Teki1_1_Py(Num) - 65 - 150, 198, 198)
 
                         End If
 
@@ -323,7 +336,7 @@ Partial Public Class Form1
 
                             '体
                             Teki1_1_Kaihei9_10(Num) '蘇生開放（足開放）-002-09-10
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Tzak2_Sfs1_0.Image, ch_Teki1_1_Px(Num) - 35, ch_Teki1_1_Py(Num) - 55, 100, 140)
+                            g.DrawImage(PicSt5_Tzak2_Sfs1_0.Image, ch_Teki1_1_Px(Num) - 35, ch_Teki1_1_Py(Num) - 55, 100, 140)
 
                             '右腕
                             Dim Grp As Graphics = Nothing
@@ -335,18 +348,20 @@ Partial Public Class Form1
                             Grp.Transform = Mat
 
                             Grp.DrawImage(PicSt5_Tzak2_Sfs1_1.Image, ch_Teki1_1_Px(Num) - 9, ch_Teki1_1_Py(Num) - 55 + 96, 48, 210)
+                            Grp.Dispose()
+                            Mat.Dispose()
 
                             ' These two pieces are drawn unrotated after the arm, so they cover
                             ' its upper end.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Tzak2_Sfs0_3.Image, ch_Teki1_1_Px(Num) - 27, ch_Teki1_1_Py(Num) - 55 - 182, 84, 212)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Tzak2_Sfs1_2.Image, ch_Teki1_1_Px(Num) - 46, ch_Teki1_1_Py(Num) - 55 - 178, 122, 210)
+                            g.DrawImage(PicSt5_Tzak2_Sfs0_3.Image, ch_Teki1_1_Px(Num) - 27, ch_Teki1_1_Py(Num) - 55 - 182, 84, 212)
+                            g.DrawImage(PicSt5_Tzak2_Sfs1_2.Image, ch_Teki1_1_Px(Num) - 46, ch_Teki1_1_Py(Num) - 55 - 178, 122, 210)
                         End If
 
                         If Num >= 33 And Num <= 35 Then 'ステージ05物体　丸揃２の火球持ち（左向き）の場合
 
                             '体
                             Teki1_1_Kaihei9_10(Num) '蘇生開放（足開放）-002-09-10
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Tzak2_Sfs1_0.Image, ch_Teki1_1_Px(Num) - 35, ch_Teki1_1_Py(Num) - 55, 100, 140)
+                            g.DrawImage(PicSt5_Tzak2_Sfs1_0.Image, ch_Teki1_1_Px(Num) - 35, ch_Teki1_1_Py(Num) - 55, 100, 140)
 
                             '右腕
                             Dim Grp As Graphics = Nothing
@@ -358,9 +373,11 @@ Partial Public Class Form1
                             Grp.Transform = Mat
 
                             Grp.DrawImage(PicSt5_Tzak2_Sfs1_1.Image, ch_Teki1_1_Px(Num) - 9, ch_Teki1_1_Py(Num) - 55 + 96, 48, 210)
+                            Grp.Dispose()
+                            Mat.Dispose()
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Tzak2_Sfs0_3.Image, ch_Teki1_1_Px(Num) - 27, ch_Teki1_1_Py(Num) - 55 - 182, 84, 212)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Tzak2_Sfs1_2.Image, ch_Teki1_1_Px(Num) - 46, ch_Teki1_1_Py(Num) - 55 - 178, 122, 210)
+                            g.DrawImage(PicSt5_Tzak2_Sfs0_3.Image, ch_Teki1_1_Px(Num) - 27, ch_Teki1_1_Py(Num) - 55 - 182, 84, 212)
+                            g.DrawImage(PicSt5_Tzak2_Sfs1_2.Image, ch_Teki1_1_Px(Num) - 46, ch_Teki1_1_Py(Num) - 55 - 178, 122, 210)
                         End If
 
                         If Num >= 36 And Num <= 39 Then 'ステージ05女性跳び蹴り太その他の場合
@@ -370,20 +387,20 @@ Partial Public Class Form1
                                 ' For Num 39 these four pieces are drawn before Teki1_1_Kaihei2_3
                                 ' and Teki1_1_Kaihei9_10 are called. They therefore read Rt1_2 and
                                 ' Rt1_3 as they stood before those calls.
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 2.2 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 2.2 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
+                                g.DrawImage(PicSt5_Szak2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
+                                g.DrawImage(PicSt5_Szak2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
+                                g.DrawImage(PicSt5_Szak2_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 2.2 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
+                                g.DrawImage(PicSt5_Szak2_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 2.2 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
                             End If
 
                             '両足
                             Teki1_1_Kaihei2_3(Num) '蘇生開放(腕開放)-002-05
                             Teki1_1_Kaihei9_10(Num) '蘇生開放（足開放）-002-09-10
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_2.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_2.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
+                            g.DrawImage(PicSt5_Szak2_Hou0_2.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
+                            g.DrawImage(PicSt5_Szak2_Hou0_2.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_3.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_3.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
+                            g.DrawImage(PicSt5_Szak2_Hou0_3.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
+                            g.DrawImage(PicSt5_Szak2_Hou0_3.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
 
                             '右腕等
                             Dim Grp As Graphics = Nothing
@@ -405,6 +422,8 @@ Partial Public Class Form1
                             Else
                                 Grp.DrawImage(PicSt5_Szak2_Hou0_5.Image, ch_Teki1_1_Px(Num) - 9, ch_Teki1_1_Py(Num) - 25 + 58, 48, 82) '足
                             End If
+                            Grp.Dispose()
+                            Mat.Dispose()
 
                         End If
 
@@ -418,17 +437,17 @@ Partial Public Class Form1
 
                             '体　
                             If Num = 43 Then
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 2.2 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
-                                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 2.2 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
+                                g.DrawImage(PicSt5_Szak2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
+                                g.DrawImage(PicSt5_Szak2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
+                                g.DrawImage(PicSt5_Szak2_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 2.2 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
+                                g.DrawImage(PicSt5_Szak2_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 2.2 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
                             End If
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_2.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_2.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
+                            g.DrawImage(PicSt5_Szak2_Hou0_2.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
+                            g.DrawImage(PicSt5_Szak2_Hou0_2.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_3.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_3.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
+                            g.DrawImage(PicSt5_Szak2_Hou0_3.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
+                            g.DrawImage(PicSt5_Szak2_Hou0_3.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
 
                             '右腕等
                             Dim Grp As Graphics = Nothing
@@ -445,6 +464,8 @@ Partial Public Class Form1
                             Else
                                 Grp.DrawImage(PicSt5_Szak2_Hou0_5.Image, ch_Teki1_1_Px(Num) - 9, ch_Teki1_1_Py(Num) - 25 + 58, 48, 82) '足
                             End If
+                            Grp.Dispose()
+                            Mat.Dispose()
 
                         End If
 
@@ -464,6 +485,7 @@ Partial Public Class Form1
                             Grp = Graphics.FromImage(CanvasWork)
                             Grp.Transform = Mat
                             Grp.DrawImage(PicSt5_Szak2_Robo0_2.Image, CInt(ch_Teki1_1_Px(Num) - 30 - 45 - 0.7 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 45 + 18 - 50 + 5 * ch_Teki1_1_Rt1_3(Num), 90, 100) 'cannnonを描く
+                            Grp.Dispose()
 
                             Dim Grp1 As Graphics = Nothing
                             Dim Mat1 As New System.Drawing.Drawing2D.Matrix '画像の変形のためのMatrixオブジェクトの作成
@@ -473,10 +495,12 @@ Partial Public Class Form1
                             Grp1 = Graphics.FromImage(CanvasWork)
                             Grp1.Transform = Mat1
                             Grp1.DrawImage(PicSt5_Szak2_Robo0_3.Image, CInt(ch_Teki1_1_Px(Num) - 30 + 45 + 0.7 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 45 + 18 - 50 + 5 * ch_Teki1_1_Rt1_3(Num), 90, 100)
+                            Grp1.Dispose()
+                            Mat1.Dispose()
 
                             '前高足
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Robo0_1.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 45 - 30 + 3 * ch_Teki1_1_Rt1_3(Num), 50, 60)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Robo0_1.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 45 - 30 + 3 * ch_Teki1_1_Rt1_3(Num), 50, 60)
+                            g.DrawImage(PicSt5_Szak2_Robo0_1.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 45 - 30 + 3 * ch_Teki1_1_Rt1_3(Num), 50, 60)
+                            g.DrawImage(PicSt5_Szak2_Robo0_1.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 45 - 30 + 3 * ch_Teki1_1_Rt1_3(Num), 50, 60)
 
                             '腕
                             Dim Grp3 As Graphics = Nothing
@@ -486,10 +510,12 @@ Partial Public Class Form1
                             Grp3.Transform = Mat3
                             Grp3.DrawImage(PicSt5_Szak2_Hou0_4_BKf00.Image, ch_Teki1_1_Px(Num) - 20 + 22, ch_Teki1_1_Py(Num) - 25 + 30 - 10 * ch_Teki1_1_BkfCnt1_1(Num), 26, 10 * ch_Teki1_1_BkfCnt1_1(Num)) '開放用内部　暗黒太
                             Grp3.DrawImage(PicSzak2.Image, ch_Teki1_1_Px(Num) - 20, ch_Teki1_1_Py(Num) - 25, 70, 80) '基盤 flash board
+                            Grp3.Dispose()
+                            Mat3.Dispose()
 
                             'ペタン足の上腿
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Robo0_4.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 0.8 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 43, 70, 94)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Robo0_4.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 0.8 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 43, 70, 94)
+                            g.DrawImage(PicSt5_Szak2_Robo0_4.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 0.8 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 43, 70, 94)
+                            g.DrawImage(PicSt5_Szak2_Robo0_4.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 0.8 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 43, 70, 94)
 
                             '足
                             '後足 右下の足
@@ -502,6 +528,8 @@ Partial Public Class Form1
                             Grp0.Transform = Mat0
                             'この足は後右下の足の部分で+サイン　-サインを逆にするとスカートから近い方の足を描く
                             Grp0.DrawImage(PicSt5_Szak2_Robo0_12.Image, CInt(ch_Teki1_1_Px(Num) - 13 - 28 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.7 * ch_Teki1_1_Rt1_3(Num) - 70), ch_Teki1_1_Py(Num) - 25 - 43 - 23 + 58 + 56, 56, 152)
+                            Grp0.Dispose()
+                            Mat0.Dispose()
 
                             '足
                             Dim Grp8 As Graphics = Nothing
@@ -513,11 +541,13 @@ Partial Public Class Form1
                             Grp8 = Graphics.FromImage(CanvasWork)
                             Grp8.Transform = Mat8
                             Grp8.DrawImage(PicSt5_Szak2_Robo0_13.Image, CInt(ch_Teki1_1_Px(Num) - 13 + 28 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.7 * ch_Teki1_1_Rt1_3(Num) + 70), ch_Teki1_1_Py(Num) - 25 - 43 - 23 + 58 + 56, 56, 152)
+                            Grp8.Dispose()
+                            Mat8.Dispose()
 
                             ' The upper legs span Py - 33 to Py + 83 and are drawn after the lower
                             ' legs, so they cover the top 60 px of them.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Robo0_10.Image, CInt(ch_Teki1_1_Px(Num) - 13 - 28 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.7 * ch_Teki1_1_Rt1_3(Num) - 61), ch_Teki1_1_Py(Num) - 25 - 43 - 23 + 58, 56, 116)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Robo0_11.Image, CInt(ch_Teki1_1_Px(Num) - 13 + 28 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.7 * ch_Teki1_1_Rt1_3(Num) + 61), ch_Teki1_1_Py(Num) - 25 - 43 - 23 + 58, 56, 116)
+                            g.DrawImage(PicSt5_Szak2_Robo0_10.Image, CInt(ch_Teki1_1_Px(Num) - 13 - 28 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.7 * ch_Teki1_1_Rt1_3(Num) - 61), ch_Teki1_1_Py(Num) - 25 - 43 - 23 + 58, 56, 116)
+                            g.DrawImage(PicSt5_Szak2_Robo0_11.Image, CInt(ch_Teki1_1_Px(Num) - 13 + 28 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.7 * ch_Teki1_1_Rt1_3(Num) + 61), ch_Teki1_1_Py(Num) - 25 - 43 - 23 + 58, 56, 116)
 
                             '背もたれ
                             Dim Grp6 As Graphics = Nothing
@@ -529,6 +559,8 @@ Partial Public Class Form1
                             Grp6 = Graphics.FromImage(CanvasWork)
                             Grp6.Transform = Mat6
                             Grp6.DrawImage(PicSt5_Szak2_Robo0_5.Image, CInt(ch_Teki1_1_Px(Num) - 105 - 120 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.7 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 43 - 23, 240, 90)
+                            Grp6.Dispose()
+                            Mat6.Dispose()
 
                             '背もたれ
                             Dim Grp7 As Graphics = Nothing
@@ -539,6 +571,8 @@ Partial Public Class Form1
                             Grp7 = Graphics.FromImage(CanvasWork)
                             Grp7.Transform = Mat7
                             Grp7.DrawImage(PicSt5_Szak2_Robo0_6.Image, CInt(ch_Teki1_1_Px(Num) - 105 + 120 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.7 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 43 - 23, 240, 90)
+                            Grp7.Dispose()
+                            Mat7.Dispose()
 
                             '前髪
                             Dim Grp2 As Graphics = Nothing
@@ -548,6 +582,8 @@ Partial Public Class Form1
                             Grp2 = Graphics.FromImage(CanvasWork)
                             Grp2.Transform = Mat2
                             Grp2.DrawImage(PicSt5_Szak2_Robo0_7.Image, ch_Teki1_1_Px(Num) - 10, ch_Teki1_1_Py(Num) - 25 - 15, 50, 60)
+                            Grp2.Dispose()
+                            Mat2.Dispose()
 
                             '髪飾り
                             Dim Grp9 As Graphics = Nothing
@@ -561,6 +597,8 @@ Partial Public Class Form1
                             Grp9.DrawImage(PicSt5_Szak2_Robo0_8_Bkf00.Image, CInt(ch_Teki1_1_Px(Num) - 42 - 57 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.6 * ch_Teki1_1_Rt1_3(Num) + 3 + 53 + 7 - 12 - 5.3 * ch_Teki1_1_BkfCnt1_1(Num)), ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102 + 58 - 16 * ch_Teki1_1_BkfCnt1_1(Num), CInt(6.6 * ch_Teki1_1_BkfCnt1_1(Num)), 16 * ch_Teki1_1_BkfCnt1_1(Num))
                             '開放用外力上部　刺とか出る　暗黒腿
                             Grp9.DrawImage(PicSt5_Szak2_Robo0_8.Image, CInt(ch_Teki1_1_Px(Num) - 42 - 57 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.6 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102, 114, 248)
+                            Grp9.Dispose()
+                            Mat9.Dispose()
 
                             ' Grp gets a new Graphics here, so nothing from the cannon's Mat
                             ' carries over. The pivot is the same point as Mat9: x = Px - 42 - 0.8
@@ -578,6 +616,9 @@ Partial Public Class Form1
                             Else
                                 Grp.DrawImage(PicSt5_Szak2_Robo0_15.Image, CInt(ch_Teki1_1_Px(Num) - 42 - 57 - 0.8 * ch_Teki1_1_Rt1_2(Num) - 1.6 * ch_Teki1_1_Rt1_3(Num) + 37 + 9), ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102 + 148 - 35 + 42, 22, 80)
                             End If
+                            Grp.Dispose()
+                            Mat.Dispose()
+                            Mat4.Dispose()
 
 
                             Dim Grp5 As Graphics = Nothing
@@ -592,6 +633,8 @@ Partial Public Class Form1
                             Grp5.DrawImage(PicSt5_Szak2_Robo0_9_Bkf00.Image, CInt(ch_Teki1_1_Px(Num) - 42 + 57 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.6 * ch_Teki1_1_Rt1_3(Num) + 53 + 10 - 1.3 * ch_Teki1_1_BkfCnt1_1(Num)), ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102 + 58 - 16 * ch_Teki1_1_BkfCnt1_1(Num), CInt(6.6 * ch_Teki1_1_BkfCnt1_1(Num)), 16 * ch_Teki1_1_BkfCnt1_1(Num))
                             '開放用外力上部　ひざから下の部分
                             Grp5.DrawImage(PicSt5_Szak2_Robo0_9.Image, CInt(ch_Teki1_1_Px(Num) - 42 + 57 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.6 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102, 114, 248)
+                            Grp5.Dispose()
+                            Mat5.Dispose()
 
                             Dim Grp10 As Graphics = Nothing
                             Dim Mat10 As New System.Drawing.Drawing2D.Matrix '画像の変形のためのMatrixオブジェクトの作成
@@ -606,6 +649,8 @@ Partial Public Class Form1
                             Else
                                 Grp10.DrawImage(PicSt5_Szak2_Robo0_15.Image, CInt(ch_Teki1_1_Px(Num) - 42 + 57 + 0.8 * ch_Teki1_1_Rt1_2(Num) + 1.6 * ch_Teki1_1_Rt1_3(Num) + 37 + 9), ch_Teki1_1_Py(Num) - 25 - 43 - 23 - 102 + 148 - 35 + 42, 22, 80)
                             End If
+                            Grp10.Dispose()
+                            Mat10.Dispose()
 
                         End If
 
@@ -617,8 +662,8 @@ Partial Public Class Form1
                             Teki1_1_Kaihei2_4(Num) '蘇生開放(腕開放)-002-04
                             Teki1_1_Kaihei9_10(Num) '蘇生開放（足開放）-002-09-10
                             '戦士の片腕
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_4_BKf01.Image, ch_Teki1_1_Px(Num) - 20 + 22, ch_Teki1_1_Py(Num) - 25 + 30 - 11 * ch_Teki1_1_BkfCnt1_1(Num), 26, 11 * ch_Teki1_1_BkfCnt1_1(Num)) '開放用内部　暗黒太
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSzak2.Image, ch_Teki1_1_Px(Num) - 20, ch_Teki1_1_Py(Num) - 25, 70, 80) '基盤 flash board
+                            g.DrawImage(PicSt5_Szak2_Hou0_4_BKf01.Image, ch_Teki1_1_Px(Num) - 20 + 22, ch_Teki1_1_Py(Num) - 25 + 30 - 11 * ch_Teki1_1_BkfCnt1_1(Num), 26, 11 * ch_Teki1_1_BkfCnt1_1(Num)) '開放用内部　暗黒太
+                            g.DrawImage(PicSzak2.Image, ch_Teki1_1_Px(Num) - 20, ch_Teki1_1_Py(Num) - 25, 70, 80) '基盤 flash board
                             Dim Grp5 As Graphics = Nothing
                             Dim Mat5 As New System.Drawing.Drawing2D.Matrix '画像の変形のためのMatrixオブジェクトの作成
                             ' The pivot is the top centre of the 24x82 leg drawn from Px - 9. The
@@ -634,6 +679,8 @@ Partial Public Class Form1
                             Else
                                 Grp5.DrawImage(PicSt5_Szak2_Hou0_5.Image, New Rectangle(New Point(ch_Teki1_1_Px(Num) + 3 - 12, ch_Teki1_1_Py(Num) - 25 + 58), New Size(24, 82)), New Rectangle(New Point(0, 0), New Size(24, 82)), GraphicsUnit.Pixel) ''回転図形を描く
                             End If
+                            Grp5.Dispose()
+                            Mat5.Dispose()
 
                             Dim Grp6 As Graphics = Nothing
                             Dim Mat6 As New System.Drawing.Drawing2D.Matrix '画像の変形のためのMatrixオブジェクトの作成
@@ -647,6 +694,8 @@ Partial Public Class Form1
                             Else
                                 Grp6.DrawImage(PicSt5_Szak2_Hou0_5.Image, New Rectangle(New Point(ch_Teki1_1_Px(Num) + 3 + 12, ch_Teki1_1_Py(Num) - 25 + 58), New Size(24, 82)), New Rectangle(New Point(0, 0), New Size(24, 82)), GraphicsUnit.Pixel) ''回転図形を描く
                             End If
+                            Grp6.Dispose()
+                            Mat6.Dispose()
 
                         End If
 
@@ -657,15 +706,15 @@ Partial Public Class Form1
                             Teki1_1_Kaihei9_10(Num) '蘇生開放（足開放）-002-09-10
 
                             '体　
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 2.2 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 2.2 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_2.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_2.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
+                            g.DrawImage(PicSt5_Szak2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
+                            g.DrawImage(PicSt5_Szak2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 + 69, 70, 160)
+                            g.DrawImage(PicSt5_Szak2_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 20 - 35 - 2.2 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
+                            g.DrawImage(PicSt5_Szak2_Hou0_1.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 2.2 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 - 94, 70, 160)
+                            g.DrawImage(PicSt5_Szak2_Hou0_2.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
+                            g.DrawImage(PicSt5_Szak2_Hou0_2.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Num)), ch_Teki1_1_Py(Num) - 25 + 32, 50, 80)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_3.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt5_Szak2_Hou0_3.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
+                            g.DrawImage(PicSt5_Szak2_Hou0_3.Image, CInt(ch_Teki1_1_Px(Num) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
+                            g.DrawImage(PicSt5_Szak2_Hou0_3.Image, CInt(ch_Teki1_1_Px(Num) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_3(Num)), ch_Teki1_1_Py(Num) - 25 - 50, 50, 80)
                             ' Every part in this branch goes through the one rotated Grp. The side
                             ' boards and their legs therefore swing with the main board about its
                             ' centre (Px + 15, Py + 15).
@@ -712,6 +761,8 @@ Partial Public Class Form1
                                 Else
                                     Grp.DrawImage(PicSt5_Szak2_Hou0_6.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(Num) + 22), ch_Teki1_1_Py(Num) - 25 - 17 + 47, 26, 82)    '開放用内部　暗黒太
                                 End If
+                                Grp.Dispose()
+                                Mat.Dispose()
                             End If
 
                             ' Same parts as Num 54, with the turn reversed to -1.5 * Rt1_10.
@@ -751,6 +802,8 @@ Partial Public Class Form1
                                 Else
                                     Grp.DrawImage(PicSt5_Szak2_Hou0_6.Image, CInt(ch_Teki1_1_Px(Num) - 20 + 35 + 0.6 * ch_Teki1_1_Rt1_2(Num) + 22), ch_Teki1_1_Py(Num) - 25 - 17 + 47, 26, 82)    '開放用内部　暗黒太
                                 End If
+                                Grp.Dispose()
+                                Mat.Dispose()
                             End If
 
                         End If
@@ -779,6 +832,7 @@ Partial Public Class Form1
 
         End If
 
+        g.Dispose()
     End Sub
 
 End Class

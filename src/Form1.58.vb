@@ -49,6 +49,8 @@ Partial Public Class Form1
                             ' are used.
                             g.DrawImage(PicSt1_Bzak1_3_Val03.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 8, ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 22), New Size(16, 44)), New Rectangle(0, 0, 16, 44), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -71,6 +73,8 @@ Partial Public Class Form1
                         g.Transform = matrix
 
                         g.DrawImage(PicBoss01_Val06.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 10, ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 25), New Size(20, 50)), New Rectangle(0, 0, 20, 50), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -95,6 +99,8 @@ Partial Public Class Form1
                         g.Transform = matrix
 
                         g.DrawImage(PicSt2_Bzak1_2_Val01.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 10, ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 23), New Size(20, 46)), New Rectangle(0, 0, 20, 46), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -114,6 +120,8 @@ Partial Public Class Form1
                         g.Transform = matrix
 
                         g.DrawImage(PicBoss02_Val09.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 10, ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 25), New Size(20, 50)), New Rectangle(0, 0, 20, 50), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -137,6 +145,8 @@ Partial Public Class Form1
                         g.Transform = matrix
 
                         g.DrawImage(PicSt3_Bzak0_8_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 7, ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 20), New Size(14, 40)), New Rectangle(0, 0, 14, 40), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -156,6 +166,8 @@ Partial Public Class Form1
                         g.Transform = matrix
 
                         g.DrawImage(PicSt3_Bzak1_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 9, ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 23), New Size(18, 46)), New Rectangle(0, 0, 18, 46), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -175,6 +187,8 @@ Partial Public Class Form1
                         g.Transform = matrix
 
                         g.DrawImage(PicBoss03_Val09.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 10, ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 23), New Size(20, 46)), New Rectangle(0, 0, 20, 46), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -212,6 +226,8 @@ Partial Public Class Form1
                         If i >= 36 And i <= 39 Then
                             g.DrawImage(PicSt4_Szak7_Robo0_7_Val02.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 7, ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 26), New Size(14, 52)), New Rectangle(0, 0, 14, 52), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -231,6 +247,8 @@ Partial Public Class Form1
                         g.Transform = matrix
 
                         g.DrawImage(PicBoss04_Val09.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 10, ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 24), New Size(20, 48)), New Rectangle(0, 0, 20, 48), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -255,6 +273,8 @@ Partial Public Class Form1
                         g.Transform = matrix
 
                         g.DrawImage(PicSt5_Szak1_Robo0_8_Val02.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 9, ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 23), New Size(18, 46)), New Rectangle(0, 0, 18, 46), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -282,6 +302,8 @@ Partial Public Class Form1
                         If i >= 30 And i <= 35 Then
                             g.DrawImage(PicSt5_Tzak2_Sfs1_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 8, ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 20), New Size(16, 40)), New Rectangle(0, 0, 16, 40), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix.Dispose()
 
 
                     End If
@@ -302,6 +324,8 @@ Partial Public Class Form1
                         g.Transform = matrix
 
                         g.DrawImage(PicSt5_Szak2_Robo0_8_Val01.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 10, ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 26), New Size(20, 52)), New Rectangle(0, 0, 20, 52), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -321,6 +345,8 @@ Partial Public Class Form1
                         g.Transform = matrix
 
                         g.DrawImage(PicBoss05_Val09.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i, j) - 11, ch_Teki1_1_BW_V2_Val1_0_0_y(i, j) - 29), New Size(22, 58)), New Rectangle(0, 0, 22, 58), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 

@@ -32,6 +32,8 @@ Partial Public Class Form1
                         ' sprite centre. The source rectangle has the same size, so the sprite is
                         ' drawn 1:1 without scaling.
                         g.DrawImage(PicBoss02_Val10.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val2_0_0_x(i, j) - 8), CInt(ch_Teki1_1_BW_V2_Val2_0_0_y(i, j) - 25)), New Size(16, 50)), New Rectangle(New Point(0, 0), New Size(16, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        ro.Dispose()
                     End If
                 Next
             Next
@@ -47,6 +49,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = ro
                         g.DrawImage(PicSt4_Szak6_Robo0_5_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val2_0_0_x(i, j) - 8), CInt(ch_Teki1_1_BW_V2_Val2_0_0_y(i, j) - 22)), New Size(16, 44)), New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        ro.Dispose()
                     End If
                 Next
             Next
@@ -60,6 +64,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = ro
                         g.DrawImage(PicBoss04_Val10.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val2_0_0_x(i, j) - 8), CInt(ch_Teki1_1_BW_V2_Val2_0_0_y(i, j) - 24)), New Size(16, 48)), New Rectangle(New Point(0, 0), New Size(16, 48)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        ro.Dispose()
                     End If
                 Next
             Next
@@ -75,6 +81,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = ro
                         g.DrawImage(PicSt5_Szak1_Robo0_8_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val2_0_0_x(i, j) - 8), CInt(ch_Teki1_1_BW_V2_Val2_0_0_y(i, j) - 25)), New Size(16, 50)), New Rectangle(New Point(0, 0), New Size(16, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        ro.Dispose()
                     End If
                 Next
             Next
@@ -87,6 +95,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = ro
                         g.DrawImage(PicSt5_Tzak2_Sfs0_4_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val2_0_0_x(i, j) - 9), CInt(ch_Teki1_1_BW_V2_Val2_0_0_y(i, j) - 23)), New Size(18, 46)), New Rectangle(New Point(0, 0), New Size(18, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        ro.Dispose()
                     End If
                 Next
             Next
@@ -99,6 +109,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = ro
                         g.DrawImage(PicBoss05_Val10.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val2_0_0_x(i, j) - 9), CInt(ch_Teki1_1_BW_V2_Val2_0_0_y(i, j) - 28)), New Size(18, 56)), New Rectangle(New Point(0, 0), New Size(18, 56)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        ro.Dispose()
                     End If
                 Next
             Next

@@ -265,6 +265,8 @@ Partial Public Class Form1
                                 ' The 48 by 24 source is drawn centred on (x, y), hence the -24
                                 ' and -12 offsets.
                                 CanvasGr.DrawImage(PicItem0_0.Image, New Rectangle(New Point(ch_Item1_1_x(j, i) - 24, ch_Item1_1_y(j, i) - 12), New Size(48, 24)), New Rectangle(New Point(0, 0), New Size(48, 24)), GraphicsUnit.Pixel)
+                                CanvasGr.Dispose()
+                                myMat.Dispose()
                             End If
 
                             If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Then
@@ -273,6 +275,8 @@ Partial Public Class Form1
                                 CanvasGr2 = Graphics.FromImage(CanvasWork)
                                 CanvasGr2.Transform = myMat2
                                 CanvasGr2.DrawImage(PicItem0_0.Image, New Rectangle(New Point(ch_Item1_1_x(j, i) - 24, ch_Item1_1_y(j, i) - 12), New Size(48, 24)), New Rectangle(New Point(0, 0), New Size(48, 24)), GraphicsUnit.Pixel)
+                                CanvasGr2.Dispose()
+                                myMat2.Dispose()
                             End If
                         End If
                     Next i

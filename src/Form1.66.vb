@@ -242,9 +242,10 @@ Partial Public Class Form1
 	''' down.
 	''' </summary>
 	Private Sub DisplayCdCg1_1_1(ByVal CanvasWork As System.Drawing.Bitmap, ByVal ImageCg1 As System.Drawing.Image, ByVal ImageCg2 As System.Drawing.Image, ByVal Suu200 As Integer, ByVal M_St As Integer)
+		Dim g As Graphics = Graphics.FromImage(CanvasWork)
 		' This is drawn before ImageCg1, so ImageCg1 covers it until ImageCg1 slides away. At t =
 		' 164 both this line and the block below draw, the block with zero rotation and full size.
-		If (m_GameTime >= 37 + Suu200) And (m_GameTime <= 164 + Suu200) Then Graphics.FromImage(CanvasWork).DrawImage(ImageCg2, WG, 90, 540, 540)
+		If (m_GameTime >= 37 + Suu200) And (m_GameTime <= 164 + Suu200) Then g.DrawImage(ImageCg2, WG, 90, 540, 540)
 		If (m_GameTime >= 164 + Suu200) And (m_GameTime <= 200 + Suu200) Then
 			Dim aMatrix As New System.Drawing.Drawing2D.Matrix
 			Dim canvas As System.Drawing.Graphics
@@ -256,6 +257,8 @@ Partial Public Class Form1
 			' The side shrinks by 15 per tick and the corner moves 7.5 per tick, which keeps the
 			' centre at (WG + 270, 360). At t = 200 the side is 540 - 15 * 36 = 0.
 			canvas.DrawImage(ImageCg2, CSng(WG + 7.5 * (m_GameTime - (164 + Suu200))), CSng(90 + 7.5 * (m_GameTime - (164 + Suu200))), 540 - 15 * (m_GameTime - (164 + Suu200)), 540 - 15 * (m_GameTime - (164 + Suu200)))
+			canvas.Dispose()
+			aMatrix.Dispose()
 		End If
 
 		If (m_GameTime >= 1 + Suu200) And (m_GameTime <= 36 + Suu200) Then
@@ -267,16 +270,19 @@ Partial Public Class Form1
 			' The picture grows out from (640, 360): at t = 36 the side is 15 * 35 = 525, the
 			' corner 640 - 262.5 = 377.5 and the angle 350 degrees.
 			canvas.DrawImage(ImageCg1, CSng(640 - 7.5 * (m_GameTime - (1 + Suu200))), CSng(360 - 7.5 * (m_GameTime - (1 + Suu200))), 15 * (m_GameTime - (1 + Suu200)), 15 * (m_GameTime - (1 + Suu200)))
+			canvas.Dispose()
+			aMatrix.Dispose()
 		End If
 
-		If (m_GameTime >= 37 + Suu200) And (m_GameTime <= 50 + Suu200) Then Graphics.FromImage(CanvasWork).DrawImage(ImageCg1, WG, 90, 540, 540)
+		If (m_GameTime >= 37 + Suu200) And (m_GameTime <= 50 + Suu200) Then g.DrawImage(ImageCg1, WG, 90, 540, 540)
 		If (m_GameTime >= 51 + Suu200) And (m_GameTime <= 70 + Suu200) Then
 			' At t = 70 the shift is 70 * 19 = 1330 sideways or 50 * 19 = 950 up or down.
-			If (M_St = 0) Then Graphics.FromImage(CanvasWork).DrawImage(ImageCg1, WG - 70 * (m_GameTime - (51 + Suu200)), 90, 540, 540)
-			If (M_St = 1) Then Graphics.FromImage(CanvasWork).DrawImage(ImageCg1, WG, 90 - 50 * (m_GameTime - (51 + Suu200)), 540, 540)
-			If (M_St = 2) Then Graphics.FromImage(CanvasWork).DrawImage(ImageCg1, WG + 70 * (m_GameTime - (51 + Suu200)), 90, 540, 540)
-			If (M_St = 3) Then Graphics.FromImage(CanvasWork).DrawImage(ImageCg1, WG, 90 + 50 * (m_GameTime - (51 + Suu200)), 540, 540)
+			If (M_St = 0) Then g.DrawImage(ImageCg1, WG - 70 * (m_GameTime - (51 + Suu200)), 90, 540, 540)
+			If (M_St = 1) Then g.DrawImage(ImageCg1, WG, 90 - 50 * (m_GameTime - (51 + Suu200)), 540, 540)
+			If (M_St = 2) Then g.DrawImage(ImageCg1, WG + 70 * (m_GameTime - (51 + Suu200)), 90, 540, 540)
+			If (M_St = 3) Then g.DrawImage(ImageCg1, WG, 90 + 50 * (m_GameTime - (51 + Suu200)), 540, 540)
 		End If
+		g.Dispose()
 	End Sub
 	'=================================================================================
 	'=  PG No.30  PicText_CdCg01 等を表示

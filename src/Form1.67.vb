@@ -9,6 +9,7 @@ Partial Public Class Form1
 	''' and the last at Py + 1920, and lines outside the canvas are still drawn.
 	''' </summary>
 	Private Sub DrawPtnStaffRoll1_1_1(ByVal CanvasWork As Bitmap, ByVal Cl_01 As System.Drawing.Color)
+		Dim g As Graphics = Graphics.FromImage(CanvasWork)
 		
 		Dim Fnt01 As New Font("Geneva", 11, FontStyle.Bold)
 		Dim Fnt02 As New Font("Geneva", 12, FontStyle.Bold)
@@ -22,134 +23,135 @@ Partial Public Class Form1
 			' Subtracting two Next(10) draws jitters each axis around zero, from -9 to +9 px when
 			' Next(10) yields 0 to 9. New values are drawn on every frame.
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"STAFF ROLL", Fnt01, SldBrsh01, drwPnt)
 		Else
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"STAFF ROLL", Fnt01, SldBrsh01, drwPnt)
 		End If
 		
 		If ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 160 Then
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 160 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"Programing   K. Sample", Fnt01, SldBrsh01, drwPnt)
 		Else
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 160)
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"Programing   K. Sample", Fnt01, SldBrsh01, drwPnt)
 		End If
 		
 		If ch_StaffRoll1_1_Py >= -160 And ch_StaffRoll1_1_Py <= 0 Then
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 320 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"CG   Ken Sample", Fnt01, SldBrsh01, drwPnt)
 		Else
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 320)
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"CG   Ken Sample", Fnt01, SldBrsh01, drwPnt)
 		End If
 		
 		If ch_StaffRoll1_1_Py >= -320 And ch_StaffRoll1_1_Py <= -160 Then
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 480 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"BGM  Kenna Quiet", Fnt01, SldBrsh01, drwPnt)
 		Else
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"BGM  Kenna Quiet", Fnt01, SldBrsh01, drwPnt)
 		End If
 		
 		If ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -320 Then
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 640 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"Produce  Kenn Beam", Fnt01, SldBrsh01, drwPnt)
 		Else
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 640)
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"Produce  Kenn Beam", Fnt01, SldBrsh01, drwPnt)
 		End If
 		
 		If ch_StaffRoll1_1_Py >= -640 And ch_StaffRoll1_1_Py <= -480 Then
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 800 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"Text  Tomo", Fnt01, SldBrsh01, drwPnt)
 		Else
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 800)
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"Text  Tomo", Fnt01, SldBrsh01, drwPnt)
 		End If
 		
 		If ch_StaffRoll1_1_Py >= -800 And ch_StaffRoll1_1_Py <= -640 Then
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 960 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"Test Play   Pat Player", Fnt01, SldBrsh01, drwPnt)
 		Else
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"Test Play   Pat Player", Fnt01, SldBrsh01, drwPnt)
 		End If
 		
 		If ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -800 Then
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 1120 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"Hp  FENNEFEN GAME WORLD", Fnt01, SldBrsh01, drwPnt)
 		Else
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1120)
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"Hp  FENNEFEN GAME WORLD", Fnt01, SldBrsh01, drwPnt)
 		End If
 		
 		If ch_StaffRoll1_1_Py >= -1120 And ch_StaffRoll1_1_Py <= -960 Then
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 1280 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"Hp  FENNEFEN STG COM", Fnt01, SldBrsh01, drwPnt)
 		Else
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1280)
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"Hp  FENNEFEN STG COM", Fnt01, SldBrsh01, drwPnt)
 		End If
 		
 		If ch_StaffRoll1_1_Py >= -1280 And ch_StaffRoll1_1_Py <= -1120 Then
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 1440 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"Hp  ONLINE PAT PLAYER RHYTHM", Fnt01, SldBrsh01, drwPnt)
 		Else
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"Hp  ONLINE PAT PLAYER RHYTHM", Fnt01, SldBrsh01, drwPnt)
 		End If
 		
 		If ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1280 Then
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 1600 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"Blog  FENNEFEN BLOG", Fnt01, SldBrsh01, drwPnt)
 		Else
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1600)
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"Blog  FENNEFEN BLOG", Fnt01, SldBrsh01, drwPnt)
 		End If
 		
 		If ch_StaffRoll1_1_Py >= -1600 And ch_StaffRoll1_1_Py <= -1440 Then
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 1760 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"Ci-en  FENNEFEN", Fnt01, SldBrsh01, drwPnt)
 		Else
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1760)
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"Ci-en  FENNEFEN", Fnt01, SldBrsh01, drwPnt)
 		End If
 		
 		If ch_StaffRoll1_1_Py >= -1760 And ch_StaffRoll1_1_Py <= -1600 Then
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 1920 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"(c)2025  FENNEFEN", Fnt01, SldBrsh01, drwPnt)
 		Else
 			Dim drwPnt As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
-			Graphics.FromImage(CanvasWork).DrawString( _
+			g.DrawString( _
 			"(c)2025  FENNEFEN", Fnt01, SldBrsh01, drwPnt)
 		End If
 		
+		g.Dispose()
 	End Sub
 	
 	Private Sub DrawStaffRoll1_1_1(ByVal CanvasWork As Bitmap)
@@ -191,12 +193,13 @@ Partial Public Class Form1
 	
 	
 	Private Sub DisplayPtnLayerImage1_1_1(ByVal CanvasWork As Bitmap, ByVal Img As Image)
+		Dim g As Graphics = Graphics.FromImage(CanvasWork)
 		
 		' Slides in from the right at 2 px per frame. The offset is +400 at 201 and +2 at 400, and
 		' the picture lands on the hold position from 401. Under Option Strict Off "/" gives a
 		' Double, which is narrowed to Integer with round-half-to-even.
 		If m_GameTime >= 201 And m_GameTime <= 400 Then
-			Graphics.FromImage(CanvasWork).DrawImage(Img, _
+			g.DrawImage(Img, _
 			New Rectangle(New Point((B270 - 360) / 2 + WG + 200 + 400 - 2 * (m_GameTime - 201), (B480 - 800) / 2 + 200), New Size(360, 800)), _
 			New Rectangle(New Point(0, 0), New Size(360, 800)), _
 			GraphicsUnit.Pixel)
@@ -204,7 +207,7 @@ Partial Public Class Form1
 		
 		' Source and destination are both 360x800, so the picture is drawn unscaled.
 		If m_GameTime >= 401 And m_GameTime <= 1200 Then
-			Graphics.FromImage(CanvasWork).DrawImage(Img, _
+			g.DrawImage(Img, _
 			New Rectangle(New Point((B270 - 360) / 2 + WG + 200, (B480 - 800) / 2 + 200), New Size(360, 800)), _
 			New Rectangle(New Point(0, 0), New Size(360, 800)), _
 			GraphicsUnit.Pixel)
@@ -213,16 +216,18 @@ Partial Public Class Form1
 		' Slides left 2 px per frame from the hold position and reaches -798 px at 1600. After
 		' 1600 nothing is drawn.
 		If m_GameTime >= 1201 And m_GameTime <= 1600 Then
-			Graphics.FromImage(CanvasWork).DrawImage(Img, _
+			g.DrawImage(Img, _
 			New Rectangle(New Point((B270 - 360) / 2 + WG + 200 - 2 * (m_GameTime - 1201), (B480 - 800) / 2 + 200), New Size(360, 800)), _
 			New Rectangle(New Point(0, 0), New Size(360, 800)), _
 			GraphicsUnit.Pixel)
 		End If
 		
+		g.Dispose()
 	End Sub
 	
 	
 	Private Sub DrawScoreRanking1_1_1(ByVal CanvasWork As Bitmap)
+		Dim g As Graphics = Graphics.FromImage(CanvasWork)
 		
 		Dim Acc_n As Integer
 		Dim AccTime As Integer
@@ -271,12 +276,12 @@ Partial Public Class Form1
 				If m_GameTime >= 221 + AccTime And m_GameTime <= 1120 - Acc_n + AccTime Then
 					
 					If m_Jiki_No = 1 Then
-						Graphics.FromImage(CanvasWork).DrawString( _
+						g.DrawString( _
 						"1P SCORE RANKING", Fnt01, SldBrsh01, drwPnt)
 					End If
 					
 					If m_Jiki_No = 2 Then
-						Graphics.FromImage(CanvasWork).DrawString( _
+						g.DrawString( _
 						"2P SCORE RANKING", Fnt01, SldBrsh01, drwPnt)
 					End If
 					
@@ -319,123 +324,123 @@ Partial Public Class Form1
 				' below that prints as negative. Str puts a leading space before non-negative
 				' numbers and a minus sign before negative ones.
 				If m_GameTime >= 241 + AccTime And m_GameTime <= 1110 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_01 : " + Str(m_Score), Fnt01, SldBrsh01, drwPnt01)
 				End If
 				
 				If m_GameTime >= 261 + AccTime And m_GameTime <= 1100 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_02 : " + Str(m_Score - 322), Fnt01, SldBrsh01, drwPnt02)
 				End If
 				
 				If m_GameTime >= 281 + AccTime And m_GameTime <= 1090 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_03 : " + Str(m_Score - 644), Fnt01, SldBrsh01, drwPnt03)
 				End If
 				
 				If m_GameTime >= 301 + AccTime And m_GameTime <= 1080 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_04 : " + Str(m_Score - 966), Fnt01, SldBrsh01, drwPnt04)
 				End If
 				
 				If m_GameTime >= 321 + AccTime And m_GameTime <= 1070 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_05 : " + Str(m_Score - 1288), Fnt01, SldBrsh01, drwPnt05)
 				End If
 				
 				If m_GameTime >= 341 + AccTime And m_GameTime <= 1060 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_06 : " + Str(m_Score - 1610), Fnt01, SldBrsh01, drwPnt06)
 				End If
 				
 				If m_GameTime >= 361 + AccTime And m_GameTime <= 1050 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_07 : " + Str(m_Score - 1932), Fnt01, SldBrsh01, drwPnt07)
 				End If
 				
 				If m_GameTime >= 381 + AccTime And m_GameTime <= 1040 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_08 : " + Str(m_Score - 2254), Fnt01, SldBrsh01, drwPnt08)
 				End If
 				
 				If m_GameTime >= 401 + AccTime And m_GameTime <= 1030 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_09 : " + Str(m_Score - 2576), Fnt01, SldBrsh01, drwPnt09)
 				End If
 				
 				If m_GameTime >= 421 + AccTime And m_GameTime <= 1020 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_10 : " + Str(m_Score - 2898), Fnt01, SldBrsh01, drwPnt10)
 				End If
 				
 				If m_GameTime >= 441 + AccTime And m_GameTime <= 1010 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_11 : " + Str(m_Score - 3220), Fnt01, SldBrsh01, drwPnt11)
 				End If
 				
 				If m_GameTime >= 461 + AccTime And m_GameTime <= 1000 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_12 : " + Str(m_Score - 3542), Fnt01, SldBrsh01, drwPnt12)
 				End If
 				
 				' The second column repeats the first column's values and timing row for row.
 				If m_GameTime >= 241 + AccTime And m_GameTime <= 1110 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_13 : " + Str(m_Score), Fnt01, SldBrsh01, drwPnt13)
 				End If
 				
 				If m_GameTime >= 261 + AccTime And m_GameTime <= 1100 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_14 : " + Str(m_Score - 322), Fnt01, SldBrsh01, drwPnt14)
 				End If
 				
 				If m_GameTime >= 281 + AccTime And m_GameTime <= 1090 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_15 : " + Str(m_Score - 644), Fnt01, SldBrsh01, drwPnt15)
 				End If
 				
 				If m_GameTime >= 301 + AccTime And m_GameTime <= 1080 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_16 : " + Str(m_Score - 966), Fnt01, SldBrsh01, drwPnt16)
 				End If
 				
 				If m_GameTime >= 321 + AccTime And m_GameTime <= 1070 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_17 : " + Str(m_Score - 1288), Fnt01, SldBrsh01, drwPnt17)
 				End If
 				
 				If m_GameTime >= 341 + AccTime And m_GameTime <= 1060 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_18 : " + Str(m_Score - 1610), Fnt01, SldBrsh01, drwPnt18)
 				End If
 				
 				If m_GameTime >= 361 + AccTime And m_GameTime <= 1050 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_19 : " + Str(m_Score - 1932), Fnt01, SldBrsh01, drwPnt19)
 				End If
 				
 				If m_GameTime >= 381 + AccTime And m_GameTime <= 1040 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_20 : " + Str(m_Score - 2254), Fnt01, SldBrsh01, drwPnt20)
 				End If
 				
 				If m_GameTime >= 401 + AccTime And m_GameTime <= 1030 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_21 : " + Str(m_Score - 2576), Fnt01, SldBrsh01, drwPnt21)
 				End If
 				
 				If m_GameTime >= 421 + AccTime And m_GameTime <= 1020 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_22 : " + Str(m_Score - 2898), Fnt01, SldBrsh01, drwPnt22)
 				End If
 				
 				If m_GameTime >= 441 + AccTime And m_GameTime <= 1010 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_23 : " + Str(m_Score - 3220), Fnt01, SldBrsh01, drwPnt23)
 				End If
 				
 				If m_GameTime >= 461 + AccTime And m_GameTime <= 1000 - Acc_n + AccTime Then
-					Graphics.FromImage(CanvasWork).DrawString( _
+					g.DrawString( _
 					"SC_NO_24 : " + Str(m_Score - 3542), Fnt01, SldBrsh01, drwPnt24)
 				End If
 				
@@ -458,6 +463,7 @@ Partial Public Class Form1
 			
 		End If
 		
+		g.Dispose()
 	End Sub
 	
 	

@@ -27,6 +27,8 @@ Partial Public Class Form1
             ' of that, so the centre stays at (270+WG, 360). At offset 35 this gives 231 by 77 at
             ' about (154.5+WG, 321.5), just short of the 240 by 80 hold frame.
             g.DrawImage(ImageCg, CSng(270 + WG - 3.3 * (m_GameTime - (1 + Suu200))), CSng(360 - 1.1 * (m_GameTime - (1 + Suu200))), CSng(6.6 * (m_GameTime - (1 + Suu200))), CSng(2.2 * (m_GameTime - (1 + Suu200))))
+            g.Dispose()
+            Metrix.Dispose()
         End If
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
             Dim Ga As Graphics
@@ -34,6 +36,7 @@ Partial Public Class Form1
             ' The hold frame is 240 by 80 with its top-left at (150+WG, 320), so it is centred on
             ' the same pivot as the spin phases.
             Ga.DrawImage(ImageCg, 150 + WG, 320, 240, 80)
+            Ga.Dispose()
         End If
         If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then
             Dim Metrix As New System.Drawing.Drawing2D.Matrix()
@@ -45,6 +48,8 @@ Partial Public Class Form1
             ' At offset 36, the last tick of the window, this is 2.4 by 0.8 pixels. It never
             ' reaches zero or a negative size.
             g.DrawImage(ImageCg, CSng(150 + WG + 3.3 * (m_GameTime - (164 + Suu200))), CSng(320 + 1.1 * (m_GameTime - (164 + Suu200))), CSng(240 - 6.6 * (m_GameTime - (164 + Suu200))), CSng(80 - 2.2 * (m_GameTime - (164 + Suu200))))
+            g.Dispose()
+            Metrix.Dispose()
         End If
     End Sub
     ''' <summary>
@@ -59,11 +64,14 @@ Partial Public Class Form1
             g = System.Drawing.Graphics.FromImage(CanvasWork)
             g.Transform = Metrix
             g.DrawImage(ImageCg, CSng(270 + WG - 3.3 * (m_GameTime - (1 + Suu200))), CSng(360 - 1.1 * (m_GameTime - (1 + Suu200)) + SuuY), CSng(6.6 * (m_GameTime - (1 + Suu200))), CSng(2.2 * (m_GameTime - (1 + Suu200))))
+            g.Dispose()
+            Metrix.Dispose()
         End If
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
             Dim Ga As Graphics
             Ga = Graphics.FromImage(CanvasWork)
             Ga.DrawImage(ImageCg, 150 + WG, 320 + SuuY, 240, 80)
+            Ga.Dispose()
         End If
         If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then
             Dim g As System.Drawing.Graphics
@@ -72,6 +80,8 @@ Partial Public Class Form1
             g = System.Drawing.Graphics.FromImage(CanvasWork)
             g.Transform = Metrix
             g.DrawImage(ImageCg, CSng(150 + WG + 3.3 * (m_GameTime - (164 + Suu200))), CSng(320 + 1.1 * (m_GameTime - (164 + Suu200)) + SuuY), CSng(240 - 6.6 * (m_GameTime - (164 + Suu200))), CSng(80 - 2.2 * (m_GameTime - (164 + Suu200))))
+            g.Dispose()
+            Metrix.Dispose()
         End If
     End Sub
 
@@ -85,6 +95,7 @@ Partial Public Class Form1
         If m_GameTime >= -1200 And m_GameTime <= -1000 Then
             g = System.Drawing.Graphics.FromImage(CanvasWork)
             g.FillRectangle(Brushes.Black, 0, 0, B1280, B480)
+            g.Dispose()
         End If
 
         If m_GameTime >= -1200 And m_GameTime <= -1164 Then
@@ -95,11 +106,14 @@ Partial Public Class Form1
             g = System.Drawing.Graphics.FromImage(CanvasWork)
             g.Transform = Metrix
             g.DrawImage(Img00, CSng(640 - 7.5 * ((m_GameTime + 1200))), 360 - 10 * ((m_GameTime + 1200)), 15 * ((m_GameTime + 1200)), 20 * ((m_GameTime + 1200)))
+            g.Dispose()
+            Metrix.Dispose()
         End If
 
         If m_GameTime >= -1163 And m_GameTime <= -1100 Then
             g = System.Drawing.Graphics.FromImage(CanvasWork)
             g.DrawImage(Img00, WG, 0, B270, B480)
+            g.Dispose()
 
         End If
         If m_GameTime >= -1099 And m_GameTime <= -1050 Then
@@ -108,6 +122,7 @@ Partial Public Class Form1
             ' The width and height drop by 10.8 and 14.4 per tick, and the left and top edges move
             ' in by half of that, so the image shrinks toward its own centre.
             ga.DrawImage(Img00, CSng(WG + 5.4 * ((m_GameTime + 1099))), CSng(7.2 * (m_GameTime + 1099)), CSng(B270 - 10.8 * ((m_GameTime + 1099))), CSng(B480 - 14.4 * (m_GameTime + 1099)))
+            ga.Dispose()
         End If
 
         ' Img02 is drawn after every Img00 phase, so it lies on top of Img00 for the whole title
@@ -115,6 +130,7 @@ Partial Public Class Form1
         If m_GameTime >= -1200 And m_GameTime <= -1000 Then
             g = System.Drawing.Graphics.FromImage(CanvasWork)
             g.DrawImage(Img02, WG, 0, B270, B480)
+            g.Dispose()
 
         End If
 
@@ -138,6 +154,7 @@ Partial Public Class Form1
         New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
         g.DrawImage(Img00, New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)),
         New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+        g.Dispose()
     End Sub
     Private Sub DisplayKabegami0_0(ByVal CanvasWork As Bitmap)
         Dim g As System.Drawing.Graphics
@@ -148,8 +165,10 @@ Partial Public Class Form1
             ' These strips are fixed at x 0 to 370 and x 910 to 1280, which leaves a 540-pixel
             ' band in the middle.
             g.FillRectangle(Brushes.Black, 0, 0, 370, B480)
+            g.Dispose()
             g = System.Drawing.Graphics.FromImage(CanvasWork)
             g.FillRectangle(Brushes.Black, 910, 0, 370, B480)
+            g.Dispose()
         End If
     End Sub
 
@@ -719,6 +738,7 @@ Partial Public Class Form1
             g.DrawImage(ImgBack, ch_Back0_0_0_Dx, ch_Back0_0_0_Dy + Y, B270, H)
             Y += H
         Loop
+        g.Dispose()
     End Sub
 
     ''' <summary>
@@ -763,6 +783,8 @@ Partial Public Class Form1
                          4 * ch_Jiki1_1_BkfCnt1_1 + (ch_Jiki1_1_Sy1_1 + ch_Jiki1_1_Sy1_2) \ 2)
         End If
         gr.DrawImage(ImgJiki, ch_Jiki1_1_Px, ch_Jiki1_1_Py, 50, 60)
+        gr.Dispose()
+        mtx.Dispose()
     End Sub
 
     ''' <summary>

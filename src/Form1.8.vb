@@ -437,7 +437,9 @@ Partial Public Class Form1
             ' Flame height is 22 pixels per BkfCnt1_1 step: a count of 2 gives 44 pixels, and the
             ' centre flame at 42 per step gives 84.
             .DrawImage(PicBoss01_Bkf00.Image, ch_Teki1_1_Px(ti1_1) - 1 - 73, ch_Teki1_1_Py(ti1_1) - 165 + 215, 32, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .Dispose()
         End With
+        trans.Dispose()
 
         Dim trans2 As New System.Drawing.Drawing2D.Matrix()
         trans2.RotateAt(-16, New PointF(ch_Teki1_1_Px(ti1_1) - 1 - 73 + 16, ch_Teki1_1_Py(ti1_1) - 165 + 215))
@@ -445,12 +447,15 @@ Partial Public Class Form1
         With Graphics.FromImage(CanvasWork)
             .Transform = trans2
             .DrawImage(PicBoss01_Bkf00.Image, ch_Teki1_1_Px(ti1_1) - 1 - 73, ch_Teki1_1_Py(ti1_1) - 165 + 215, 32, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .Dispose()
         End With
+        trans2.Dispose()
 
         ' Each With block makes its own Graphics, so the rotation set above does not carry over
         ' and this centre flame hangs straight down between the two tilted ones.
         With Graphics.FromImage(CanvasWork)
             .DrawImage(PicBoss01_Bkf00.Image, ch_Teki1_1_Px(ti1_1) - 1 - 73, ch_Teki1_1_Py(ti1_1) - 165 + 215, 32, 42 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .Dispose()
         End With
 
         Dim trans3 As New System.Drawing.Drawing2D.Matrix()
@@ -459,7 +464,9 @@ Partial Public Class Form1
         With Graphics.FromImage(CanvasWork)
             .Transform = trans3
             .DrawImage(PicBoss01_Bkf00.Image, ch_Teki1_1_Px(ti1_1) - 1 + 73, ch_Teki1_1_Py(ti1_1) - 165 + 215, 32, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .Dispose()
         End With
+        trans3.Dispose()
 
         Dim trans4 As New System.Drawing.Drawing2D.Matrix()
         trans4.RotateAt(-16, New PointF(ch_Teki1_1_Px(ti1_1) - 1 + 73 + 16, ch_Teki1_1_Py(ti1_1) - 165 + 215))
@@ -467,15 +474,19 @@ Partial Public Class Form1
         With Graphics.FromImage(CanvasWork)
             .Transform = trans4
             .DrawImage(PicBoss01_Bkf00.Image, ch_Teki1_1_Px(ti1_1) - 1 + 73, ch_Teki1_1_Py(ti1_1) - 165 + 215, 32, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .Dispose()
         End With
+        trans4.Dispose()
 
         With Graphics.FromImage(CanvasWork)
             .DrawImage(PicBoss01_Bkf00.Image, ch_Teki1_1_Px(ti1_1) - 1 + 73, ch_Teki1_1_Py(ti1_1) - 165 + 215, 32, 42 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .Dispose()
         End With
 
         ' The body is drawn after the flames so it covers their roots.
         With Graphics.FromImage(CanvasWork)
             .DrawImage(PicBoss01.Image, ch_Teki1_1_Px(ti1_1) - 205, ch_Teki1_1_Py(ti1_1) - 165, 460 - 20, 360)
+            .Dispose()
         End With
     End Sub
 
@@ -486,10 +497,12 @@ Partial Public Class Form1
             ' amount, so the bottom edge stays at Py - 112; a count of 3 puts the top at Py - 157
             ' with height 45.
             .DrawImage(PicBoss02_Bkf00.Image, ch_Teki1_1_Px(ti1_1) - 10, ch_Teki1_1_Py(ti1_1) - 175 + 63 - 15 * ch_Teki1_1_BkfCnt1_1(ti1_1), 50, 15 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .Dispose()
         End With
 
         With Graphics.FromImage(CanvasWork)
             .DrawImage(PicBoss02.Image, ch_Teki1_1_Px(ti1_1) - 205, ch_Teki1_1_Py(ti1_1) - 165, 460 - 20, 360)
+            .Dispose()
         End With
 
     End Sub
@@ -499,10 +512,12 @@ Partial Public Class Form1
         'ガトリング
         With Graphics.FromImage(CanvasWork)
             .DrawImage(PicBoss03_Bkf00.Image, ch_Teki1_1_Px(ti1_1) + 9 - 46, ch_Teki1_1_Py(ti1_1) - 165 + 68 - 15 * ch_Teki1_1_BkfCnt1_1(ti1_1), 12, 15 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .Dispose()
         End With
 
         With Graphics.FromImage(CanvasWork)
             .DrawImage(PicBoss03_Bkf00.Image, ch_Teki1_1_Px(ti1_1) + 9 + 46, ch_Teki1_1_Py(ti1_1) - 165 + 68 - 15 * ch_Teki1_1_BkfCnt1_1(ti1_1), 12, 15 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .Dispose()
         End With
 
         ' 左大触手
@@ -516,7 +531,9 @@ Partial Public Class Form1
         With Graphics.FromImage(CanvasWork)
             .Transform = trans
             .DrawImage(PicBoss03_Bkf00.Image, ch_Teki1_1_Px(ti1_1) + 9 - 162, ch_Teki1_1_Py(ti1_1) - 165 + 52 - 15 * ch_Teki1_1_BkfCnt1_1(ti1_1), 12, 15 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .Dispose()
         End With
+        trans.Dispose()
 
 
         ' 右大触手
@@ -527,11 +544,14 @@ Partial Public Class Form1
         With Graphics.FromImage(CanvasWork)
             .Transform = trans2
             .DrawImage(PicBoss03_Bkf00.Image, ch_Teki1_1_Px(ti1_1) + 9 - 162, ch_Teki1_1_Py(ti1_1) - 165 + 52 - 15 * ch_Teki1_1_BkfCnt1_1(ti1_1), 12, 15 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .Dispose()
         End With
+        trans2.Dispose()
 
         ' No transform is set on this new Graphics, so the middle tentacle is drawn upright.
         With Graphics.FromImage(CanvasWork)
             .DrawImage(PicBoss03_Bkf00.Image, ch_Teki1_1_Px(ti1_1) + 9 - 162, ch_Teki1_1_Py(ti1_1) - 165 + 52 - 15 * ch_Teki1_1_BkfCnt1_1(ti1_1), 12, 15 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .Dispose()
         End With
 
         ' 左大触手
@@ -542,7 +562,9 @@ Partial Public Class Form1
         With Graphics.FromImage(CanvasWork)
             .Transform = trans3
             .DrawImage(PicBoss03_Bkf00.Image, ch_Teki1_1_Px(ti1_1) + 9 + 162, ch_Teki1_1_Py(ti1_1) - 165 + 52 - 15 * ch_Teki1_1_BkfCnt1_1(ti1_1), 12, 15 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .Dispose()
         End With
+        trans3.Dispose()
 
         ' 右大触手
 
@@ -552,16 +574,20 @@ Partial Public Class Form1
         With Graphics.FromImage(CanvasWork)
             .Transform = trans4
             .DrawImage(PicBoss03_Bkf00.Image, ch_Teki1_1_Px(ti1_1) + 9 + 162, ch_Teki1_1_Py(ti1_1) - 165 + 52 - 15 * ch_Teki1_1_BkfCnt1_1(ti1_1), 12, 15 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .Dispose()
         End With
+        trans4.Dispose()
 
         With Graphics.FromImage(CanvasWork)
             .DrawImage(PicBoss03_Bkf00.Image, ch_Teki1_1_Px(ti1_1) + 9 + 162, ch_Teki1_1_Py(ti1_1) - 165 + 52 - 15 * ch_Teki1_1_BkfCnt1_1(ti1_1), 12, 15 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .Dispose()
         End With
 
         With Graphics.FromImage(CanvasWork)
             ' This body is 460 wide from Px - 215, while the other two bosses use 440 from Px -
             ' 205.
             .DrawImage(PicBoss03.Image, ch_Teki1_1_Px(ti1_1) - 215, ch_Teki1_1_Py(ti1_1) - 165, 460, 360)
+            .Dispose()
         End With
     End Sub
 End Class

@@ -56,6 +56,8 @@ Partial Public Class Form1
                                 ' top-left corner.
                                 gCanvasWork.DrawImage(PicSt1_Bzak0_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(tx, ty) - 14), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(tx, ty) - 19)), New Size(28, 38)), New Rectangle(New Point(0, 0), New Size(28, 38)), GraphicsUnit.Pixel)
                         End Select
+                        gCanvasWork.Dispose()
+                        mtrx.Dispose()
 
                     End If
                 Next
@@ -75,6 +77,8 @@ Partial Public Class Form1
                             Case 43 To 47
                                 gCanvasWork.DrawImage(PicSt1_Bzak1_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(tx, ty) - 15), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(tx, ty) - 17)), New Size(30, 34)), New Rectangle(New Point(0, 0), New Size(30, 34)), GraphicsUnit.Pixel)
                         End Select
+                        gCanvasWork.Dispose()
+                        mtrx.Dispose()
 
                     End If
                 Next
@@ -96,6 +100,8 @@ Partial Public Class Form1
                             Case 56 To 56
                                 gCanvasWork.DrawImage(PicBoss01_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(tx, ty) - 6), CInt((ch_Teki1_1_C_V2_Val0_0_0_y(tx, ty) - 18))), New Size(12, 36)), New Rectangle(New Point(0, 0), New Size(12, 36)), GraphicsUnit.Pixel)
                         End Select
+                        gCanvasWork.Dispose()
+                        mtrx.Dispose()
 
                     End If
                 Next
@@ -120,6 +126,8 @@ Partial Public Class Form1
                             Case 0 To 3
                                 gCanvasWork.DrawImage(PicSzak3_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(tx, ty) - 6), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(tx, ty) - 20)), New Size(12, 40)), New Rectangle(New Point(0, 0), New Size(12, 40)), GraphicsUnit.Pixel)
                         End Select
+                        gCanvasWork.Dispose()
+                        mtrx.Dispose()
 
                     End If
 
@@ -139,6 +147,8 @@ Partial Public Class Form1
                             Case 16 To 19
                                 gCanvasWork.DrawImage(PicSt2_Bzak0_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(tx, ty) - 7), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(tx, ty) - 23)), New Size(14, 46)), New Rectangle(New Point(0, 0), New Size(14, 46)), GraphicsUnit.Pixel)
                         End Select
+                        gCanvasWork.Dispose()
+                        mtrx.Dispose()
 
                     End If
                 Next
@@ -157,6 +167,8 @@ Partial Public Class Form1
                             Case 28 To 33
                                 gCanvasWork.DrawImage(PicSt2_Bzak1_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(tx, ty) - 8), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(tx, ty) - 21)), New Size(16, 42)), New Rectangle(New Point(0, 0), New Size(16, 42)), GraphicsUnit.Pixel)
                         End Select
+                        gCanvasWork.Dispose()
+                        mtrx.Dispose()
 
                     End If
                 Next
@@ -175,6 +187,8 @@ Partial Public Class Form1
                             Case 56 To 56
                                 gCanvasWork.DrawImage(PicBoss02_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(tx, ty) - 6), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(tx, ty) - 21)), New Size(12, 42)), New Rectangle(New Point(0, 0), New Size(12, 42)), GraphicsUnit.Pixel)
                         End Select
+                        gCanvasWork.Dispose()
+                        mtrx.Dispose()
 
                     End If
                 Next
@@ -199,6 +213,8 @@ Partial Public Class Form1
                             Case 13 To 25
                                 gCanvasWork.DrawImage(PicSt3_Bzak0_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(tx, ty) - 15), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(tx, ty) - 21)), New Size(30, 42)), New Rectangle(New Point(0, 0), New Size(30, 42)), GraphicsUnit.Pixel)
                         End Select
+                        gCanvasWork.Dispose()
+                        mtrx.Dispose()
 
                     End If
                 Next
@@ -218,6 +234,8 @@ Partial Public Class Form1
                             Case 39 To 39
                                 gCanvasWork.DrawImage(PicSt3_Bzak1_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(tx, ty) - 18), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(tx, ty) - 23)), New Size(36, 46)), New Rectangle(New Point(0, 0), New Size(36, 46)), GraphicsUnit.Pixel)
                         End Select
+                        gCanvasWork.Dispose()
+                        mtrx.Dispose()
 
                     End If
                 Next
@@ -237,6 +255,8 @@ Partial Public Class Form1
                             Case 56 To 56
                                 gCanvasWork.DrawImage(PicBoss03_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(tx, ty) - 8), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(tx, ty) - 24)), New Size(16, 48)), New Rectangle(New Point(0, 0), New Size(16, 48)), GraphicsUnit.Pixel)
                         End Select
+                        gCanvasWork.Dispose()
+                        mtrx.Dispose()
 
                     End If
                 Next
@@ -263,6 +283,8 @@ Partial Public Class Form1
                             Case 56 To 56
                                 gCanvasWork.DrawImage(PicBoss04_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(tx, ty) - 10), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(tx, ty) - 22)), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), GraphicsUnit.Pixel)
                         End Select
+                        gCanvasWork.Dispose()
+                        mtrx.Dispose()
 
                     End If
                 Next
@@ -288,6 +310,8 @@ Partial Public Class Form1
                             Case 13 To 15
                                 gCanvasWork.DrawImage(PicSt5_Szak1_Robo0_11_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(tx, ty) - 16), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(tx, ty) - 22)), New Size(32, 44)), New Rectangle(New Point(0, 0), New Size(32, 44)), GraphicsUnit.Pixel)
                         End Select
+                        gCanvasWork.Dispose()
+                        mtrx.Dispose()
 
                     End If
                 Next
@@ -307,6 +331,8 @@ Partial Public Class Form1
                             Case 56 To 56
                                 gCanvasWork.DrawImage(PicBoss05_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val0_0_0_x(tx, ty) - 7), CInt(ch_Teki1_1_C_V2_Val0_0_0_y(tx, ty) - 24)), New Size(14, 48)), New Rectangle(New Point(0, 0), New Size(14, 48)), GraphicsUnit.Pixel)
                         End Select
+                        gCanvasWork.Dispose()
+                        mtrx.Dispose()
 
                     End If
                 Next

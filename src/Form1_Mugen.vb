@@ -200,6 +200,8 @@ Partial Public Class Form1
                                New Rectangle(New Point(0, 0), _
                                              New Size(20, 50)),
                                GraphicsUnit.Pixel)
+                        g.Dispose()
+                        trans.Dispose()
                     End If
                 Next
             Next
@@ -224,6 +226,8 @@ Partial Public Class Form1
                                New Rectangle(New Point(0, 0), _
                                              New Size(16, 44)), _
                                GraphicsUnit.Pixel)
+                        g.Dispose()
+                        trans.Dispose()
                     End If
                 Next
             Next
@@ -244,6 +248,8 @@ Partial Public Class Form1
                                New Rectangle(New Point(0, 0), _
                                              New Size(16, 44)), _
                                GraphicsUnit.Pixel)
+                        g.Dispose()
+                        trans.Dispose()
                     End If
                 Next
             Next
@@ -267,6 +273,8 @@ Partial Public Class Form1
                                New Rectangle(New Point(0, 0), _
                                              New Size(14, 46)), _
                                GraphicsUnit.Pixel)
+                        g.Dispose()
+                        trans.Dispose()
                     End If
                 Next
             Next
@@ -288,6 +296,8 @@ Partial Public Class Form1
                                New Rectangle(New Point(0, 0), _
                                              New Size(22, 56)), _
                                GraphicsUnit.Pixel)
+                        g.Dispose()
+                        trans.Dispose()
                     End If
                 Next
             Next
