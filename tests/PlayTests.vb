@@ -132,4 +132,42 @@ Public Class PlayTests
             Assert.True(f.m_Score_p1 > 0)
         End Using
     End Sub
+
+    Shared Function Red(w As Integer, h As Integer) As Bitmap
+        Dim b As New Bitmap(w, h)
+        Graphics.FromImage(b).Clear(Color.Red)
+        Return b
+    End Function
+
+    <Fact>
+    Public Sub EverySmokeSlotOfTheShipsExplosionIsDrawn()
+        Using f = NewPlay()
+            DirectCast(Member(f, "PicZbak5bb"), PictureBox).Image = Red(480, 80)
+            For ctrl = 0 To 128
+                Graphics.FromImage(f.CanvasWork).Clear(Color.Black)
+                Array.Clear(f.ch_Jiki1_1_Bakuhatuen1_1_0_active, 0, 129)
+                f.ch_Jiki1_1_Bakuhatuen1_1_0_active(ctrl) = 1
+                f.ch_Jiki1_1_Bakuhatuen1_1_0_x(ctrl) = 400
+                f.ch_Jiki1_1_Bakuhatuen1_1_0_y(ctrl) = 300
+                Run(f, "DrawJiki1_1_Bakuhatuen1_1_0", f.CanvasWork)
+                Assert.True(f.CanvasWork.GetPixel(400, 300).ToArgb() = Color.Red.ToArgb(), $"slot {ctrl}")
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Stage4RobotsTurnTheirRightLegAboutItsOwnTop()
+        Using f = NewPlay(4)
+            DirectCast(Member(f, "PicSt4_Szak7_Robo0_12"), PictureBox).Image = Red(20, 78)
+            Graphics.FromImage(f.CanvasWork).Clear(Color.Black)
+            f.ch_Teki1_1_Active(36) = 1
+            f.ch_Teki1_1_Px(36) = 400
+            f.ch_Teki1_1_Py(36) = 30
+            f.ch_Teki1_1_Rt1_2(36) = 20
+            f.ch_Teki1_1_Rt1_10(36) = 60
+            Run(f, "DisplayTeki_0_56_St4", f.CanvasWork)
+            ' Turned a quarter about (Px + 45, Py + 35), the leg lies from Px - 33 to Px + 45.
+            Assert.Equal(Color.Red.ToArgb(), f.CanvasWork.GetPixel(425, 65).ToArgb())
+        End Using
+    End Sub
 End Class
