@@ -133,6 +133,7 @@ Partial Public Class Form1
                         gr2.Transform = mtrxObj
                         If i0 >= 16 And i0 <= 19 Then gr2.DrawImage(PicSt2_Bzak0_2_Val03.Image, New Rectangle(New Point(ch_Teki1_1_GZ_B_V2_Val1_0_0_x(i0, i1) - 10, ch_Teki1_1_GZ_B_V2_Val1_0_0_y(i0, i1) - 24), New Size(20, 48)), New Rectangle(0, 0, 20, 48), GraphicsUnit.Pixel)
                         gr2.Dispose()
+                        mtrxObj.Dispose()
                     End If
                 Next
             Next

@@ -151,6 +151,7 @@ Partial Public Class Form1
 			"(c)2025  FENNEFEN", Fnt01, SldBrsh01, drwPnt)
 		End If
 		
+		Fnt01.Dispose() : Fnt02.Dispose() : SldBrsh01.Dispose()
 		g.Dispose()
 	End Sub
 	
@@ -287,6 +288,7 @@ Partial Public Class Form1
 					
 				End If
 				
+				Fnt01.Dispose() : SldBrsh01.Dispose()
 				Fnt01 = New Font("Geneva", 8, FontStyle.Bold)
 				Dim Fnt02 As New Font("Geneva", 20, FontStyle.Bold)
 				
@@ -458,6 +460,7 @@ Partial Public Class Form1
 				Draw_Text_2dCg1_1_1(CanvasWork, PicText_FinalEnemy_1_1.Image, 3400)
 				Draw_Text_2dCg1_1_1(CanvasWork, PicText_EndEnemyRoll_1_1.Image, 5300)
 				Draw_Text_2dCg1_1_1(CanvasWork, PicText_CGCA_1_1.Image, 5550)
+				Fnt01.Dispose() : Fnt02.Dispose() : SldBrsh01.Dispose()
 				
 			End If
 			

@@ -94,6 +94,9 @@ Partial Public Class Form1
         Dim B3 As New SolidBrush(Cl1)
         Dim P3 As New Point(330 + WG, 90 + X1)
         g.DrawString("PROCESS", F3, B3, P3)
+        Pen1.Dispose() : Pen2.Dispose() : Pen3.Dispose() : Pen4.Dispose() : Pen5.Dispose() : Pen6.Dispose()
+        F1.Dispose() : F2.Dispose() : F3.Dispose()
+        B1.Dispose() : B2.Dispose() : B3.Dispose()
 
         g.Dispose()
     End Sub
@@ -143,6 +146,8 @@ Partial Public Class Form1
                         g.DrawLine(Pen10, 420 + WG, B480 - 40, 420 + WG + 180 - 18 * (ch_Teki1_1_BonBon_Cnt(I) - 11), B480 - 40)
                     End If
                 Next
+                Pen7.Dispose() : Pen8.Dispose() : Pen9.Dispose() : Pen10.Dispose()
+                F4.Dispose() : F5.Dispose() : B4.Dispose() : B5.Dispose()
             End If
         End If
         g.Dispose()
@@ -155,12 +160,14 @@ Partial Public Class Form1
             Dim B1 As New SolidBrush(Color.Yellow)
             Dim P1 As New Point(52 + WG, 41)
             g.DrawString("JIKI SUU : ▲ * " + Str(m_Jiki_Suu), F1, B1, P1)
+            F1.Dispose() : B1.Dispose()
         End If
         If m_Jiki_No = 2 Then
             Dim F1 As New Font("Geneva", 6, FontStyle.Bold)
             Dim B1 As New SolidBrush(Color.Cyan)
             Dim P1 As New Point(52 + WG, 41)
             g.DrawString("JIKI SUU : ▲ * " + Str(m_Jiki_Suu), F1, B1, P1)
+            F1.Dispose() : B1.Dispose()
         End If
         g.Dispose()
     End Sub
@@ -262,6 +269,7 @@ Partial Public Class Form1
                         If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then
                             g.DrawString("JIKI SUU : ", F1, B1, P1)
                         End If
+                        F1.Dispose() : B1.Dispose()
                     End If
                     If m_Jiki_No = 2 Then
                         Dim F1 As New Font("Geneva", 6, FontStyle.Bold)
@@ -270,6 +278,7 @@ Partial Public Class Form1
                         If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then
                             g.DrawString("JIKI SUU : ", F1, B1, P1)
                         End If
+                        F1.Dispose() : B1.Dispose()
                     End If
                 End If
             End If
@@ -300,6 +309,8 @@ Partial Public Class Form1
                     Dim B4 As New SolidBrush(Color.Cyan)
                     Dim P4 As New Point(52 + WG + 200, 22)
                     g.DrawString("2P HISCORE : " + Str(m_HiScore_p2), F3, B4, P4)
+                    F1.Dispose() : F3.Dispose()
+                    B1.Dispose() : B2.Dispose() : B3.Dispose() : B4.Dispose()
                 End If
             End If
         End If
