@@ -1,15 +1,3 @@
-Imports System.Math
-Imports System.Windows.Forms.VisualStyles.VisualStyleElement
-Imports System.Net.Mime.MediaTypeNames
-Imports System.Web
-Imports System.Media
-Imports System.CodeDom
-Imports System.Data.SqlTypes
-Imports System.Drawing.Drawing2D
-Imports System.Numerics
-Imports System.Web.UI.WebControls
-Imports System.ComponentModel.Design
-
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

@@ -1,8 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports VB = Microsoft.VisualBasic
-Imports System.Drawing
 Imports System.Drawing.Drawing2D
 
 Partial Public Class Form1

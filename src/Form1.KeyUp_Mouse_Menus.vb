@@ -1,11 +1,6 @@
 Option Strict On
 Option Explicit On
 
-Imports System.Math
-Imports VB = Microsoft.VisualBasic
-Imports System
-Imports System.IO.Compression
-
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports System.Runtime.InteropServices
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

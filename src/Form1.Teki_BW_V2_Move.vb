@@ -1,6 +1,3 @@
-Imports System.Runtime.Serialization.Formatters.Binary
-Imports System.Windows.Forms.VisualStyles.VisualStyleElement
-
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

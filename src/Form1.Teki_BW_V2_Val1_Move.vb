@@ -1,10 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
-Imports System
-Imports System.Math
-Imports System.Media
-Imports System.Threading 'End Sub する前のウェイト処理に必要21.04.11
 
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form

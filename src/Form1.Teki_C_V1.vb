@@ -1,10 +1,7 @@
 Option Strict On
 Option Explicit On
 
-Imports System
 Imports System.Drawing.Drawing2D
-Imports System.Runtime.InteropServices.ComTypes
-Imports Microsoft.VisualBasic.FileIO
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form

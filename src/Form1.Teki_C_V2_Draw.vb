@@ -1,6 +1,3 @@
-Imports System.Drawing.Drawing2D
-Imports System.Windows.Forms.VisualStyles.VisualStyleElement
-
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

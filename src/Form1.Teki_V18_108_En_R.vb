@@ -1,9 +1,5 @@
 Option Explicit On 
 
-Imports VB = Microsoft.VisualBasic
-Imports System
-Imports System.Drawing.Imaging.ImageFormat
-
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

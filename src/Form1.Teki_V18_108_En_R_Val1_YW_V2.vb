@@ -1,8 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports System.Drawing.Drawing2D
-
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 

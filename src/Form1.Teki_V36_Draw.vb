@@ -1,7 +1,5 @@
 Option Strict On
 Option Explicit On
-Imports System.Net.Sockets
-Imports System.Drawing.Drawing2D
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

@@ -2,7 +2,6 @@ Option Strict Off
 Option Explicit On
 
 Imports System.Drawing.Drawing2D
-Imports VB = Microsoft.VisualBasic
 
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
