@@ -87,7 +87,7 @@ Partial Public Class Form1
     ''' Title sequence for game time -1200 to -1000. The whole canvas is blacked out first, so
     ''' nothing drawn earlier in the tick shows through.
     ''' </summary>
-    Private Sub DislayTitle1_1(ByVal CanvasWork As Bitmap, ByVal Img00 As Image, ByVal Img02 As Image)
+    Private Sub DisplayTitle1_1(ByVal CanvasWork As Bitmap, ByVal Img00 As Image, ByVal Img02 As Image)
         Dim g As System.Drawing.Graphics
 
         If m_GameTime >= -1200 And m_GameTime <= -1000 Then
@@ -315,7 +315,7 @@ Partial Public Class Form1
             m_Totalsuu = 0
         End If
 
-        Call DislplayBack0_0_0(CanvasWork)
+        Call DisplayBack0_0_0(CanvasWork)
 
         Call DisplayTeki_0_56_St1(CanvasWork)
 
@@ -454,7 +454,7 @@ Partial Public Class Form1
         Call DisplayGameSelect1_1_1(CanvasWork, 200)
 
         ' The title is drawn after all gameplay layers so that its black fill covers them.
-        Call DislayTitle1_1(CanvasWork, Me.PicTitle00.Image, Me.PicTitle01.Image)
+        Call DisplayTitle1_1(CanvasWork, Me.PicTitle00.Image, Me.PicTitle01.Image)
 
         ' The side panels are drawn last so they also frame the title.
         Call DisplayKabegami0_0(CanvasWork)
@@ -716,7 +716,7 @@ Partial Public Class Form1
     ''' it, stretched to the band's width and repeated down the band from the scroll position
     ''' ch_Back0_0_0_Py, so that the picture moves down the screen as Py falls.
     ''' </summary>
-    Private Sub DislplayBack0_0_0(ByVal CanvasWork As Bitmap)
+    Private Sub DisplayBack0_0_0(ByVal CanvasWork As Bitmap)
         Dim g As System.Drawing.Graphics
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         g.FillRectangle(Brushes.Black, ch_Back0_0_0_Dx, ch_Back0_0_0_Dy, B270, B480)
