@@ -38,7 +38,7 @@ Partial Public Class Form1
                                 ' This start bearing never takes effect. The movement block below
                                 ' runs in the same pass, raises drt1_1 to 1 and replaces the
                                 ' bearing and speed before the first move.
-                                ch_Item1_1_dr1_1(j, i) = 3.141592653589793 / 180 * 90
+                                ch_Item1_1_dr1_1(j, i) = Math.PI / 180 * 90
                                 ch_Item1_1_acnt(j, i) = 0
                                 ch_Item1_1_acn(j, i) = 0
                                 ch_Item1_1_Active2(j, i) = 0
@@ -57,7 +57,7 @@ Partial Public Class Form1
                                 ch_Item1_1_cnt1_1(j, i) = 0
                                 ch_Item1_1_cn1_1(j, i) = 0
                                 ch_Item1_1_drt1_1(j, i) = 0
-                                ch_Item1_1_dr1_1(j, i) = 3.141592653589793 / 180 * 90
+                                ch_Item1_1_dr1_1(j, i) = Math.PI / 180 * 90
                                 ch_Item1_1_acnt(j, i) = 0
                                 ch_Item1_1_acn(j, i) = 0
                                 ch_Item1_1_Active2(j, i) = 0
@@ -76,7 +76,7 @@ Partial Public Class Form1
                                 ch_Item1_1_cnt1_1(j, i) = 0
                                 ch_Item1_1_cn1_1(j, i) = 0
                                 ch_Item1_1_drt1_1(j, i) = 0
-                                ch_Item1_1_dr1_1(j, i) = 3.141592653589793 / 180 * 90
+                                ch_Item1_1_dr1_1(j, i) = Math.PI / 180 * 90
                                 ch_Item1_1_acnt(j, i) = 0
                                 ch_Item1_1_acn(j, i) = 0
                                 ch_Item1_1_Active2(j, i) = 0
@@ -99,7 +99,7 @@ Partial Public Class Form1
                         ch_Item1_1_dy(j, i) = 8
                         If m_Back_No = 1 Then
                             If i = 0 Then
-                                ch_Item1_1_dr1_1(j, i) = 20 * i * 3.141592653589793 / 180 + 3.141592653589793 + Math.Atan2(ch_Item1_1_y(j, i) - (ch_Jiki1_1_Py + 30), ch_Item1_1_x(j, i) - (ch_Jiki1_1_Px + 25))
+                                ch_Item1_1_dr1_1(j, i) = 20 * i * Math.PI / 180 + Math.PI + Math.Atan2(ch_Item1_1_y(j, i) - (ch_Jiki1_1_Py + 30), ch_Item1_1_x(j, i) - (ch_Jiki1_1_Px + 25))
                             End If
                         End If
                         If m_Back_No = 2 Then
@@ -109,12 +109,12 @@ Partial Public Class Form1
                                 ' the player and slot 6 leaves 60 degrees to one side. Stages 3 to
                                 ' 8 subtract 80 over slots 0 to 8, giving -80 to +80. Stage 1 has
                                 ' only slot 0, whose offset is zero.
-                                ch_Item1_1_dr1_1(j, i) = 20 * i * 3.141592653589793 / 180 + 3.141592653589793 / 180 * -60 + 3.141592653589793 + Math.Atan2(ch_Item1_1_y(j, i) - (ch_Jiki1_1_Py + 30), ch_Item1_1_x(j, i) - (ch_Jiki1_1_Px + 25))
+                                ch_Item1_1_dr1_1(j, i) = 20 * i * Math.PI / 180 + Math.PI / 180 * -60 + Math.PI + Math.Atan2(ch_Item1_1_y(j, i) - (ch_Jiki1_1_Py + 30), ch_Item1_1_x(j, i) - (ch_Jiki1_1_Px + 25))
                             End If
                         End If
                         If m_Back_No >= 3 And m_Back_No <= 8 Then
                             If i >= 0 And i <= 8 Then
-                                ch_Item1_1_dr1_1(j, i) = 20 * i * 3.141592653589793 / 180 + 3.141592653589793 / 180 * -80 + 3.141592653589793 + Math.Atan2(ch_Item1_1_y(j, i) - (ch_Jiki1_1_Py + 30), ch_Item1_1_x(j, i) - (ch_Jiki1_1_Px + 25))
+                                ch_Item1_1_dr1_1(j, i) = 20 * i * Math.PI / 180 + Math.PI / 180 * -80 + Math.PI + Math.Atan2(ch_Item1_1_y(j, i) - (ch_Jiki1_1_Py + 30), ch_Item1_1_x(j, i) - (ch_Jiki1_1_Px + 25))
                             End If
                         End If
                     End If
@@ -124,7 +124,7 @@ Partial Public Class Form1
                     If ch_Item1_1_drt1_1(j, i) >= 16 And ch_Item1_1_drt1_1(j, i) <= 120 Then
                         ch_Item1_1_dx(j, i) = 8 + m_Back_No
                         ch_Item1_1_dy(j, i) = 8 + m_Back_No
-                        ch_Item1_1_dr1_1(j, i) = 3.141592653589793 + Math.Atan2(ch_Item1_1_y(j, i) - (ch_Jiki1_1_Py + 30), ch_Item1_1_x(j, i) - (ch_Jiki1_1_Px + 25))
+                        ch_Item1_1_dr1_1(j, i) = Math.PI + Math.Atan2(ch_Item1_1_y(j, i) - (ch_Jiki1_1_Py + 30), ch_Item1_1_x(j, i) - (ch_Jiki1_1_Px + 25))
                     End If
 
                     ' On this frame the move below reuses the previous frame's speed and bearing.

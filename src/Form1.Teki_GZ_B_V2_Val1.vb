@@ -199,7 +199,7 @@ Partial Public Class Form1
                         ' to whole degrees. The -90 makes a heading of 90° (straight down the
                         ' screen) a rotation of 0. The sprite image is therefore drawn pointing
                         ' down. For example, dr = 80° gives a rotation of -10°.
-                        myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_GZ_B_V2_Val0_0_0_dr(i, j) * 180 / 3.141592653589793), New Point(CInt(ch_Teki1_1_GZ_B_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_GZ_B_V2_Val0_0_0_y(i, j))))
+                        myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_GZ_B_V2_Val0_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_GZ_B_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_GZ_B_V2_Val0_0_0_y(i, j))))
                         ' A new Graphics object is made for each bullet, so each transform covers
                         ' only that one bullet.
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
@@ -223,7 +223,7 @@ Partial Public Class Form1
                 For j = 0 To 39
                     If (ch_Teki1_1_GZ_B_V2_Val0_0_0_active(i, j) = 1) Then
                         Dim myMatrix As New System.Drawing.Drawing2D.Matrix()
-                        myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_GZ_B_V2_Val0_0_0_dr(i, j) * 180 / 3.141592653589793), New Point(CInt(ch_Teki1_1_GZ_B_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_GZ_B_V2_Val0_0_0_y(i, j))))
+                        myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_GZ_B_V2_Val0_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_GZ_B_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_GZ_B_V2_Val0_0_0_y(i, j))))
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = myMatrix
                         If (i = 18 Or i = 19) Then
@@ -240,7 +240,7 @@ Partial Public Class Form1
                 For j = 0 To 39
                     If (ch_Teki1_1_GZ_B_V2_Val0_0_0_active(i, j) = 1) Then
                         Dim myMatrix As New System.Drawing.Drawing2D.Matrix()
-                        myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_GZ_B_V2_Val0_0_0_dr(i, j) * 180 / 3.141592653589793), New Point(CInt(ch_Teki1_1_GZ_B_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_GZ_B_V2_Val0_0_0_y(i, j))))
+                        myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_GZ_B_V2_Val0_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_GZ_B_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_GZ_B_V2_Val0_0_0_y(i, j))))
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = myMatrix
                         If (i >= 40 And i <= 42) Then

@@ -92,7 +92,7 @@ Partial Public Class Form1
 			End If
 
 			If (Kazu1 >= 0 And Kazu1 <= 39) Then
-				ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = 3.141592653589793 / 2
+				ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = PI / 2
 			End If
 			' drt starts at 0, so the first move raises it to 1, the start of the first heading
 			' phase.
@@ -198,10 +198,10 @@ Partial Public Class Form1
 									' down, pi/2*1.5 (135 degrees) is down-left and pi/4 is
 									' down-right. At speed 10 a diagonal frame moves about 7.07 px
 									' on each axis.
-									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = 3.141592653589793 / 2 * 1.5
+									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = PI / 2 * 1.5
 								End If
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 11 And ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) <= 10 * 2) Then
-									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = 3.141592653589793 / 2 / 2
+									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = PI / 2 / 2
 								End If
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 10 * 2) Then
 									ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) = 0
@@ -209,10 +209,10 @@ Partial Public Class Form1
 							End If
 							If (Kazu1 >= 20 And Kazu1 <= 39) Then
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 1 And ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) <= 10 * 1) Then
-									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = 3.141592653589793 / 2 / 2
+									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = PI / 2 / 2
 								End If
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 11 And ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) <= 10 * 2) Then
-									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = 3.141592653589793 / 2 * 1.5
+									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = PI / 2 * 1.5
 								End If
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 10 * 2) Then
 									ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) = 0
@@ -231,10 +231,10 @@ Partial Public Class Form1
 							' down-right first.
 							If (Kazu1 >= 0 And Kazu1 <= 19) Then
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 1 And ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) <= 10 * 1) Then
-									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = 3.141592653589793 / 2 / 2
+									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = PI / 2 / 2
 								End If
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 11 And ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) <= 10 * 2) Then
-									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = 3.141592653589793 / 2 * 1.5
+									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = PI / 2 * 1.5
 								End If
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 10 * 2) Then
 									ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) = 0
@@ -242,10 +242,10 @@ Partial Public Class Form1
 							End If
 							If (Kazu1 >= 20 And Kazu1 <= 39) Then
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 1 And ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) <= 10 * 1) Then
-									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = 3.141592653589793 / 2 * 1.5
+									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = PI / 2 * 1.5
 								End If
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 11 And ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) <= 10 * 2) Then
-									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = 3.141592653589793 / 2 / 2
+									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = PI / 2 / 2
 								End If
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 10 * 2) Then
 									ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) = 0
@@ -260,10 +260,10 @@ Partial Public Class Form1
 								' pi/4 and 3pi/4. They hold that heading until the count passes
 								' 300, and the straight phase then repeats.
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 1 And ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) <= 10 * 1 + 5) Then
-									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = 3.141592653589793 / 2
+									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = PI / 2
 								End If
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 10 * 1 + 5 + 1 And ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) <= 30 * 10) Then
-									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = 3.141592653589793 / 2 / 2
+									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = PI / 2 / 2
 								End If
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 30 * 10 + 1) Then
 									ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) = 0
@@ -271,10 +271,10 @@ Partial Public Class Form1
 							End If
 							If (Kazu1 >= 20 And Kazu1 <= 39) Then
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 1 And ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) <= 10 * 1 + 5) Then
-									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = 3.141592653589793 / 2
+									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = PI / 2
 								End If
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 10 * 1 + 5 + 1 And ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) <= 30 * 10) Then
-									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = 3.141592653589793 / 2 * 1.5
+									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = PI / 2 * 1.5
 								End If
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 30 * 10 + 1) Then
 									ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) = 0
@@ -291,13 +291,13 @@ Partial Public Class Form1
 							ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) += 1
 							If (Kazu1 >= 0 And Kazu1 <= 19) Then
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 1 And ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) <= 4) Then
-									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = 3.141592653589793 / 2
+									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = PI / 2
 								End If
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 5 And ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) <= 14) Then
-									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = 3.141592653589793 / 2 / 2
+									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = PI / 2 / 2
 								End If
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 15 And ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) <= 24) Then
-									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = 3.141592653589793 / 2 * 1.5
+									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = PI / 2 * 1.5
 								End If
 								' The count resets to 5, not 0, so the straight-down frames 1 to 4
 								' happen once after firing. From then on the next frame reads 6,
@@ -308,15 +308,15 @@ Partial Public Class Form1
 							End If
 							If (Kazu1 >= 20 And Kazu1 <= 39) Then
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 1 And ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) <= 4) Then
-									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = 3.141592653589793 / 2
+									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = PI / 2
 								End If
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 5 And ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) <= 14) Then
-									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = 3.141592653589793 / 2 * 1.5
+									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = PI / 2 * 1.5
 								End If
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 15 And ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) <= 24) Then
 									' pi / 2 / 2.25 is 40 degrees, so this phase is not the exact
 									' mirror of the left bullet's pi / 4 (45 degrees).
-									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = 3.141592653589793 / 2 / 2.25
+									ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) = PI / 2 / 2.25
 								End If
 								If (ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) >= 24) Then
 									ch_Teki1_1_GZ_V2_Val1_0_0_drt(Kazu0, Kazu1) = 5
