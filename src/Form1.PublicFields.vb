@@ -138,7 +138,7 @@ Partial Public Class Form1
     ''' Holds 180 × 65 = 11,700 entries, indexed as (shot, 0..64). The second bound, 64, matches the
     ''' first dimension of the Stb1_1_Shot1_1 tables below, so the two must change together.
     ''' </summary>
-    Public ch_Jiki1_1_Shot1_1_Stb(179, 64) As Integer
+    Public ch_Jiki1_1_Shot1_1_Stb(179, ch_Teki1_1_MAX) As Integer
     Public ch_Jiki1_1_Shot1_1_No As Integer = 1
     Public ch_Jiki1_2_Shot1_1_No As Integer = 1
 
@@ -178,63 +178,63 @@ Partial Public Class Form1
     ''' bullet tables use Double for x and y. VB's CInt rounds halves to the nearest even number:
     ''' for example, 2.5 becomes 2 and 3.5 becomes 4.
     ''' </summary>
-    Public ch_Teki1_1_Px(64) As Integer
-    Public ch_Teki1_1_Py(64) As Integer
-    Public ch_Teki1_1_Dx(64) As Integer
-    Public ch_Teki1_1_Dy(64) As Integer
-    Public ch_Teki1_1_BonBon(64) As Integer
-    Public ch_Teki1_1_BonBon_Cnt(64) As Integer
+    Public ch_Teki1_1_Px(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Py(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Dx(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Dy(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_BonBon(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_MAX) As Integer
 
-    Public ch_Teki1_1_Active(64) As Integer
-    Public ch_Teki1_1_Mrt1_1(64) As Integer
-    Public ch_Teki1_1_Mr1_1(64) As Integer
-    Public ch_Teki1_1_Mrt1_2(64) As Integer
-    Public ch_Teki1_1_Mr1_2(64) As Integer
-    Public ch_Teki1_1_Mrt1_3(64) As Integer
-    Public ch_Teki1_1_Mr1_3(64) As Integer
-    Public ch_Teki1_1_Drt1_1(64) As Integer
-    Public ch_Teki1_1_Dr1_1(64) As Integer
-    Public ch_Teki1_1_Rt1_1(64) As Integer
-    Public ch_Teki1_1_Rot1_1(64) As Integer
-    Public ch_Teki1_1_Rt1_2(64) As Integer
-    Public ch_Teki1_1_Rot1_2(64) As Integer
-    Public ch_Teki1_1_Rt1_3(64) As Integer
-    Public ch_Teki1_1_Rot1_3(64) As Integer
-    Public ch_Teki1_1_Rt1_4(64) As Integer
-    Public ch_Teki1_1_Rt1_5(64) As Integer
-    Public ch_Teki1_1_Rt1_6(64) As Integer
-    Public ch_Teki1_1_Rt1_7(64) As Integer
-    Public ch_Teki1_1_Rt1_8(64) As Integer
-    Public ch_Teki1_1_Rt1_9(64) As Integer
-    Public ch_Teki1_1_Rt1_10(64) As Integer
-    Public ch_Teki1_1_Sxyt1_1(64) As Integer
-    Public ch_Teki1_1_Sx1_1(64) As Integer
-    Public ch_Teki1_1_Sx1_2(64) As Integer
-    Public ch_Teki1_1_Sy1_1(64) As Integer
-    Public ch_Teki1_1_Sy1_2(64) As Integer
-    Public ch_Teki1_1_BkfCt1_1(64) As Integer
-    Public ch_Teki1_1_BkfCnt1_1(64) As Integer
-    Public ch_Teki1_1_Acnt1_1(64) As Integer
-    Public ch_Teki1_1_Acn1_1(64) As Integer
+    Public ch_Teki1_1_Active(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Mrt1_1(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Mr1_1(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Mrt1_2(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Mr1_2(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Mrt1_3(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Mr1_3(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Drt1_1(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Dr1_1(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Rt1_1(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Rot1_1(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Rt1_2(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Rot1_2(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Rt1_3(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Rot1_3(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Rt1_4(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Rt1_5(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Rt1_6(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Rt1_7(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Rt1_8(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Rt1_9(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Rt1_10(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Sxyt1_1(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Sx1_1(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Sx1_2(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Sy1_1(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Sy1_2(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_BkfCt1_1(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_BkfCnt1_1(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Acnt1_1(ch_Teki1_1_MAX) As Integer
+    Public ch_Teki1_1_Acn1_1(ch_Teki1_1_MAX) As Integer
     ''' <summary>
     ''' Each of these holds 65 × 65 = 4,225 entries, indexed with the enemy slot first. The _cnt
     ''' array below keeps one value per enemy slot.
     ''' </summary>
-    Public ch_Teki1_1_Bakuhatuen1_1_0_x(64, 64) As Integer
-    Public ch_Teki1_1_Bakuhatuen1_1_0_y(64, 64) As Integer
-    Public ch_Teki1_1_Bakuhatuen1_1_0_dx(64, 64) As Integer
-    Public ch_Teki1_1_Bakuhatuen1_1_0_dy(64, 64) As Integer
-    Public ch_Teki1_1_Bakuhatuen1_1_0_dr(64, 64) As Double
+    Public ch_Teki1_1_Bakuhatuen1_1_0_x(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Public ch_Teki1_1_Bakuhatuen1_1_0_y(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Public ch_Teki1_1_Bakuhatuen1_1_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Public ch_Teki1_1_Bakuhatuen1_1_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Public ch_Teki1_1_Bakuhatuen1_1_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Double
 
-    Public ch_Teki1_1_Bakuhatuen1_1_0_drt(64, 64) As Integer
+    Public ch_Teki1_1_Bakuhatuen1_1_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
 
 
-    Public ch_Teki1_1_Bakuhatuen1_1_0_acnt(64, 64) As Integer
-    Public ch_Teki1_1_Bakuhatuen1_1_0_bonbon(64, 64) As Integer
-    Public ch_Teki1_1_Bakuhatuen1_1_0_bonbon_cnt(64, 64) As Integer
-    Public ch_Teki1_1_Bakuhatuen1_1_0_active(64, 64) As Integer
+    Public ch_Teki1_1_Bakuhatuen1_1_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Public ch_Teki1_1_Bakuhatuen1_1_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Public ch_Teki1_1_Bakuhatuen1_1_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Public ch_Teki1_1_Bakuhatuen1_1_0_active(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
 
-    Public ch_Teki1_1_Bakuhatuen1_1_0_cnt(64) As Integer
+    Public ch_Teki1_1_Bakuhatuen1_1_0_cnt(ch_Teki1_1_MAX) As Integer
 
     ''' <summary>
     ''' Each bullet table is a group of parallel arrays with the same two bounds, plus one _cnt
@@ -243,18 +243,18 @@ Partial Public Class Form1
     ''' every entry begins with active = 0 and position 0.0. This group has 65 × 20 = 1,300 entries
     ''' per array.
     ''' </summary>
-    Public ch_Teki1_1_C_V1_Val0_0_0_x(64, 19) As Double
-    Public ch_Teki1_1_C_V1_Val0_0_0_y(64, 19) As Double
-    Public ch_Teki1_1_C_V1_Val0_0_0_dx(64, 19) As Integer
-    Public ch_Teki1_1_C_V1_Val0_0_0_dy(64, 19) As Integer
-    Public ch_Teki1_1_C_V1_Val0_0_0_dr(64, 19) As Double
-    Public ch_Teki1_1_C_V1_Val0_0_0_drt(64, 19) As Integer
-    Public ch_Teki1_1_C_V1_Val0_0_0_acnt(64, 19) As Integer
-    Public ch_Teki1_1_C_V1_Val0_0_0_stf(64, 19) As Integer
-    Public ch_Teki1_1_C_V1_Val0_0_0_bonbon(64, 19) As Integer
-    Public ch_Teki1_1_C_V1_Val0_0_0_bonbon_cnt(64, 19) As Integer
-    Public ch_Teki1_1_C_V1_Val0_0_0_active(64, 19) As Integer
-    Public ch_Teki1_1_C_V1_Val0_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_C_V1_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_C_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_C_V1_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_C_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_C_V1_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_C_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V1_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_C_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V1_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_C_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_C_V1_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_C_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V1_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V1_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_C_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V1_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_C_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V1_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V1_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_C_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V1_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
 
     ''' <summary>
@@ -262,581 +262,581 @@ Partial Public Class Form1
     ''' bound follows the V number times twenty: V1 gives 20, V3 gives 60, V5 gives 100, V6 gives
     ''' 120, V7 gives 140 and V10 gives 200.
     ''' </summary>
-    Public ch_Teki1_1_C_V2_Val0_0_0_x(64, 39) As Double
-    Public ch_Teki1_1_C_V2_Val0_0_0_y(64, 39) As Double
-    Public ch_Teki1_1_C_V2_Val0_0_0_dx(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val0_0_0_dy(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val0_0_0_dr(64, 39) As Double
-    Public ch_Teki1_1_C_V2_Val0_0_0_drt(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val0_0_0_acnt(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val0_0_0_stf(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val0_0_0_bonbon(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val0_0_0_bonbon_cnt(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val0_0_0_active(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val0_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_C_V2_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_C_V2_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_C_V2_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_C_V2_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
-    Public ch_Teki1_1_C_V2_Val1_0_0_x(64, 39) As Double
-    Public ch_Teki1_1_C_V2_Val1_0_0_y(64, 39) As Double
-    Public ch_Teki1_1_C_V2_Val1_0_0_dx(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val1_0_0_dy(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val1_0_0_dr(64, 39) As Double
-    Public ch_Teki1_1_C_V2_Val1_0_0_drt(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val1_0_0_acnt(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val1_0_0_stf(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val1_0_0_bonbon(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val1_0_0_bonbon_cnt(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val1_0_0_active(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val1_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_C_V2_Val1_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val1_0_0_MAX) As Double
+    Public ch_Teki1_1_C_V2_Val1_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val1_0_0_MAX) As Double
+    Public ch_Teki1_1_C_V2_Val1_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val1_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val1_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val1_0_0_MAX) As Double
+    Public ch_Teki1_1_C_V2_Val1_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val1_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val1_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val1_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val1_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val1_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val1_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
-    Public ch_Teki1_1_C_V2_Val2_0_0_x(64, 39) As Double
-    Public ch_Teki1_1_C_V2_Val2_0_0_y(64, 39) As Double
-    Public ch_Teki1_1_C_V2_Val2_0_0_dx(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val2_0_0_dy(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val2_0_0_dr(64, 39) As Double
-    Public ch_Teki1_1_C_V2_Val2_0_0_drt(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val2_0_0_acnt(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val2_0_0_stf(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val2_0_0_bonbon(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val2_0_0_bonbon_cnt(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val2_0_0_active(64, 39) As Integer
-    Public ch_Teki1_1_C_V2_Val2_0_0_cnt(64) As Integer
-
-
-    Public ch_Teki1_1_C_V3_Val0_0_0_x(64, 59) As Double
-    Public ch_Teki1_1_C_V3_Val0_0_0_y(64, 59) As Double
-    Public ch_Teki1_1_C_V3_Val0_0_0_dx(64, 59) As Integer
-    Public ch_Teki1_1_C_V3_Val0_0_0_dy(64, 59) As Integer
-    Public ch_Teki1_1_C_V3_Val0_0_0_dr(64, 59) As Double
-    Public ch_Teki1_1_C_V3_Val0_0_0_drt(64, 59) As Integer
-    Public ch_Teki1_1_C_V3_Val0_0_0_acnt(64, 59) As Integer
-    Public ch_Teki1_1_C_V3_Val0_0_0_stf(64, 59) As Integer
-    Public ch_Teki1_1_C_V3_Val0_0_0_bonbon(64, 59) As Integer
-    Public ch_Teki1_1_C_V3_Val0_0_0_bonbon_cnt(64, 59) As Integer
-    Public ch_Teki1_1_C_V3_Val0_0_0_active(64, 59) As Integer
-    Public ch_Teki1_1_C_V3_Val0_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_C_V2_Val2_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val2_0_0_MAX) As Double
+    Public ch_Teki1_1_C_V2_Val2_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val2_0_0_MAX) As Double
+    Public ch_Teki1_1_C_V2_Val2_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val2_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val2_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val2_0_0_MAX) As Double
+    Public ch_Teki1_1_C_V2_Val2_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val2_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val2_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val2_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val2_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val2_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V2_Val2_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
 
-    Public ch_Teki1_1_C_V5_Val0_0_0_x(64, 99) As Double
-    Public ch_Teki1_1_C_V5_Val0_0_0_y(64, 99) As Double
-    Public ch_Teki1_1_C_V5_Val0_0_0_dx(64, 99) As Integer
-    Public ch_Teki1_1_C_V5_Val0_0_0_dy(64, 99) As Integer
-    Public ch_Teki1_1_C_V5_Val0_0_0_dr(64, 99) As Double
-    Public ch_Teki1_1_C_V5_Val0_0_0_drt(64, 99) As Integer
-    Public ch_Teki1_1_C_V5_Val0_0_0_acnt(64, 99) As Integer
-    Public ch_Teki1_1_C_V5_Val0_0_0_stf(64, 99) As Integer
-    Public ch_Teki1_1_C_V5_Val0_0_0_bonbon(64, 99) As Integer
-    Public ch_Teki1_1_C_V5_Val0_0_0_bonbon_cnt(64, 99) As Integer
-    Public ch_Teki1_1_C_V5_Val0_0_0_active(64, 99) As Integer
-    Public ch_Teki1_1_C_V5_Val0_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_C_V3_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_C_V3_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_C_V3_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_C_V3_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_C_V3_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_C_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V3_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_C_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V3_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_C_V3_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_C_V3_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_C_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V3_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V3_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_C_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V3_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_C_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V3_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V3_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_C_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V3_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
 
-    Public ch_Teki1_1_C_V7_Val0_0_0_x(64, 139) As Double
-    Public ch_Teki1_1_C_V7_Val0_0_0_y(64, 139) As Double
-    Public ch_Teki1_1_C_V7_Val0_0_0_dx(64, 139) As Integer
-    Public ch_Teki1_1_C_V7_Val0_0_0_dy(64, 139) As Integer
-    Public ch_Teki1_1_C_V7_Val0_0_0_dr(64, 139) As Double
-    Public ch_Teki1_1_C_V7_Val0_0_0_drt(64, 139) As Integer
-    Public ch_Teki1_1_C_V7_Val0_0_0_acnt(64, 139) As Integer
-    Public ch_Teki1_1_C_V7_Val0_0_0_stf(64, 139) As Integer
-    Public ch_Teki1_1_C_V7_Val0_0_0_bonbon(64, 139) As Integer
-    Public ch_Teki1_1_C_V7_Val0_0_0_bonbon_cnt(64, 139) As Integer
-    Public ch_Teki1_1_C_V7_Val0_0_0_active(64, 139) As Integer
-    Public ch_Teki1_1_C_V7_Val0_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_C_V5_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_C_V5_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_C_V5_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_C_V5_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_C_V5_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_C_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V5_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_C_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V5_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_C_V5_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_C_V5_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_C_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V5_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V5_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_C_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V5_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_C_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V5_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V5_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_C_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V5_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
-    Public ch_Teki1_1_CLR_V6_Val0_0_0_x(64, 119) As Double
-    Public ch_Teki1_1_CLR_V6_Val0_0_0_y(64, 119) As Double
-    Public ch_Teki1_1_CLR_V6_Val0_0_0_dx(64, 119) As Integer
-    Public ch_Teki1_1_CLR_V6_Val0_0_0_dy(64, 119) As Integer
-    Public ch_Teki1_1_CLR_V6_Val0_0_0_dr(64, 119) As Double
-    Public ch_Teki1_1_CLR_V6_Val0_0_0_drt(64, 119) As Integer
-    Public ch_Teki1_1_CLR_V6_Val0_0_0_acnt(64, 119) As Integer
-    Public ch_Teki1_1_CLR_V6_Val0_0_0_stf(64, 119) As Integer
-    Public ch_Teki1_1_CLR_V6_Val0_0_0_bonbon(64, 119) As Integer
-    Public ch_Teki1_1_CLR_V6_Val0_0_0_bonbon_cnt(64, 119) As Integer
-    Public ch_Teki1_1_CLR_V6_Val0_0_0_active(64, 119) As Integer
-    Public ch_Teki1_1_CLR_V6_Val0_0_0_cnt(64) As Integer
+
+    Public ch_Teki1_1_C_V7_Val0_0_0_x(ch_Teki1_1_MAX, 139) As Double
+    Public ch_Teki1_1_C_V7_Val0_0_0_y(ch_Teki1_1_MAX, 139) As Double
+    Public ch_Teki1_1_C_V7_Val0_0_0_dx(ch_Teki1_1_MAX, 139) As Integer
+    Public ch_Teki1_1_C_V7_Val0_0_0_dy(ch_Teki1_1_MAX, 139) As Integer
+    Public ch_Teki1_1_C_V7_Val0_0_0_dr(ch_Teki1_1_MAX, 139) As Double
+    Public ch_Teki1_1_C_V7_Val0_0_0_drt(ch_Teki1_1_MAX, 139) As Integer
+    Public ch_Teki1_1_C_V7_Val0_0_0_acnt(ch_Teki1_1_MAX, 139) As Integer
+    Public ch_Teki1_1_C_V7_Val0_0_0_stf(ch_Teki1_1_MAX, 139) As Integer
+    Public ch_Teki1_1_C_V7_Val0_0_0_bonbon(ch_Teki1_1_MAX, 139) As Integer
+    Public ch_Teki1_1_C_V7_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 139) As Integer
+    Public ch_Teki1_1_C_V7_Val0_0_0_active(ch_Teki1_1_MAX, 139) As Integer
+    Public ch_Teki1_1_C_V7_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+
+    Public ch_Teki1_1_CLR_V6_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V6_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_CLR_V6_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V6_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_CLR_V6_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_CLR_V6_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_CLR_V6_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V6_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_CLR_V6_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_CLR_V6_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_CLR_V6_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_CLR_V6_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_CLR_V6_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_CLR_V6_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_CLR_V6_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
     ''' <summary>
     ''' This is the largest bullet table: 65 × 200 = 13,000 entries per array. Each Double array
     ''' here takes 104,000 bytes, and each Integer array 52,000 bytes.
     ''' </summary>
-    Public ch_Teki1_1_CLR_V10_Val0_0_0_x(64, 199) As Double
-    Public ch_Teki1_1_CLR_V10_Val0_0_0_y(64, 199) As Double
-    Public ch_Teki1_1_CLR_V10_Val0_0_0_dx(64, 199) As Integer
-    Public ch_Teki1_1_CLR_V10_Val0_0_0_dy(64, 199) As Integer
-    Public ch_Teki1_1_CLR_V10_Val0_0_0_dr(64, 199) As Double
-    Public ch_Teki1_1_CLR_V10_Val0_0_0_drt(64, 199) As Integer
-    Public ch_Teki1_1_CLR_V10_Val0_0_0_acnt(64, 199) As Integer
-    Public ch_Teki1_1_CLR_V10_Val0_0_0_stf(64, 199) As Integer
-    Public ch_Teki1_1_CLR_V10_Val0_0_0_bonbon(64, 199) As Integer
-    Public ch_Teki1_1_CLR_V10_Val0_0_0_bonbon_cnt(64, 199) As Integer
-    Public ch_Teki1_1_CLR_V10_Val0_0_0_active(64, 199) As Integer
-    Public ch_Teki1_1_CLR_V10_Val0_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_CLR_V10_Val0_0_0_x(ch_Teki1_1_MAX, 199) As Double
+    Public ch_Teki1_1_CLR_V10_Val0_0_0_y(ch_Teki1_1_MAX, 199) As Double
+    Public ch_Teki1_1_CLR_V10_Val0_0_0_dx(ch_Teki1_1_MAX, 199) As Integer
+    Public ch_Teki1_1_CLR_V10_Val0_0_0_dy(ch_Teki1_1_MAX, 199) As Integer
+    Public ch_Teki1_1_CLR_V10_Val0_0_0_dr(ch_Teki1_1_MAX, 199) As Double
+    Public ch_Teki1_1_CLR_V10_Val0_0_0_drt(ch_Teki1_1_MAX, 199) As Integer
+    Public ch_Teki1_1_CLR_V10_Val0_0_0_acnt(ch_Teki1_1_MAX, 199) As Integer
+    Public ch_Teki1_1_CLR_V10_Val0_0_0_stf(ch_Teki1_1_MAX, 199) As Integer
+    Public ch_Teki1_1_CLR_V10_Val0_0_0_bonbon(ch_Teki1_1_MAX, 199) As Integer
+    Public ch_Teki1_1_CLR_V10_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 199) As Integer
+    Public ch_Teki1_1_CLR_V10_Val0_0_0_active(ch_Teki1_1_MAX, 199) As Integer
+    Public ch_Teki1_1_CLR_V10_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
 
-    Public ch_Teki1_1_GZ_V2_Val0_0_0_x(64, 39) As Double
-    Public ch_Teki1_1_GZ_V2_Val0_0_0_y(64, 39) As Double
-    Public ch_Teki1_1_GZ_V2_Val0_0_0_dx(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val0_0_0_dy(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val0_0_0_dr(64, 39) As Double
-    Public ch_Teki1_1_GZ_V2_Val0_0_0_drt(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val0_0_0_acnt(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val0_0_0_stf(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val0_0_0_bonbon(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val0_0_0_bonbon_cnt(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val0_0_0_active(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val0_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_GZ_V2_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_GZ_V2_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_GZ_V2_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_GZ_V2_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
-    Public ch_Teki1_1_GZ_V2_Val1_0_0_x(64, 39) As Double
-    Public ch_Teki1_1_GZ_V2_Val1_0_0_y(64, 39) As Double
-    Public ch_Teki1_1_GZ_V2_Val1_0_0_dx(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val1_0_0_dy(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val1_0_0_dr(64, 39) As Double
-    Public ch_Teki1_1_GZ_V2_Val1_0_0_drt(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val1_0_0_acnt(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val1_0_0_stf(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val1_0_0_bonbon(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val1_0_0_bonbon_cnt(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val1_0_0_active(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val1_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_GZ_V2_Val1_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val1_0_0_MAX) As Double
+    Public ch_Teki1_1_GZ_V2_Val1_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val1_0_0_MAX) As Double
+    Public ch_Teki1_1_GZ_V2_Val1_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val1_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val1_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val1_0_0_MAX) As Double
+    Public ch_Teki1_1_GZ_V2_Val1_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val1_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val1_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val1_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val1_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val1_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val1_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
-    Public ch_Teki1_1_GZ_V2_Val2_0_0_x(64, 39) As Double
-    Public ch_Teki1_1_GZ_V2_Val2_0_0_y(64, 39) As Double
-    Public ch_Teki1_1_GZ_V2_Val2_0_0_dx(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val2_0_0_dy(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val2_0_0_dr(64, 39) As Double
-    Public ch_Teki1_1_GZ_V2_Val2_0_0_drt(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val2_0_0_acnt(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val2_0_0_stf(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val2_0_0_bonbon(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val2_0_0_bonbon_cnt(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val2_0_0_active(64, 39) As Integer
-    Public ch_Teki1_1_GZ_V2_Val2_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_GZ_V2_Val2_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val2_0_0_MAX) As Double
+    Public ch_Teki1_1_GZ_V2_Val2_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val2_0_0_MAX) As Double
+    Public ch_Teki1_1_GZ_V2_Val2_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val2_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val2_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val2_0_0_MAX) As Double
+    Public ch_Teki1_1_GZ_V2_Val2_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val2_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val2_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val2_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val2_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val2_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_GZ_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_V2_Val2_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
-    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_x(64, 39) As Double
-    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_y(64, 39) As Double
-    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_dx(64, 39) As Integer
-    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_dy(64, 39) As Integer
-    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_dr(64, 39) As Double
-    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_drt(64, 39) As Integer
-    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_acnt(64, 39) As Integer
-    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_stf(64, 39) As Integer
-    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_bonbon(64, 39) As Integer
-    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_bonbon_cnt(64, 39) As Integer
-    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_active(64, 39) As Integer
-    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_GZ_B_V2_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_GZ_B_V2_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_GZ_B_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_GZ_B_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_GZ_B_V2_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_GZ_B_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_GZ_B_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_GZ_B_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_GZ_B_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_GZ_B_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_GZ_B_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_B_V2_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
-    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_x(64, 39) As Double
-    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_y(64, 39) As Double
-    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_dx(64, 39) As Integer
-    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_dy(64, 39) As Integer
-    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_dr(64, 39) As Double
-    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_drt(64, 39) As Integer
-    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_acnt(64, 39) As Integer
-    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_stf(64, 39) As Integer
-    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_bonbon(64, 39) As Integer
-    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_bonbon_cnt(64, 39) As Integer
-    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_active(64, 39) As Integer
-    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_GZ_B_V2_Val1_0_0_MAX) As Double
+    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_GZ_B_V2_Val1_0_0_MAX) As Double
+    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_GZ_B_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_GZ_B_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_GZ_B_V2_Val1_0_0_MAX) As Double
+    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_GZ_B_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_GZ_B_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_GZ_B_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_GZ_B_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_GZ_B_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_GZ_B_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_GZ_B_V2_Val1_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
 
-    Public ch_Teki1_1_YW_V2_Val0_0_0_x(64, 39) As Double
-    Public ch_Teki1_1_YW_V2_Val0_0_0_y(64, 39) As Double
-    Public ch_Teki1_1_YW_V2_Val0_0_0_dx(64, 39) As Integer
-    Public ch_Teki1_1_YW_V2_Val0_0_0_dy(64, 39) As Integer
-    Public ch_Teki1_1_YW_V2_Val0_0_0_dr(64, 39) As Double
-    Public ch_Teki1_1_YW_V2_Val0_0_0_drt(64, 39) As Integer
-    Public ch_Teki1_1_YW_V2_Val0_0_0_acnt(64, 39) As Integer
-    Public ch_Teki1_1_YW_V2_Val0_0_0_stf(64, 39) As Integer
-    Public ch_Teki1_1_YW_V2_Val0_0_0_bonbon(64, 39) As Integer
-    Public ch_Teki1_1_YW_V2_Val0_0_0_bonbon_cnt(64, 39) As Integer
-    Public ch_Teki1_1_YW_V2_Val0_0_0_active(64, 39) As Integer
-    Public ch_Teki1_1_YW_V2_Val0_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_YW_V2_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_YW_V2_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_YW_V2_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_YW_V2_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_YW_V2_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_YW_V2_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_YW_V2_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_YW_V2_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_YW_V2_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_YW_V2_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_YW_V2_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_YW_V2_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
-    Public ch_Teki1_1_YW_V2_Val1_0_0_x(64, 39) As Double
-    Public ch_Teki1_1_YW_V2_Val1_0_0_y(64, 39) As Double
-    Public ch_Teki1_1_YW_V2_Val1_0_0_dx(64, 39) As Integer
-    Public ch_Teki1_1_YW_V2_Val1_0_0_dy(64, 39) As Integer
-    Public ch_Teki1_1_YW_V2_Val1_0_0_dr(64, 39) As Double
-    Public ch_Teki1_1_YW_V2_Val1_0_0_drt(64, 39) As Integer
-    Public ch_Teki1_1_YW_V2_Val1_0_0_acnt(64, 39) As Integer
-    Public ch_Teki1_1_YW_V2_Val1_0_0_stf(64, 39) As Integer
-    Public ch_Teki1_1_YW_V2_Val1_0_0_bonbon(64, 39) As Integer
-    Public ch_Teki1_1_YW_V2_Val1_0_0_bonbon_cnt(64, 39) As Integer
-    Public ch_Teki1_1_YW_V2_Val1_0_0_active(64, 39) As Integer
-    Public ch_Teki1_1_YW_V2_Val1_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_YW_V2_Val1_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val1_0_0_MAX) As Double
+    Public ch_Teki1_1_YW_V2_Val1_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val1_0_0_MAX) As Double
+    Public ch_Teki1_1_YW_V2_Val1_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_YW_V2_Val1_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_YW_V2_Val1_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val1_0_0_MAX) As Double
+    Public ch_Teki1_1_YW_V2_Val1_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_YW_V2_Val1_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_YW_V2_Val1_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_YW_V2_Val1_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_YW_V2_Val1_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_YW_V2_Val1_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_YW_V2_Val1_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
     ''' <summary>
     ''' The two V36 groups have 36 entries per row and no stf array. Code that walks every group the
     ''' same way cannot touch stf for these.
     ''' </summary>
-    Public ch_Teki1_1_V36_Val0_0_0_x(64, 35) As Double
-    Public ch_Teki1_1_V36_Val0_0_0_y(64, 35) As Double
-    Public ch_Teki1_1_V36_Val0_0_0_dx(64, 35) As Integer
-    Public ch_Teki1_1_V36_Val0_0_0_dy(64, 35) As Integer
-    Public ch_Teki1_1_V36_Val0_0_0_dr(64, 35) As Double
-    Public ch_Teki1_1_V36_Val0_0_0_drt(64, 35) As Integer
-    Public ch_Teki1_1_V36_Val0_0_0_acnt(64, 35) As Integer
-    Public ch_Teki1_1_V36_Val0_0_0_bonbon(64, 35) As Integer
-    Public ch_Teki1_1_V36_Val0_0_0_bonbon_cnt(64, 35) As Integer
-    Public ch_Teki1_1_V36_Val0_0_0_active(64, 35) As Integer
-    Public ch_Teki1_1_V36_Val0_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_V36_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_V36_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_V36_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V36_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V36_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_V36_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V36_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V36_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V36_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V36_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V36_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
-    Public ch_Teki1_1_V36_Val0_0_1_x(64, 35) As Double
-    Public ch_Teki1_1_V36_Val0_0_1_y(64, 35) As Double
-    Public ch_Teki1_1_V36_Val0_0_1_dx(64, 35) As Integer
-    Public ch_Teki1_1_V36_Val0_0_1_dy(64, 35) As Integer
-    Public ch_Teki1_1_V36_Val0_0_1_dr(64, 35) As Double
-    Public ch_Teki1_1_V36_Val0_0_1_drt(64, 35) As Integer
-    Public ch_Teki1_1_V36_Val0_0_1_acnt(64, 35) As Integer
-    Public ch_Teki1_1_V36_Val0_0_1_bonbon(64, 35) As Integer
-    Public ch_Teki1_1_V36_Val0_0_1_bonbon_cnt(64, 35) As Integer
-    Public ch_Teki1_1_V36_Val0_0_1_active(64, 35) As Integer
-    Public ch_Teki1_1_V36_Val0_0_1_cnt(64) As Integer
+    Public ch_Teki1_1_V36_Val0_0_1_x(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_1_MAX) As Double
+    Public ch_Teki1_1_V36_Val0_0_1_y(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_1_MAX) As Double
+    Public ch_Teki1_1_V36_Val0_0_1_dx(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_1_MAX) As Integer
+    Public ch_Teki1_1_V36_Val0_0_1_dy(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_1_MAX) As Integer
+    Public ch_Teki1_1_V36_Val0_0_1_dr(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_1_MAX) As Double
+    Public ch_Teki1_1_V36_Val0_0_1_drt(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_1_MAX) As Integer
+    Public ch_Teki1_1_V36_Val0_0_1_acnt(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_1_MAX) As Integer
+    Public ch_Teki1_1_V36_Val0_0_1_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_1_MAX) As Integer
+    Public ch_Teki1_1_V36_Val0_0_1_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_1_MAX) As Integer
+    Public ch_Teki1_1_V36_Val0_0_1_active(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_1_MAX) As Integer
+    Public ch_Teki1_1_V36_Val0_0_1_cnt(ch_Teki1_1_MAX) As Integer
 
-    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_x(64, 19) As Double
-    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_y(64, 19) As Double
-    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_dx(64, 19) As Integer
-    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_dy(64, 19) As Integer
-    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_dr(64, 19) As Double
-    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_drt(64, 19) As Integer
-    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_acnt(64, 19) As Integer
-    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_stf(64, 19) As Integer
-    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_bonbon(64, 19) As Integer
-    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_bonbon_cnt(64, 19) As Integer
-    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_active(64, 19) As Integer
-    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_cnt(64) As Integer
-
-
-    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_x(64, 19) As Double
-    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_y(64, 19) As Double
-    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_dx(64, 19) As Integer
-    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_dy(64, 19) As Integer
-    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_dr(64, 19) As Double
-    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_drt(64, 19) As Integer
-    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_acnt(64, 19) As Integer
-    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_stf(64, 19) As Integer
-    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_bonbon(64, 19) As Integer
-    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_bonbon_cnt(64, 19) As Integer
-    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_active(64, 19) As Integer
-    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_cnt(64) As Integer
-
-    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_x(64, 19) As Double
-    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_y(64, 19) As Double
-    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_dx(64, 19) As Integer
-    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_dy(64, 19) As Integer
-    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_dr(64, 19) As Double
-    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_drt(64, 19) As Integer
-    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_acnt(64, 19) As Integer
-    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_stf(64, 19) As Integer
-    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_bonbon(64, 19) As Integer
-    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_bonbon_cnt(64, 19) As Integer
-    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_active(64, 19) As Integer
-    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_cnt(64) As Integer
-
-    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_x(64, 19) As Double
-    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_y(64, 19) As Double
-    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_dx(64, 19) As Integer
-    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_dy(64, 19) As Integer
-    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_dr(64, 19) As Double
-    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_drt(64, 19) As Integer
-    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_acnt(64, 19) As Integer
-    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_stf(64, 19) As Integer
-    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_bonbon(64, 19) As Integer
-    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_bonbon_cnt(64, 19) As Integer
-    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_active(64, 19) As Integer
-    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_cnt(64) As Integer
-
-    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_x(64, 19) As Double
-    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_y(64, 19) As Double
-    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_dx(64, 19) As Integer
-    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_dy(64, 19) As Integer
-    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_dr(64, 19) As Double
-    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_drt(64, 19) As Integer
-    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_acnt(64, 19) As Integer
-    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_stf(64, 19) As Integer
-    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_bonbon(64, 19) As Integer
-    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_bonbon_cnt(64, 19) As Integer
-    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_active(64, 19) As Integer
-    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_C_V1_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
 
-    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_x(64, 59) As Double
-    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_y(64, 59) As Double
-    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_dx(64, 59) As Integer
-    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_dy(64, 59) As Integer
-    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_dr(64, 59) As Double
-    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_drt(64, 59) As Integer
-    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_acnt(64, 59) As Integer
-    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_stf(64, 59) As Integer
-    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_bonbon(64, 59) As Integer
-    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_bonbon_cnt(64, 59) As Integer
-    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_active(64, 59) As Integer
-    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_Hou_L_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_Hou_L_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_Hou_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_Hou_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_Hou_L_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_Hou_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_Hou_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_Hou_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_Hou_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_Hou_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_Hou_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_L_V1_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
-    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_x(64, 59) As Double
-    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_y(64, 59) As Double
-    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_dx(64, 59) As Integer
-    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_dy(64, 59) As Integer
-    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_dr(64, 59) As Double
-    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_drt(64, 59) As Integer
-    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_acnt(64, 59) As Integer
-    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_stf(64, 59) As Integer
-    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_bonbon(64, 59) As Integer
-    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_bonbon_cnt(64, 59) As Integer
-    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_active(64, 59) As Integer
-    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Hou_R_V1_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
+    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V1_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
-    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_x(64, 99) As Double
-    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_y(64, 99) As Double
-    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_dx(64, 99) As Integer
-    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_dy(64, 99) As Integer
-    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(64, 99) As Double
-    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_drt(64, 99) As Integer
-    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_acnt(64, 99) As Integer
-    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_stf(64, 99) As Integer
-    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_bonbon(64, 99) As Integer
-    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_bonbon_cnt(64, 99) As Integer
-    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_active(64, 99) As Integer
-    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_cnt(64) As Integer
-
-    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_x(64, 99) As Double
-    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_y(64, 99) As Double
-    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_dx(64, 99) As Integer
-    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_dy(64, 99) As Integer
-    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(64, 99) As Double
-    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_drt(64, 99) As Integer
-    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_acnt(64, 99) As Integer
-    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_stf(64, 99) As Integer
-    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_bonbon(64, 99) As Integer
-    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_bonbon_cnt(64, 99) As Integer
-    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_active(64, 99) As Integer
-    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_cnt(64) As Integer
-
-
-    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_x(64, 19) As Double
-    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_y(64, 19) As Double
-    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_dx(64, 19) As Integer
-    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_dy(64, 19) As Integer
-    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_dr(64, 19) As Double
-    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_drt(64, 19) As Integer
-    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_acnt(64, 19) As Integer
-    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_stf(64, 19) As Integer
-    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_bonbon(64, 19) As Integer
-    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_bonbon_cnt(64, 19) As Integer
-    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_active(64, 19) As Integer
-    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_cnt(64) As Integer
-
-    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_x(64, 19) As Double
-    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_y(64, 19) As Double
-    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_dx(64, 19) As Integer
-    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_dy(64, 19) As Integer
-    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_dr(64, 19) As Double
-    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_drt(64, 19) As Integer
-    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_acnt(64, 19) As Integer
-    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_stf(64, 19) As Integer
-    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_bonbon(64, 19) As Integer
-    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_bonbon_cnt(64, 19) As Integer
-    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_active(64, 19) As Integer
-    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_cnt(64) As Integer
-
-    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_x(64, 119) As Double
-    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_y(64, 119) As Double
-    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_dx(64, 119) As Integer
-    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_dy(64, 119) As Integer
-    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_dr(64, 119) As Double
-    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_drt(64, 119) As Integer
-    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_acnt(64, 119) As Integer
-    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_stf(64, 119) As Integer
-    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_bonbon(64, 119) As Integer
-    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_bonbon_cnt(64, 119) As Integer
-    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_active(64, 119) As Integer
-    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_cnt(64) As Integer
-
-    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_x(64, 119) As Double
-    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_y(64, 119) As Double
-    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_dx(64, 119) As Integer
-    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_dy(64, 119) As Integer
-    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_dr(64, 119) As Double
-    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_drt(64, 119) As Integer
-    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_acnt(64, 119) As Integer
-    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_stf(64, 119) As Integer
-    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_bonbon(64, 119) As Integer
-    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_bonbon_cnt(64, 119) As Integer
-    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_active(64, 119) As Integer
-    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V1_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
 
-    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(64, 59) As Double
-    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(64, 59) As Double
-    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_dx(64, 59) As Integer
-    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_dy(64, 59) As Integer
-    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_dr(64, 59) As Double
-    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_drt(64, 59) As Integer
-    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_acnt(64, 59) As Integer
-    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_stf(64, 59) As Integer
-    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_bonbon(64, 59) As Integer
-    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_bonbon_cnt(64, 59) As Integer
-    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_active(64, 59) As Integer
-    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V3_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V3_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V3_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V3_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
-    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(64, 59) As Double
-    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(64, 59) As Double
-    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_dx(64, 59) As Integer
-    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_dy(64, 59) As Integer
-    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_dr(64, 59) As Double
-    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_drt(64, 59) As Integer
-    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_acnt(64, 59) As Integer
-    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_stf(64, 59) As Integer
-    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_bonbon(64, 59) As Integer
-    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_bonbon_cnt(64, 59) As Integer
-    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_active(64, 59) As Integer
-    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V3_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V3_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V3_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V3_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+
+
+    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V5_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V5_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V5_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_Arm_L_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_L_V5_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+
+    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V5_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V5_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V5_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_Arm_R_V5_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Arm_R_V5_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+
+
+    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V1_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+
+    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V1_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V1_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V1_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+
+    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V6_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V6_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V6_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V6_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+
+    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V6_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V6_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V6_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V6_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V6_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+
+
+    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V3_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V3_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V3_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_L_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_L_V3_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+
+    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V3_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V3_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V3_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_Setuno_R_V3_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_Setuno_R_V3_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
 
     ''' <summary>
     ''' The V18_108 groups have 108 entries per row (bound 107), which is 65 × 108 = 7,020 entries
     ''' per array.
     ''' </summary>
-    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_x(64, 107) As Double
-    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_y(64, 107) As Double
-    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_dx(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_dy(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(64, 107) As Double
-    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_drt(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_acnt(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_stf(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_bonbon(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_bonbon_cnt(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_active(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_C_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
-    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_x(64, 107) As Double
-    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_y(64, 107) As Double
-    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_dx(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_dy(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_dr(64, 107) As Double
-    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_drt(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_acnt(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_stf(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_bonbon(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_bonbon_cnt(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_active(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_L_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_L_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_L_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_L_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_L_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_L_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_L_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_L_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_L_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_L_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_L_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_L_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
-    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_x(64, 107) As Double
-    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_y(64, 107) As Double
-    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_dx(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_dy(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_dr(64, 107) As Double
-    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_drt(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_acnt(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_stf(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_bonbon(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_bonbon_cnt(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_active(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_L_Val1_0_0_MAX) As Double
+    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_L_Val1_0_0_MAX) As Double
+    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_L_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_L_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_L_Val1_0_0_MAX) As Double
+    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_L_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_L_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_L_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_L_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_L_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_L_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_L_Val1_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
-    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_x(64, 107) As Double
-    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_y(64, 107) As Double
-    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_dx(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_dy(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_dr(64, 107) As Double
-    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_drt(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_acnt(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_stf(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_bonbon(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_bonbon_cnt(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_active(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_R_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_R_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_R_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_R_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_R_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_R_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_R_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_R_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_R_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_R_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_R_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_R_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
     ''' <summary>
     ''' This starts the En_R Val1 group. It shares its bounds with the En_R Val0 group above, but it
     ''' is a separate set of arrays.
     ''' </summary>
-    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_x(64, 107) As Double
-    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_y(64, 107) As Double
-    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_dx(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_dy(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_dr(64, 107) As Double
-    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_drt(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_acnt(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_stf(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_bonbon(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_bonbon_cnt(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_active(64, 107) As Integer
-    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_R_Val1_0_0_MAX) As Double
+    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_R_Val1_0_0_MAX) As Double
+    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_R_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_R_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_R_Val1_0_0_MAX) As Double
+    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_R_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_R_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_R_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_R_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_R_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_R_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_V18_108_En_R_Val1_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
 
-    Public ch_Teki1_1_BW_V2_Val0_0_0_x(64, 39) As Double
-    Public ch_Teki1_1_BW_V2_Val0_0_0_y(64, 39) As Double
-    Public ch_Teki1_1_BW_V2_Val0_0_0_dx(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val0_0_0_dy(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val0_0_0_dr(64, 39) As Double
-    Public ch_Teki1_1_BW_V2_Val0_0_0_drt(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val0_0_0_acnt(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val0_0_0_stf(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val0_0_0_bonbon(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val0_0_0_bonbon_cnt(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val0_0_0_active(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val0_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_BW_V2_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_BW_V2_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_BW_V2_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_BW_V2_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
-    Public ch_Teki1_1_BW_V2_Val1_0_0_x(64, 39) As Double
-    Public ch_Teki1_1_BW_V2_Val1_0_0_y(64, 39) As Double
-    Public ch_Teki1_1_BW_V2_Val1_0_0_dx(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val1_0_0_dy(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val1_0_0_dr(64, 39) As Double
-    Public ch_Teki1_1_BW_V2_Val1_0_0_drt(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val1_0_0_acnt(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val1_0_0_stf(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val1_0_0_bonbon(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val1_0_0_bonbon_cnt(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val1_0_0_active(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val1_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_BW_V2_Val1_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val1_0_0_MAX) As Double
+    Public ch_Teki1_1_BW_V2_Val1_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val1_0_0_MAX) As Double
+    Public ch_Teki1_1_BW_V2_Val1_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val1_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val1_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val1_0_0_MAX) As Double
+    Public ch_Teki1_1_BW_V2_Val1_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val1_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val1_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val1_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val1_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val1_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val1_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val1_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
-    Public ch_Teki1_1_BW_V2_Val2_0_0_x(64, 39) As Double
-    Public ch_Teki1_1_BW_V2_Val2_0_0_y(64, 39) As Double
-    Public ch_Teki1_1_BW_V2_Val2_0_0_dx(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val2_0_0_dy(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val2_0_0_dr(64, 39) As Double
-    Public ch_Teki1_1_BW_V2_Val2_0_0_drt(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val2_0_0_acnt(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val2_0_0_stf(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val2_0_0_bonbon(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val2_0_0_bonbon_cnt(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val2_0_0_active(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val2_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_BW_V2_Val2_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val2_0_0_MAX) As Double
+    Public ch_Teki1_1_BW_V2_Val2_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val2_0_0_MAX) As Double
+    Public ch_Teki1_1_BW_V2_Val2_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val2_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val2_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val2_0_0_MAX) As Double
+    Public ch_Teki1_1_BW_V2_Val2_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val2_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val2_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val2_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val2_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val2_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val2_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val2_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
-    Public ch_Teki1_1_BW_V2_Val3_0_0_x(64, 39) As Double
-    Public ch_Teki1_1_BW_V2_Val3_0_0_y(64, 39) As Double
-    Public ch_Teki1_1_BW_V2_Val3_0_0_dx(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val3_0_0_dy(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val3_0_0_dr(64, 39) As Double
-    Public ch_Teki1_1_BW_V2_Val3_0_0_drt(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val3_0_0_acnt(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val3_0_0_stf(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val3_0_0_bonbon(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val3_0_0_bonbon_cnt(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val3_0_0_active(64, 39) As Integer
-    Public ch_Teki1_1_BW_V2_Val3_0_0_cnt(64) As Integer
+    Public ch_Teki1_1_BW_V2_Val3_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val3_0_0_MAX) As Double
+    Public ch_Teki1_1_BW_V2_Val3_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val3_0_0_MAX) As Double
+    Public ch_Teki1_1_BW_V2_Val3_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val3_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val3_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val3_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val3_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val3_0_0_MAX) As Double
+    Public ch_Teki1_1_BW_V2_Val3_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val3_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val3_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val3_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val3_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val3_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val3_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val3_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val3_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val3_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val3_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val3_0_0_MAX) As Integer
+    Public ch_Teki1_1_BW_V2_Val3_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
     Public ch_Item1_1_Jiki1_1_Speed As Integer = 0
     ''' <summary>
     ''' There are 65 × 9 = 585 item entries, indexed (0..64, 0..8). dr1_1 is the only Double among
     ''' them.
     ''' </summary>
-    Public ch_Item1_1_x(64, 8) As Integer
-    Public ch_Item1_1_y(64, 8) As Integer
-    Public ch_Item1_1_dx(64, 8) As Integer
-    Public ch_Item1_1_dy(64, 8) As Integer
-    Public ch_Item1_1_cnt1_1(64, 8) As Integer
-    Public ch_Item1_1_cn1_1(64, 8) As Integer
-    Public ch_Item1_1_drt1_1(64, 8) As Integer
-    Public ch_Item1_1_dr1_1(64, 8) As Double
-    Public ch_Item1_1_acnt(64, 8) As Integer
-    Public ch_Item1_1_acn(64, 8) As Integer
-    Public ch_Item1_1_Active(64, 8) As Integer
-    Public ch_Item1_1_Active2(64, 8) As Integer
+    Public ch_Item1_1_x(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer
+    Public ch_Item1_1_y(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer
+    Public ch_Item1_1_dx(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer
+    Public ch_Item1_1_dy(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer
+    Public ch_Item1_1_cnt1_1(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer
+    Public ch_Item1_1_cn1_1(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer
+    Public ch_Item1_1_drt1_1(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer
+    Public ch_Item1_1_dr1_1(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Double
+    Public ch_Item1_1_acnt(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer
+    Public ch_Item1_1_acn(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer
+    Public ch_Item1_1_Active(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer
+    Public ch_Item1_1_Active2(ch_Teki1_1_MAX, ch_Item1_1_MAX) As Integer
 
     Public ch_GameOver_Scnt As Integer = 0
 
