@@ -565,21 +565,21 @@ Partial Public Class Form1
                             ' px below its top. The flame is centred on the same line (19 + 26 =
                             ' 45) and is 5.2 * BkfCnt1_1 wide, with its bottom fixed 93 px below
                             ' the part's top.
-                            matrix_16.RotateAt(1.5 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 30 - 45 - ch_Teki1_1_Rt1_2(i) - ch_Teki1_1_Rt1_3(i) + 45, ch_Teki1_1_Py(i) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX + 166))
+                            matrix_16.RotateAt(1.5 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 30 - 45 - ch_Teki1_1_Rt1_2(i) - ch_Teki1_1_Rt1_3(i) + 45, ch_Teki1_1_Py(i) - 25 - 33 - 32 - 128 + 166))
                             Gh_16 = Graphics.FromImage(CanvasWork)
                             Gh_16.Transform = matrix_16
-                            Gh_16.DrawImage(PicSt4_Szak6_Robo0_7_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 30 - 45 - ch_Teki1_1_Rt1_2(i) - ch_Teki1_1_Rt1_3(i) + 19 + 26 - 2.6 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX + 93 - 20 * ch_Teki1_1_BkfCnt1_1(i), CInt(5.2 * ch_Teki1_1_BkfCnt1_1(i)), 20 * ch_Teki1_1_BkfCnt1_1(i))
-                            Gh_16.DrawImage(PicSt4_Szak6_Robo0_7.Image, ch_Teki1_1_Px(i) - 30 - 45 - ch_Teki1_1_Rt1_2(i) - ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 90, 220)
+                            Gh_16.DrawImage(PicSt4_Szak6_Robo0_7_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 30 - 45 - ch_Teki1_1_Rt1_2(i) - ch_Teki1_1_Rt1_3(i) + 19 + 26 - 2.6 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 25 - 33 - 32 - 128 + 93 - 20 * ch_Teki1_1_BkfCnt1_1(i), CInt(5.2 * ch_Teki1_1_BkfCnt1_1(i)), 20 * ch_Teki1_1_BkfCnt1_1(i))
+                            Gh_16.DrawImage(PicSt4_Szak6_Robo0_7.Image, ch_Teki1_1_Px(i) - 30 - 45 - ch_Teki1_1_Rt1_2(i) - ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 25 - 33 - 32 - 128, 90, 220)
                             Gh_16.Dispose()
                             matrix_16.Dispose()
 
                             Dim Gh_18 As Graphics
                             Dim matrix_18 As New System.Drawing.Drawing2D.Matrix
-                            matrix_18.RotateAt(1.5 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 30 + 45 + ch_Teki1_1_Rt1_2(i) + ch_Teki1_1_Rt1_3(i) + 45, ch_Teki1_1_Py(i) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX + 166))
+                            matrix_18.RotateAt(1.5 * ch_Teki1_1_Rt1_10(i), New Point(ch_Teki1_1_Px(i) - 30 + 45 + ch_Teki1_1_Rt1_2(i) + ch_Teki1_1_Rt1_3(i) + 45, ch_Teki1_1_Py(i) - 25 - 33 - 32 - 128 + 166))
                             Gh_18 = Graphics.FromImage(CanvasWork)
                             Gh_18.Transform = matrix_18
-                            Gh_18.DrawImage(PicSt4_Szak6_Robo0_7_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 30 + 45 + ch_Teki1_1_Rt1_2(i) + ch_Teki1_1_Rt1_3(i) + 19 + 26 - 2.6 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX + 93 - 20 * ch_Teki1_1_BkfCnt1_1(i), CInt(5.2 * ch_Teki1_1_BkfCnt1_1(i)), 20 * ch_Teki1_1_BkfCnt1_1(i))
-                            Gh_18.DrawImage(PicSt4_Szak6_Robo0_7.Image, ch_Teki1_1_Px(i) - 30 + 45 + ch_Teki1_1_Rt1_2(i) + ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 90, 220)
+                            Gh_18.DrawImage(PicSt4_Szak6_Robo0_7_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 30 + 45 + ch_Teki1_1_Rt1_2(i) + ch_Teki1_1_Rt1_3(i) + 19 + 26 - 2.6 * ch_Teki1_1_BkfCnt1_1(i)), ch_Teki1_1_Py(i) - 25 - 33 - 32 - 128 + 93 - 20 * ch_Teki1_1_BkfCnt1_1(i), CInt(5.2 * ch_Teki1_1_BkfCnt1_1(i)), 20 * ch_Teki1_1_BkfCnt1_1(i))
+                            Gh_18.DrawImage(PicSt4_Szak6_Robo0_7.Image, ch_Teki1_1_Px(i) - 30 + 45 + ch_Teki1_1_Rt1_2(i) + ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 25 - 33 - 32 - 128, 90, 220)
                             Gh_18.Dispose()
                             matrix_18.Dispose()
 

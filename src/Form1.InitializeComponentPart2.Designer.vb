@@ -394,7 +394,7 @@ Partial Class Form1
         '
         'PicShot1_0_Stf00
         '
-        Me.PicShot1_0_Stf00.Location = New System.Drawing.Point(ch_Jiki1_1_Shot1_1_MAX, 34)
+        Me.PicShot1_0_Stf00.Location = New System.Drawing.Point(179, 34)
         Me.PicShot1_0_Stf00.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
         Me.PicShot1_0_Stf00.Name = "PicShot1_0_Stf00"
         Me.PicShot1_0_Stf00.Size = New System.Drawing.Size(19, 18)

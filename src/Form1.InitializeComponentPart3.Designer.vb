@@ -26,7 +26,7 @@ Partial Class Form1
         ' 
         ' PicSt1_Bzak0_6
         ' 
-        PicSt1_Bzak0_6.Location = New Point(ch_Jiki1_1_Shot1_1_MAX, 58)
+        PicSt1_Bzak0_6.Location = New Point(179, 58)
         PicSt1_Bzak0_6.Margin = New Padding(3, 2, 3, 2)
         PicSt1_Bzak0_6.Name = "PicSt1_Bzak0_6"
         PicSt1_Bzak0_6.Size = New Size(19, 16)
@@ -576,7 +576,7 @@ Partial Class Form1
         ' 
         ' PicBoss03_Val00
         ' 
-        PicBoss03_Val00.Location = New Point(ch_Jiki1_1_Shot1_1_MAX, 80)
+        PicBoss03_Val00.Location = New Point(179, 80)
         PicBoss03_Val00.Margin = New Padding(3, 2, 3, 2)
         PicBoss03_Val00.Name = "PicBoss03_Val00"
         PicBoss03_Val00.Size = New Size(19, 18)
@@ -812,7 +812,7 @@ Partial Class Form1
         PicBoss04_Val10.Name = "PicBoss04_Val10"
         PicBoss04_Val10.Size = New Size(19, 18)
         PicBoss04_Val10.SizeMode = PictureBoxSizeMode.StretchImage
-        PicBoss04_Val10.TabIndex = ch_Jiki1_1_Bakuhatuen1_1_0_MAX
+        PicBoss04_Val10.TabIndex = 128
         PicBoss04_Val10.TabStop = False
         PicBoss04_Val10.Visible = False
         ' 
@@ -933,7 +933,7 @@ Partial Class Form1
         PicBoss05_Val07.Name = "PicBoss05_Val07"
         PicBoss05_Val07.Size = New Size(17, 18)
         PicBoss05_Val07.SizeMode = PictureBoxSizeMode.StretchImage
-        PicBoss05_Val07.TabIndex = ch_Teki1_1_C_V7_Val0_0_0_MAX
+        PicBoss05_Val07.TabIndex = 139
         PicBoss05_Val07.TabStop = False
         PicBoss05_Val07.Visible = False
         ' 
@@ -1126,7 +1126,7 @@ Partial Class Form1
         ' 
         ' PicCdCg02
         ' 
-        PicCdCg02.Location = New Point(ch_Jiki1_1_Shot1_1_MAX, 102)
+        PicCdCg02.Location = New Point(179, 102)
         PicCdCg02.Margin = New Padding(3, 2, 3, 2)
         PicCdCg02.Name = "PicCdCg02"
         PicCdCg02.Size = New Size(19, 18)

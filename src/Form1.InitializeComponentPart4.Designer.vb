@@ -317,7 +317,7 @@ Partial Class Form1
         Me.ContextMenuStrip1.ImageScalingSize = New System.Drawing.Size(20, 20)
         Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.FormToolStripMenuItem, Me.TimerToolStripMenuItem, Me.PlayerToolStripMenuItem, Me.JikiToolStripMenuItem, Me.ShotToolStripMenuItem, Me.MouseToolStripMenuItem, Me.DisplayToolStripMenuItem, Me.OptionToolStripMenuItem, Me.AboutToolStripMenuItem})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
-        Me.ContextMenuStrip1.Size = New System.Drawing.Size(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 244)
+        Me.ContextMenuStrip1.Size = New System.Drawing.Size(128, 244)
         '
         'FileToolStripMenuItem
         '

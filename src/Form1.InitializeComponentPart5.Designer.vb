@@ -311,7 +311,7 @@ Partial Class Form1
         '
         'PicSt5_Szak1_Robo0_8
         '
-        Me.PicSt5_Szak1_Robo0_8.Location = New System.Drawing.Point(ch_Jiki1_1_Shot1_1_MAX, 149)
+        Me.PicSt5_Szak1_Robo0_8.Location = New System.Drawing.Point(179, 149)
         Me.PicSt5_Szak1_Robo0_8.Name = "PicSt5_Szak1_Robo0_8"
         Me.PicSt5_Szak1_Robo0_8.Size = New System.Drawing.Size(19, 15)
         Me.PicSt5_Szak1_Robo0_8.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -811,7 +811,7 @@ Partial Class Form1
         '
         'PicSt5_Szak2_Robo0_6
         '
-        Me.PicSt5_Szak2_Robo0_6.Location = New System.Drawing.Point(ch_Jiki1_1_Shot1_1_MAX, 170)
+        Me.PicSt5_Szak2_Robo0_6.Location = New System.Drawing.Point(179, 170)
         Me.PicSt5_Szak2_Robo0_6.Name = "PicSt5_Szak2_Robo0_6"
         Me.PicSt5_Szak2_Robo0_6.Size = New System.Drawing.Size(19, 16)
         Me.PicSt5_Szak2_Robo0_6.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage

@@ -179,7 +179,7 @@ Partial Class Form1
         '
         'PicSzak7_Hou01
         '
-        Me.PicSzak7_Hou01.Location = New System.Drawing.Point(ch_Jiki1_1_Shot1_1_MAX, 192)
+        Me.PicSzak7_Hou01.Location = New System.Drawing.Point(179, 192)
         Me.PicSzak7_Hou01.Name = "PicSzak7_Hou01"
         Me.PicSzak7_Hou01.Size = New System.Drawing.Size(19, 16)
         Me.PicSzak7_Hou01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -679,7 +679,7 @@ Partial Class Form1
         '
         'PicSzak7
         '
-        Me.PicSzak7.Location = New System.Drawing.Point(ch_Jiki1_1_Shot1_1_MAX, 214)
+        Me.PicSzak7.Location = New System.Drawing.Point(179, 214)
         Me.PicSzak7.Name = "PicSzak7"
         Me.PicSzak7.Size = New System.Drawing.Size(19, 16)
         Me.PicSzak7.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage

@@ -49,9 +49,7 @@ Partial Public Class Form1
 						If a >= 100 And a <= 119 Then
 							ch_Jiki1_1_Shot1_1_Dr(a) = 4.363323129985823
 						End If
-						' This band ends at ch_Teki1_1_C_V7_Val0_0_0_MAX rather than a literal, so
-						' its width follows that constant's value.
-						If a >= 120 And a <= ch_Teki1_1_C_V7_Val0_0_0_MAX Then
+						If a >= 120 And a <= 139 Then
 							ch_Jiki1_1_Shot1_1_Dr(a) = 5.061454830783555
 						End If
 						If a >= 140 And a <= 159 Then
@@ -84,7 +82,7 @@ Partial Public Class Form1
 						If a >= 100 And a <= 119 Then
 							ch_Jiki1_1_Shot1_1_Dr(a) = 4.363323129985823
 						End If
-						If a >= 120 And a <= ch_Teki1_1_C_V7_Val0_0_0_MAX Then
+						If a >= 120 And a <= 139 Then
 							ch_Jiki1_1_Shot1_1_Dr(a) = 5.061454830783555
 						End If
 						' The curve has three phases. Ticks 1 to 4 hold 130°, ticks 5 to 14 add
@@ -140,7 +138,7 @@ Partial Public Class Form1
 						End If
 						' Mirror of the 100 to 119 band: 40° - 144° = -104°, the same direction as
 						' 256°.
-						If a >= 120 And a <= ch_Teki1_1_C_V7_Val0_0_0_MAX Then
+						If a >= 120 And a <= 139 Then
 							ch_Jiki1_1_Shot1_1_Drt(a) = ch_Jiki1_1_Shot1_1_Drt(a) + 1
 							If ch_Jiki1_1_Shot1_1_Drt(a) >= 1 And ch_Jiki1_1_Shot1_1_Drt(a) <= 4 Then ch_Jiki1_1_Shot1_1_Dr(a) = 0.6981317007977318
 							If ch_Jiki1_1_Shot1_1_Drt(a) >= 5 And ch_Jiki1_1_Shot1_1_Drt(a) <= 12 Then ch_Jiki1_1_Shot1_1_Dr(a) = ch_Jiki1_1_Shot1_1_Dr(a) - 0.3141592653589793
@@ -198,7 +196,7 @@ Partial Public Class Form1
 							If ch_Jiki1_1_Shot1_1_Drt(a) >= 13 And ch_Jiki1_1_Shot1_1_Drt(a) <= 300 Then ch_Jiki1_1_Shot1_1_Dr(a) = ch_Jiki1_1_Shot1_1_Dr(a) + 0.017453292519943295
 							If ch_Jiki1_1_Shot1_1_Drt(a) >= 301 Then ch_Jiki1_1_Shot1_1_Drt(a) = 0
 						End If
-						If a >= 120 And a <= ch_Teki1_1_C_V7_Val0_0_0_MAX Then
+						If a >= 120 And a <= 139 Then
 							ch_Jiki1_1_Shot1_1_Drt(a) = ch_Jiki1_1_Shot1_1_Drt(a) + 1
 							If ch_Jiki1_1_Shot1_1_Drt(a) >= 1 And ch_Jiki1_1_Shot1_1_Drt(a) <= 4 Then ch_Jiki1_1_Shot1_1_Dr(a) = 0.6981317007977318
 							If ch_Jiki1_1_Shot1_1_Drt(a) >= 5 And ch_Jiki1_1_Shot1_1_Drt(a) <= 12 Then ch_Jiki1_1_Shot1_1_Dr(a) = ch_Jiki1_1_Shot1_1_Dr(a) - 0.3141592653589793
@@ -267,7 +265,7 @@ Partial Public Class Form1
 							If ch_Jiki1_1_Shot1_1_Drt(a) >= 13 And ch_Jiki1_1_Shot1_1_Drt(a) <= 300 Then ch_Jiki1_1_Shot1_1_Dr(a) = ch_Jiki1_1_Shot1_1_Dr(a) + 0.017453292519943295
 							If ch_Jiki1_1_Shot1_1_Drt(a) >= 301 Then ch_Jiki1_1_Shot1_1_Drt(a) = 0
 						End If
-						If a >= 120 And a <= ch_Teki1_1_C_V7_Val0_0_0_MAX Then
+						If a >= 120 And a <= 139 Then
 							ch_Jiki1_1_Shot1_1_Drt(a) = ch_Jiki1_1_Shot1_1_Drt(a) + 1
 							If ch_Jiki1_1_Shot1_1_Drt(a) >= 1 And ch_Jiki1_1_Shot1_1_Drt(a) <= 4 Then ch_Jiki1_1_Shot1_1_Dr(a) = 0.6981317007977318
 							If ch_Jiki1_1_Shot1_1_Drt(a) >= 5 And ch_Jiki1_1_Shot1_1_Drt(a) <= 12 Then ch_Jiki1_1_Shot1_1_Dr(a) = ch_Jiki1_1_Shot1_1_Dr(a) - 0.3141592653589793
@@ -348,7 +346,7 @@ Partial Public Class Form1
 							If ch_Jiki1_1_Shot1_1_Drt(a) = 6 Then ch_Jiki1_1_Shot1_1_Dr(a) = Math.Atan2(-50 - ch_Jiki1_1_Shot1_1_Py(a), WG + 270 - ch_Jiki1_1_Shot1_1_Px(a))
 							If ch_Jiki1_1_Shot1_1_Drt(a) >= 301 Then ch_Jiki1_1_Shot1_1_Drt(a) = 0
 						End If
-						If a >= 120 And a <= ch_Teki1_1_C_V7_Val0_0_0_MAX Then
+						If a >= 120 And a <= 139 Then
 							ch_Jiki1_1_Shot1_1_Drt(a) = ch_Jiki1_1_Shot1_1_Drt(a) + 1
 							If ch_Jiki1_1_Shot1_1_Drt(a) >= 1 And ch_Jiki1_1_Shot1_1_Drt(a) <= 5 Then ch_Jiki1_1_Shot1_1_Dr(a) = 5.061454830783555
 							If ch_Jiki1_1_Shot1_1_Drt(a) = 6 Then ch_Jiki1_1_Shot1_1_Dr(a) = Math.Atan2(-50 - ch_Jiki1_1_Shot1_1_Py(a), WG + 270 - ch_Jiki1_1_Shot1_1_Px(a))
@@ -389,7 +387,7 @@ Partial Public Class Form1
 						If a >= 100 And a <= 119 Then
 							ch_Jiki1_1_Shot1_1_Dr(a) = 4.363323129985823
 						End If
-						If a >= 120 And a <= ch_Teki1_1_C_V7_Val0_0_0_MAX Then
+						If a >= 120 And a <= 139 Then
 							ch_Jiki1_1_Shot1_1_Dr(a) = 5.061454830783555
 						End If
 						If a >= 140 And a <= 159 Then
@@ -434,7 +432,7 @@ Partial Public Class Form1
 							If ch_Jiki1_1_Shot1_1_Drt(a) = 5 Then ch_Jiki1_1_Shot1_1_Dr(a) = Math.Atan2(-50 - ch_Jiki1_1_Shot1_1_Py(a), WG + 270 - ch_Jiki1_1_Shot1_1_Px(a))
 							If ch_Jiki1_1_Shot1_1_Drt(a) >= 301 Then ch_Jiki1_1_Shot1_1_Drt(a) = 0
 						End If
-						If a >= 120 And a <= ch_Teki1_1_C_V7_Val0_0_0_MAX Then
+						If a >= 120 And a <= 139 Then
 							ch_Jiki1_1_Shot1_1_Drt(a) = ch_Jiki1_1_Shot1_1_Drt(a) + 1
 							If ch_Jiki1_1_Shot1_1_Drt(a) >= 1 And ch_Jiki1_1_Shot1_1_Drt(a) <= 4 Then ch_Jiki1_1_Shot1_1_Dr(a) = 0.8726646259971648
 							If ch_Jiki1_1_Shot1_1_Drt(a) = 5 Then ch_Jiki1_1_Shot1_1_Dr(a) = Math.Atan2(-50 - ch_Jiki1_1_Shot1_1_Py(a), WG + 270 - ch_Jiki1_1_Shot1_1_Px(a))
@@ -487,7 +485,7 @@ Partial Public Class Form1
 							If ch_Jiki1_1_Shot1_1_Drt(a) = 9 Then ch_Jiki1_1_Shot1_1_Dr(a) = Math.Atan2(-50 - ch_Jiki1_1_Shot1_1_Py(a), WG + 270 - ch_Jiki1_1_Shot1_1_Px(a))
 							If ch_Jiki1_1_Shot1_1_Drt(a) >= 301 Then ch_Jiki1_1_Shot1_1_Drt(a) = 0
 						End If
-						If a >= 120 And a <= ch_Teki1_1_C_V7_Val0_0_0_MAX Then
+						If a >= 120 And a <= 139 Then
 							ch_Jiki1_1_Shot1_1_Drt(a) = ch_Jiki1_1_Shot1_1_Drt(a) + 1
 							If ch_Jiki1_1_Shot1_1_Drt(a) >= 1 And ch_Jiki1_1_Shot1_1_Drt(a) <= 8 Then ch_Jiki1_1_Shot1_1_Dr(a) = 0.8726646259971648
 							If ch_Jiki1_1_Shot1_1_Drt(a) = 9 Then ch_Jiki1_1_Shot1_1_Dr(a) = Math.Atan2(-50 - ch_Jiki1_1_Shot1_1_Py(a), WG + 270 - ch_Jiki1_1_Shot1_1_Px(a))
@@ -547,7 +545,7 @@ Partial Public Class Form1
 							If ch_Jiki1_1_Shot1_1_Drt(a) = 9 Then ch_Jiki1_1_Shot1_1_Dr(a) = Math.Atan2(-50 - ch_Jiki1_1_Shot1_1_Py(a), WG + 270 - ch_Jiki1_1_Shot1_1_Px(a))
 							If ch_Jiki1_1_Shot1_1_Drt(a) >= 301 Then ch_Jiki1_1_Shot1_1_Drt(a) = 0
 						End If
-						If a >= 120 And a <= ch_Teki1_1_C_V7_Val0_0_0_MAX Then
+						If a >= 120 And a <= 139 Then
 							ch_Jiki1_1_Shot1_1_Drt(a) = ch_Jiki1_1_Shot1_1_Drt(a) + 1
 							If ch_Jiki1_1_Shot1_1_Drt(a) >= 1 And ch_Jiki1_1_Shot1_1_Drt(a) <= 8 Then ch_Jiki1_1_Shot1_1_Dr(a) = 0.8726646259971648
 							If ch_Jiki1_1_Shot1_1_Drt(a) = 9 Then ch_Jiki1_1_Shot1_1_Dr(a) = Math.Atan2(-50 - ch_Jiki1_1_Shot1_1_Py(a), WG + 270 - ch_Jiki1_1_Shot1_1_Px(a))

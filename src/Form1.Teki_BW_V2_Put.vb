@@ -235,16 +235,15 @@ Partial Public Class Form1
 
                 If Kazu0 >= 32 And Kazu0 <= 35 Then
 					If Kazu1 >= 0 And Kazu1 <= 19 Then
-                        ' y also subtracts ch_Jiki1_1_Bakuhatuen1_1_0_MAX, so changing that value
-                        ' moves these shots. The left shot uses 278° and the right 262°, mirrored
-                        ' about 270°. At Rt1_10 = 0, x is about Px−6.3−Rt1_2−Rt1_3 and
-                        ' Px+36.3+Rt1_2+Rt1_3, and y is about Py−92.3 minus that value.
+                        ' The left shot uses 278° and the right 262°, mirrored about 270°. At
+                        ' Rt1_10 = 0, x is about Px−6.3−Rt1_2−Rt1_3 and Px+36.3+Rt1_2+Rt1_3, and y
+                        ' is about Py−220.3.
                         ch_Teki1_1_BW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 30 - 45 - ch_Teki1_1_Rt1_2(Kazu0) - ch_Teki1_1_Rt1_3(Kazu0) + 45 + 170 * Math.Cos(((278 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI) / 180)
-                        ch_Teki1_1_BW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX + 166 + 170 * Math.Sin(((278 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI) / 180)
+                        ch_Teki1_1_BW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 25 - 33 - 32 - 128 + 166 + 170 * Math.Sin(((278 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI) / 180)
                     End If
                     If Kazu1 >= 20 And Kazu1 <= 39 Then
                         ch_Teki1_1_BW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 30 + 45 + ch_Teki1_1_Rt1_2(Kazu0) + ch_Teki1_1_Rt1_3(Kazu0) + 45 + 170 * Math.Cos(((262 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI) / 180)
-                        ch_Teki1_1_BW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX + 166 + 170 * Math.Sin(((262 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI) / 180)
+                        ch_Teki1_1_BW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 25 - 33 - 32 - 128 + 166 + 170 * Math.Sin(((262 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI) / 180)
                     End If
                 End If
 

@@ -146,13 +146,11 @@ Partial Public Class Form1
 						' degrees per unit, so they stay mirrored. At Rt1_10 = 0, cos gives about
 						' -23.6 and +23.6 and sin about -168.3 for both.
 						ch_Teki1_1_BW_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 30 - 45 - ch_Teki1_1_Rt1_2(Kazu0) - ch_Teki1_1_Rt1_3(Kazu0) + 45 + 170 * Math.Cos((262 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
-						' The constant ch_Jiki1_1_Bakuhatuen1_1_0_MAX (128) is part of this y
-						' offset. Changing that constant also moves these spawn points.
-						ch_Teki1_1_BW_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX + 166 + 170 * Math.Sin((262 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
+						ch_Teki1_1_BW_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 25 - 33 - 32 - 128 + 166 + 170 * Math.Sin((262 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
 					End If
 					If 20 <= Kazu1 And Kazu1 <= 39 Then
 						ch_Teki1_1_BW_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 30 + 45 + ch_Teki1_1_Rt1_2(Kazu0) + ch_Teki1_1_Rt1_3(Kazu0) + 45 + 170 * Math.Cos((278 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
-						ch_Teki1_1_BW_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX + 166 + 170 * Math.Sin((278 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
+						ch_Teki1_1_BW_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 25 - 33 - 32 - 128 + 166 + 170 * Math.Sin((278 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
 					End If
 				End If
 				If 36 <= Kazu0 And Kazu0 <= 39 Then

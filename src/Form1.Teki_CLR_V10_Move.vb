@@ -107,9 +107,7 @@ Partial Public Class Form1
                             End If
                             If ch_Teki1_1_CLR_V10_Val0_0_0_drt(Num, Num1) >= 301 Then : ch_Teki1_1_CLR_V10_Val0_0_0_drt(Num, Num1) = 0 : End If
                         End If
-                        ' The upper bound is ch_Teki1_1_C_V7_Val0_0_0_MAX (139), which belongs to
-                        ' the other group, so changing that constant moves this band's edge.
-                        If Num1 >= 120 And Num1 <= ch_Teki1_1_C_V7_Val0_0_0_MAX Then
+                        If Num1 >= 120 And Num1 <= 139 Then
                             If ch_Teki1_1_CLR_V10_Val0_0_0_drt(Num, Num1) >= 1 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(Num, Num1) <= 3 Then
                                 ch_Teki1_1_CLR_V10_Val0_0_0_dr(Num, Num1) = 102 * Math.PI / 180
                             End If
@@ -133,9 +131,7 @@ Partial Public Class Form1
                             End If
                             If ch_Teki1_1_CLR_V10_Val0_0_0_drt(Num, Num1) >= 301 Then : ch_Teki1_1_CLR_V10_Val0_0_0_drt(Num, Num1) = 0 : End If
                         End If
-                        ' This band also ends on another group's constant, ch_Jiki1_1_Shot1_1_MAX
-                        ' (179).
-                        If Num1 >= 160 And Num1 <= ch_Jiki1_1_Shot1_1_MAX Then
+                        If Num1 >= 160 And Num1 <= 179 Then
                             If ch_Teki1_1_CLR_V10_Val0_0_0_drt(Num, Num1) >= 1 And ch_Teki1_1_CLR_V10_Val0_0_0_drt(Num, Num1) <= 3 Then
                                 ch_Teki1_1_CLR_V10_Val0_0_0_dr(Num, Num1) = 86 * Math.PI / 180
                             End If

@@ -614,14 +614,13 @@ Partial Public Class Form1
             End If
 
             ' Speed 14 and the straight-down direction are set only when Kazu1 is between 0 and
-            ' ch_Teki1_1_CLR_V10_Val0_0_0_MAX. Slots above that keep their earlier speed and
-            ' direction.
-            If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_CLR_V10_Val0_0_0_MAX Then
+            ' 199. Slots above that keep their earlier speed and direction.
+            If Kazu1 >= 0 And Kazu1 <= 199 Then
                 ch_Teki1_1_CLR_V6_Val0_0_0_dx(Kazu0, Kazu1) = 14
                 ch_Teki1_1_CLR_V6_Val0_0_0_dy(Kazu0, Kazu1) = 14
             End If
 
-            If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_CLR_V10_Val0_0_0_MAX Then
+            If Kazu1 >= 0 And Kazu1 <= 199 Then
                 ch_Teki1_1_CLR_V6_Val0_0_0_dr(Kazu0, Kazu1) = 90 * PI / 180
             End If
 

@@ -75,11 +75,11 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             ' Rows 32-35 spawn on a 36-pixel circle around the part, at angle 90 + 1.5 × Rt1_10
             ' degrees. With Rt1_10 = 0 the angle is 90°, so x = Px + 60 + Rt1_2 + Rt1_3 and y = Py
-            ' + 112 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX.
+            ' - 16.
             If (Kazu0 >= 32 And Kazu0 <= 35) Then
                 If (Kazu1 >= 0 And Kazu1 <= 59) Then
                     ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 30 + 45 + ch_Teki1_1_Rt1_2(Kazu0) + ch_Teki1_1_Rt1_3(Kazu0) + 45 + 36 * Math.Cos((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
-                    ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX + 166 + 36 * Math.Sin((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
+                    ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 25 - 33 - 32 - 128 + 166 + 36 * Math.Sin((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                 End If
                 ' Three lanes of 20 slots form the fan. The centre lane follows the part angle and
                 ' the other two sit 10° either side, giving 90°, 100° and 80° when Rt1_10 = 0.

@@ -433,11 +433,11 @@ Partial Public Class Form1
 						'弾の発射角度dr θ使用。撃ち始める方向　弾道曲げる
 						'設定ここから
 						ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 30 - 45 - ch_Teki1_1_Rt1_2(Kazu0) - ch_Teki1_1_Rt1_3(Kazu0) + 45 + 36 * Math.Cos((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
-						' The constants fold to y = Py + 76 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX +
-						' 36·sin(θ), and the x line above to x = Px - 30 - Rt1_2 - Rt1_3 +
+						' The constants fold to y = Py - 52 + 36·sin(θ), and the x line above to
+						' x = Px - 30 - Rt1_2 - Rt1_3 +
 						' 36·cos(θ), with θ = 90° + 1.5° per unit of Rt1_10. The position uses 90°
 						' for every slot, so all three fans leave from one point.
-						ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 25 - 33 - 32 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX + 166 + 36 * Math.Sin((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
+						ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 25 - 33 - 32 - 128 + 166 + 36 * Math.Sin((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
 					End If
 					'０．弾撃ち始める方向＆弾道弾道曲げる
 					'   弾の発射角度設定
