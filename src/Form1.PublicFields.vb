@@ -119,26 +119,26 @@ Partial Public Class Form1
     Public ch_Back0_0_0_Dy As Integer = 0
 
     'ショット 連射数180
-    Public ch_Jiki1_1_Shot1_1_Px(179) As Double
+    Public ch_Jiki1_1_Shot1_1_Px(ch_Jiki1_1_Shot1_1_MAX) As Double
     ''' <summary>
     ''' All twelve ch_Jiki1_1_Shot1_1_ arrays run over 0..179, so one index names one shot across
     ''' all of them. Px, Py, Dr and Dr2 are Double; the rest are Integer.
     ''' </summary>
-    Public ch_Jiki1_1_Shot1_1_Py(179) As Double
-    Public ch_Jiki1_1_Shot1_1_Dx(179) As Integer
-    Public ch_Jiki1_1_Shot1_1_Dy(179) As Integer
-    Public ch_Jiki1_1_Shot1_1_Drt(179) As Integer
-    Public ch_Jiki1_1_Shot1_1_Dr(179) As Double
-    Public ch_Jiki1_1_Shot1_1_Drt2(179) As Integer
-    Public ch_Jiki1_1_Shot1_1_Dr2(179) As Double
-    Public ch_Jiki1_1_Shot1_1_Active(179) As Integer
-    Public ch_Jiki1_1_Shot1_1_Acnt(179) As Integer
-    Public ch_Jiki1_1_Shot1_1_Stf(179) As Integer
+    Public ch_Jiki1_1_Shot1_1_Py(ch_Jiki1_1_Shot1_1_MAX) As Double
+    Public ch_Jiki1_1_Shot1_1_Dx(ch_Jiki1_1_Shot1_1_MAX) As Integer
+    Public ch_Jiki1_1_Shot1_1_Dy(ch_Jiki1_1_Shot1_1_MAX) As Integer
+    Public ch_Jiki1_1_Shot1_1_Drt(ch_Jiki1_1_Shot1_1_MAX) As Integer
+    Public ch_Jiki1_1_Shot1_1_Dr(ch_Jiki1_1_Shot1_1_MAX) As Double
+    Public ch_Jiki1_1_Shot1_1_Drt2(ch_Jiki1_1_Shot1_1_MAX) As Integer
+    Public ch_Jiki1_1_Shot1_1_Dr2(ch_Jiki1_1_Shot1_1_MAX) As Double
+    Public ch_Jiki1_1_Shot1_1_Active(ch_Jiki1_1_Shot1_1_MAX) As Integer
+    Public ch_Jiki1_1_Shot1_1_Acnt(ch_Jiki1_1_Shot1_1_MAX) As Integer
+    Public ch_Jiki1_1_Shot1_1_Stf(ch_Jiki1_1_Shot1_1_MAX) As Integer
     ''' <summary>
     ''' Holds 180 × 65 = 11,700 entries, indexed as (shot, 0..64). The second bound, 64, matches the
     ''' first dimension of the Stb1_1_Shot1_1 tables below, so the two must change together.
     ''' </summary>
-    Public ch_Jiki1_1_Shot1_1_Stb(179, ch_Teki1_1_MAX) As Integer
+    Public ch_Jiki1_1_Shot1_1_Stb(ch_Jiki1_1_Shot1_1_MAX, ch_Teki1_1_MAX) As Integer
     Public ch_Jiki1_1_Shot1_1_No As Integer = 1
     Public ch_Jiki1_2_Shot1_1_No As Integer = 1
 
@@ -149,26 +149,26 @@ Partial Public Class Form1
     ''' index is the second dimension here, while ch_Jiki1_1_Shot1_1_Stb puts it first. Keep the two
     ''' orders straight when indexing across them.
     ''' </summary>
-    Public ch_Jiki1_1_Stb1_1_Shot1_1_Px(64, 179, 7) As Integer
-    Public ch_Jiki1_1_Stb1_1_Shot1_1_Py(64, 179, 7) As Integer
-    Public ch_Jiki1_1_Stb1_1_Shot1_1_Dx(64, 179, 7) As Integer
-    Public ch_Jiki1_1_Stb1_1_Shot1_1_Dy(64, 179, 7) As Integer
-    Public ch_Jiki1_1_Stb1_1_Shot1_1_Active(64, 179, 7) As Integer
-    Public ch_Jiki1_1_Stb1_1_Shot1_1_Sxyct(64, 179, 7) As Integer
+    Public ch_Jiki1_1_Stb1_1_Shot1_1_Px(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_1_MAX, ch_Jiki1_1_Stb1_1_Shot1_1_MAX) As Integer
+    Public ch_Jiki1_1_Stb1_1_Shot1_1_Py(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_1_MAX, ch_Jiki1_1_Stb1_1_Shot1_1_MAX) As Integer
+    Public ch_Jiki1_1_Stb1_1_Shot1_1_Dx(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_1_MAX, ch_Jiki1_1_Stb1_1_Shot1_1_MAX) As Integer
+    Public ch_Jiki1_1_Stb1_1_Shot1_1_Dy(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_1_MAX, ch_Jiki1_1_Stb1_1_Shot1_1_MAX) As Integer
+    Public ch_Jiki1_1_Stb1_1_Shot1_1_Active(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_1_MAX, ch_Jiki1_1_Stb1_1_Shot1_1_MAX) As Integer
+    Public ch_Jiki1_1_Stb1_1_Shot1_1_Sxyct(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_1_MAX, ch_Jiki1_1_Stb1_1_Shot1_1_MAX) As Integer
     ''' <summary>
     ''' This explosion table has 129 slots (0..128), unlike the 65-slot tables elsewhere. Its ten
     ''' arrays must keep this bound together.
     ''' </summary>
-    Public ch_Jiki1_1_Bakuhatuen1_1_0_x(128) As Integer
-    Public ch_Jiki1_1_Bakuhatuen1_1_0_y(128) As Integer
-    Public ch_Jiki1_1_Bakuhatuen1_1_0_dx(128) As Integer
-    Public ch_Jiki1_1_Bakuhatuen1_1_0_dy(128) As Integer
-    Public ch_Jiki1_1_Bakuhatuen1_1_0_dr(128) As Double
-    Public ch_Jiki1_1_Bakuhatuen1_1_0_drt(128) As Integer
-    Public ch_Jiki1_1_Bakuhatuen1_1_0_acnt(128) As Integer
-    Public ch_Jiki1_1_Bakuhatuen1_1_0_bonbon(128) As Integer
-    Public ch_Jiki1_1_Bakuhatuen1_1_0_bonbon_cnt(128) As Integer
-    Public ch_Jiki1_1_Bakuhatuen1_1_0_active(128) As Integer
+    Public ch_Jiki1_1_Bakuhatuen1_1_0_x(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Public ch_Jiki1_1_Bakuhatuen1_1_0_y(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Public ch_Jiki1_1_Bakuhatuen1_1_0_dx(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Public ch_Jiki1_1_Bakuhatuen1_1_0_dy(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Public ch_Jiki1_1_Bakuhatuen1_1_0_dr(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Double
+    Public ch_Jiki1_1_Bakuhatuen1_1_0_drt(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Public ch_Jiki1_1_Bakuhatuen1_1_0_acnt(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Public ch_Jiki1_1_Bakuhatuen1_1_0_bonbon(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Public ch_Jiki1_1_Bakuhatuen1_1_0_bonbon_cnt(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Public ch_Jiki1_1_Bakuhatuen1_1_0_active(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
 
 
     ''' <summary>
@@ -330,17 +330,17 @@ Partial Public Class Form1
     Public ch_Teki1_1_C_V5_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
 
-    Public ch_Teki1_1_C_V7_Val0_0_0_x(ch_Teki1_1_MAX, 139) As Double
-    Public ch_Teki1_1_C_V7_Val0_0_0_y(ch_Teki1_1_MAX, 139) As Double
-    Public ch_Teki1_1_C_V7_Val0_0_0_dx(ch_Teki1_1_MAX, 139) As Integer
-    Public ch_Teki1_1_C_V7_Val0_0_0_dy(ch_Teki1_1_MAX, 139) As Integer
-    Public ch_Teki1_1_C_V7_Val0_0_0_dr(ch_Teki1_1_MAX, 139) As Double
-    Public ch_Teki1_1_C_V7_Val0_0_0_drt(ch_Teki1_1_MAX, 139) As Integer
-    Public ch_Teki1_1_C_V7_Val0_0_0_acnt(ch_Teki1_1_MAX, 139) As Integer
-    Public ch_Teki1_1_C_V7_Val0_0_0_stf(ch_Teki1_1_MAX, 139) As Integer
-    Public ch_Teki1_1_C_V7_Val0_0_0_bonbon(ch_Teki1_1_MAX, 139) As Integer
-    Public ch_Teki1_1_C_V7_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 139) As Integer
-    Public ch_Teki1_1_C_V7_Val0_0_0_active(ch_Teki1_1_MAX, 139) As Integer
+    Public ch_Teki1_1_C_V7_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_C_V7_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_C_V7_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_C_V7_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_C_V7_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_C_V7_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V7_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_C_V7_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V7_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_C_V7_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_C_V7_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_C_V7_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V7_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V7_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V7_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_C_V7_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V7_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_C_V7_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V7_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V7_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_C_V7_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_C_V7_Val0_0_0_MAX) As Integer
     Public ch_Teki1_1_C_V7_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
     Public ch_Teki1_1_CLR_V6_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V6_Val0_0_0_MAX) As Double
@@ -360,17 +360,17 @@ Partial Public Class Form1
     ''' This is the largest bullet table: 65 × 200 = 13,000 entries per array. Each Double array
     ''' here takes 104,000 bytes, and each Integer array 52,000 bytes.
     ''' </summary>
-    Public ch_Teki1_1_CLR_V10_Val0_0_0_x(ch_Teki1_1_MAX, 199) As Double
-    Public ch_Teki1_1_CLR_V10_Val0_0_0_y(ch_Teki1_1_MAX, 199) As Double
-    Public ch_Teki1_1_CLR_V10_Val0_0_0_dx(ch_Teki1_1_MAX, 199) As Integer
-    Public ch_Teki1_1_CLR_V10_Val0_0_0_dy(ch_Teki1_1_MAX, 199) As Integer
-    Public ch_Teki1_1_CLR_V10_Val0_0_0_dr(ch_Teki1_1_MAX, 199) As Double
-    Public ch_Teki1_1_CLR_V10_Val0_0_0_drt(ch_Teki1_1_MAX, 199) As Integer
-    Public ch_Teki1_1_CLR_V10_Val0_0_0_acnt(ch_Teki1_1_MAX, 199) As Integer
-    Public ch_Teki1_1_CLR_V10_Val0_0_0_stf(ch_Teki1_1_MAX, 199) As Integer
-    Public ch_Teki1_1_CLR_V10_Val0_0_0_bonbon(ch_Teki1_1_MAX, 199) As Integer
-    Public ch_Teki1_1_CLR_V10_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 199) As Integer
-    Public ch_Teki1_1_CLR_V10_Val0_0_0_active(ch_Teki1_1_MAX, 199) As Integer
+    Public ch_Teki1_1_CLR_V10_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V10_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_CLR_V10_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V10_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_CLR_V10_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V10_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_CLR_V10_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V10_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_CLR_V10_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V10_Val0_0_0_MAX) As Double
+    Public ch_Teki1_1_CLR_V10_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V10_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_CLR_V10_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V10_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_CLR_V10_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V10_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_CLR_V10_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V10_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_CLR_V10_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V10_Val0_0_0_MAX) As Integer
+    Public ch_Teki1_1_CLR_V10_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V10_Val0_0_0_MAX) As Integer
     Public ch_Teki1_1_CLR_V10_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
 
