@@ -122,7 +122,7 @@ Partial Public Class Form1
                 ' This reads indices 0 to 64, so ch_Teki1_1_BonBon_Cnt must hold at least 65
                 ' elements. Every bar starts at the same x and y. Overlapping bars therefore show
                 ' only the longest one.
-                For I As Integer = 0 To 64
+                For I As Integer = 0 To ch_Teki1_1_MAX
                     g.DrawString("BAKUHATU", F4, B4, P4)
                     ' A count from 0 to 10 grows the bar by 18 px per count, up to 180 px at 10. A
                     ' count from 11 to 20 shrinks it from 180 px down to 18 px at 20. Any other

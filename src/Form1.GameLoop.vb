@@ -702,7 +702,7 @@ Partial Public Class Form1
             ch_Jiki1_1_Shot1_1_Acnt(a) = 0
             ch_Jiki1_1_Shot1_1_Stf(a) = 0
             ch_Jiki1_1_Shot1_1_Active(a) = 0
-            For jo = 0 To 64
+            For jo = 0 To ch_Teki1_1_MAX
                 ch_Jiki1_1_Shot1_1_Stb(a, jo) = 0
             Next jo
         Next a

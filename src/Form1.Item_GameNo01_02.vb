@@ -17,8 +17,8 @@ Partial Public Class Form1
 
         ' Covers 65 enemies by 9 item slots, so every array indexed (j, i) must be at least 65 by
         ' 9, and the per-enemy arrays at least 65 long.
-        For j = 0 To 64
-            For i = 0 To 8
+        For j = 0 To ch_Teki1_1_MAX
+            For i = 0 To ch_Item1_1_MAX
                 If m_Itemu_On = 1 Then
                     ' Stage 1 uses one slot per enemy, stage 2 seven (0 to 6), and stages 3 to 8
                     ' all nine. Stages outside 1 to 8 spawn nothing.
@@ -236,8 +236,8 @@ Partial Public Class Form1
                 Dim CanvasGr2 As Graphics
                 Dim myMat2 As Drawing2D.Matrix
 
-                For j = 0 To 64
-                    For i = 0 To 8
+                For j = 0 To ch_Teki1_1_MAX
+                    For i = 0 To ch_Item1_1_MAX
                         ' Drawing also advances the animation counters. acn rises by 2 for calls 1
                         ' to 5 and falls by 2 for calls 6 to 10, back to 0, and acnt wraps at 11,
                         ' giving an 11-call cycle. Items being collected (Active2 = 1) are still

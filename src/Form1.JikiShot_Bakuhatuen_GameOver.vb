@@ -139,9 +139,7 @@ Partial Public Class Form1
 
                 '幻影連射用判定
                 Dim ctrl2 As Integer
-                ' 0 To 64 must match the enemy arrays cleared in InitTeki1_1 and the loops in the
-                ' debris routines.
-                For ctrl2 = 0 To 64
+                For ctrl2 = 0 To ch_Teki1_1_MAX
                     'ターゲットに向っていたら
                     If ch_Jiki1_1_Shot1_1_Stb(ctrl, ctrl2) = 1 Then
 
@@ -199,9 +197,9 @@ Partial Public Class Form1
         ' Parks every debris piece: 65 enemies by every shot slot by 8 pieces.
         Dim ctrl As Integer, ctrl2 As Integer, ctrl3 As Integer
 
-        For ctrl = 0 To 64
+        For ctrl = 0 To ch_Teki1_1_MAX
             For ctrl2 = 0 To ch_Jiki1_1_Shot1_1_MAX
-                For ctrl3 = 0 To 7
+                For ctrl3 = 0 To ch_Jiki1_1_Stb1_1_Shot1_1_MAX
                     ' Parked coordinates keep idle pieces far off-screen. The Active flag, not the
                     ' position, marks a free slot.
                     ch_Jiki1_1_Stb1_1_Shot1_1_Px(ctrl, ctrl2, ctrl3) = -2550
@@ -221,9 +219,9 @@ Partial Public Class Form1
     Private Sub MoveJiki1_1_Stb1_1_Shot1_1()
         Dim ctrl As Integer, ctrl2 As Integer, ctrl3 As Integer
 
-        For ctrl = 0 To 64
+        For ctrl = 0 To ch_Teki1_1_MAX
             For ctrl2 = 0 To ch_Jiki1_1_Shot1_1_MAX
-                For ctrl3 = 0 To 7
+                For ctrl3 = 0 To ch_Jiki1_1_Stb1_1_Shot1_1_MAX
                     'ターゲットに向っていたら
                     If ch_Jiki1_1_Stb1_1_Shot1_1_Active(ctrl, ctrl2, ctrl3) = 0 And _
                      ch_Jiki1_1_Shot1_1_Stb(ctrl2, ctrl) = 1 Then
@@ -275,9 +273,9 @@ Partial Public Class Form1
         Dim ctrl As Integer, ctrl2 As Integer, ctrl3 As Integer
         Dim g As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
 
-        For ctrl = 0 To 64
+        For ctrl = 0 To ch_Teki1_1_MAX
             For ctrl2 = 0 To ch_Jiki1_1_Shot1_1_MAX
-                For ctrl3 = 0 To 7
+                For ctrl3 = 0 To ch_Jiki1_1_Stb1_1_Shot1_1_MAX
                     If ch_Jiki1_1_Stb1_1_Shot1_1_Active(ctrl, ctrl2, ctrl3) = 1 Then
                         ' Each of the 8 pieces takes its own 8x8 cell from a horizontal strip at
                         ' source x = 8 * piece index, centred on the piece.
@@ -478,7 +476,7 @@ Partial Public Class Form1
         ' Clears all 65 enemies to their idle state.
         Dim ctrl As Integer
 
-        For ctrl = 0 To 64
+        For ctrl = 0 To ch_Teki1_1_MAX
             ' Idle enemies wait centred in the playfield (30 px wide) and at Py -8550. That is
             ' below the -120 the shot hit test requires, so they cannot be hit.
             ch_Teki1_1_Px(ctrl) = (B270 - 30) / 2 + WG

@@ -590,7 +590,7 @@ Partial Public Class Form1
 				
 				' This loop visits enemies 0 to 64 only. Range tests below that reach 424 never
 				' see an index above 64 from this loop.
-				For jo = 0 To 64
+				For jo = 0 To ch_Teki1_1_MAX
 					' For enemies 0 to 54, a real hit needs the enemy's Py to be at least 190.
 					' Enemies above that line are handled by the last test in the loop.
 					If jo >= 0 And jo <= 54 Then

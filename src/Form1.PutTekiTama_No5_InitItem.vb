@@ -380,8 +380,8 @@ Partial Public Class Form1
     Private Sub InitItem1_1()
         Dim i As Integer
         Dim j As Integer
-        For i = 0 To 64
-            For j = 0 To 8
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Item1_1_MAX
                 ' X and y are set far outside the form in opposite directions, not to 0, because 0
                 ' is a real position on the form.
                 ch_Item1_1_x(i, j) = -5550

@@ -57,9 +57,9 @@ Partial Public Class Form1
         Dim i1ch_Teki1_1_Bakuhatuen1_1_0 As Integer
         ' The enemy and debris arrays must have upper bounds of at least 64 in both dimensions
         ' before this runs.
-        For i0ch_Teki1_1_Bakuhatuen1_1_0 = 0 To 64
+        For i0ch_Teki1_1_Bakuhatuen1_1_0 = 0 To ch_Teki1_1_MAX
 
-            For i1ch_Teki1_1_Bakuhatuen1_1_0 = 0 To 64
+            For i1ch_Teki1_1_Bakuhatuen1_1_0 = 0 To ch_Teki1_1_Bakuhatuen1_1_0_MAX
 
                 ' Parked pieces sit far off screen so an inactive slot can never fall inside the
                 ' play area.
@@ -85,9 +85,9 @@ Partial Public Class Form1
         Dim i0ch_Teki1_1_Bakuhatuen1_1_0 As Integer
         Dim i1ch_Teki1_1_Bakuhatuen1_1_0 As Integer
 
-        For i0ch_Teki1_1_Bakuhatuen1_1_0 = 0 To 64
+        For i0ch_Teki1_1_Bakuhatuen1_1_0 = 0 To ch_Teki1_1_MAX
 
-            For i1ch_Teki1_1_Bakuhatuen1_1_0 = 0 To 64
+            For i1ch_Teki1_1_Bakuhatuen1_1_0 = 0 To ch_Teki1_1_Bakuhatuen1_1_0_MAX
 
                 ' New pieces are spawned only while the enemy's BonBon_Cnt is 1..22 and the enemy
                 ' is still active. A slot freed at the screen edge in that window is refilled at
@@ -146,8 +146,8 @@ Partial Public Class Form1
         Dim i1ch_Teki1_1_Bakuhatuen1_1_0 As Integer
 
         Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
-        For i0ch_Teki1_1_Bakuhatuen1_1_0 = 0 To 64
-            For i1ch_Teki1_1_Bakuhatuen1_1_0 = 0 To 64
+        For i0ch_Teki1_1_Bakuhatuen1_1_0 = 0 To ch_Teki1_1_MAX
+            For i1ch_Teki1_1_Bakuhatuen1_1_0 = 0 To ch_Teki1_1_Bakuhatuen1_1_0_MAX
                 If ch_Teki1_1_Bakuhatuen1_1_0_active(i0ch_Teki1_1_Bakuhatuen1_1_0, i1ch_Teki1_1_Bakuhatuen1_1_0) = 1 Then
                     ' Only enemies 0..56 are drawn, so pieces of enemies 57..64 are moved and then
                     ' removed at the edges without ever being seen.
@@ -220,12 +220,12 @@ Partial Public Class Form1
         '初期化
         Dim i0ch_Teki1_1_C_V1_Val0_0_0 As Integer
         Dim i1ch_Teki1_1_C_V1_Val0_0_0 As Integer
-        For i0ch_Teki1_1_C_V1_Val0_0_0 = 0 To 64
+        For i0ch_Teki1_1_C_V1_Val0_0_0 = 0 To ch_Teki1_1_MAX
 
             ' Unused shots are parked 2550 px to the right of B270, at mid height. Because / is
             ' floating-point division, (B480 - 10) / 2 keeps a half when B480 is odd. For example,
             ' B480 = 480 gives 235.0.
-            For i1ch_Teki1_1_C_V1_Val0_0_0 = 0 To 19 'TotalKazu
+            For i1ch_Teki1_1_C_V1_Val0_0_0 = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX 'TotalKazu
 
                 '' ch_Teki1_1_C_V1_Val0_0_0//x座標
                 ch_Teki1_1_C_V1_Val0_0_0_x(i0ch_Teki1_1_C_V1_Val0_0_0, i1ch_Teki1_1_C_V1_Val0_0_0) = B270 + 2550

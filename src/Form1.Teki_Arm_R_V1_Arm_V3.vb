@@ -8,8 +8,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub InitTeki1_1_Arm_R_V1_Val0_0_0()
         Dim i As Integer, j As Integer
-        For i = 0 To 64
-            For j = 0 To 19
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_Arm_R_V1_Val0_0_0_MAX
                 ch_Teki1_1_Arm_R_V1_Val0_0_0_x(i, j) = B270 + 2550
                 ch_Teki1_1_Arm_R_V1_Val0_0_0_y(i, j) = (B480 - 10) / 2
                 ch_Teki1_1_Arm_R_V1_Val0_0_0_dx(i, j) = 0
@@ -99,8 +99,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub MoveTeki1_1_Arm_R_V1_Val0_0_0()
         Dim i As Integer, j As Integer
-        For i = 0 To 64
-            For j = 0 To 19
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_Arm_R_V1_Val0_0_0_MAX
                 If ch_Teki1_1_Arm_R_V1_Val0_0_0_active(i, j) = 1 Then
                     ch_Teki1_1_Arm_R_V1_Val0_0_0_x(i, j) = ch_Teki1_1_Arm_R_V1_Val0_0_0_x(i, j) + ch_Teki1_1_Arm_R_V1_Val0_0_0_dx(i, j) * System.Math.Cos(ch_Teki1_1_Arm_R_V1_Val0_0_0_dr(i, j))
                     ch_Teki1_1_Arm_R_V1_Val0_0_0_y(i, j) = ch_Teki1_1_Arm_R_V1_Val0_0_0_y(i, j) + ch_Teki1_1_Arm_R_V1_Val0_0_0_dy(i, j) * System.Math.Sin(ch_Teki1_1_Arm_R_V1_Val0_0_0_dr(i, j))
@@ -141,7 +141,7 @@ Partial Public Class Form1
         Dim i As Integer, j As Integer, g As Graphics, m As Drawing2D.Matrix, u As Integer
         If m_Back_No = 5 Then
             For i = 44 To 47
-                For j = 0 To 19
+                For j = 0 To ch_Teki1_1_Arm_R_V1_Val0_0_0_MAX
                     If ch_Teki1_1_Arm_R_V1_Val0_0_0_active(i, j) = 1 Then
                         m = New Drawing2D.Matrix
                         ' u is dr in degrees less 90, so a shot heading at 90° is drawn unrotated
@@ -165,8 +165,8 @@ Partial Public Class Form1
     End Sub
     Private Sub InitTeki1_1_Arm_L_V3_Val0_0_0()
         Dim i As Integer, j As Integer
-        For i = 0 To 64
-            For j = 0 To 59
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_Arm_L_V3_Val0_0_0_MAX
                 ch_Teki1_1_Arm_L_V3_Val0_0_0_x(i, j) = B270 + 2550
                 ch_Teki1_1_Arm_L_V3_Val0_0_0_y(i, j) = (B480 - 10) / 2
                 ch_Teki1_1_Arm_L_V3_Val0_0_0_dx(i, j) = 0
@@ -256,8 +256,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub MoveTeki1_1_Arm_L_V3_Val0_0_0()
         Dim i As Integer, j As Integer
-        For i = 0 To 64
-            For j = 0 To 59
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_Arm_L_V3_Val0_0_0_MAX
                 If ch_Teki1_1_Arm_L_V3_Val0_0_0_active(i, j) = 1 Then
                     ch_Teki1_1_Arm_L_V3_Val0_0_0_x(i, j) = ch_Teki1_1_Arm_L_V3_Val0_0_0_x(i, j) + ch_Teki1_1_Arm_L_V3_Val0_0_0_dx(i, j) * System.Math.Cos(ch_Teki1_1_Arm_L_V3_Val0_0_0_dr(i, j))
                     ch_Teki1_1_Arm_L_V3_Val0_0_0_y(i, j) = ch_Teki1_1_Arm_L_V3_Val0_0_0_y(i, j) + ch_Teki1_1_Arm_L_V3_Val0_0_0_dy(i, j) * System.Math.Sin(ch_Teki1_1_Arm_L_V3_Val0_0_0_dr(i, j))
@@ -286,7 +286,7 @@ Partial Public Class Form1
         Dim i As Integer, j As Integer, g As Graphics, m As Drawing2D.Matrix, u As Integer
         If m_Back_No = 4 Then
             For i = 13 To 15
-                For j = 0 To 59
+                For j = 0 To ch_Teki1_1_Arm_L_V3_Val0_0_0_MAX
                     If ch_Teki1_1_Arm_L_V3_Val0_0_0_active(i, j) = 1 Then
                         m = New Drawing2D.Matrix
                         ' At a heading of 90° the sprite is unrotated. The 34 × 44 destination
@@ -305,8 +305,8 @@ Partial Public Class Form1
     End Sub
     Private Sub InitTeki1_1_Arm_R_V3_Val0_0_0()
         Dim i As Integer, j As Integer
-        For i = 0 To 64
-            For j = 0 To 59
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_Arm_R_V3_Val0_0_0_MAX
                 ch_Teki1_1_Arm_R_V3_Val0_0_0_x(i, j) = B270 + 2550
                 ch_Teki1_1_Arm_R_V3_Val0_0_0_y(i, j) = (B480 - 10) / 2
                 ch_Teki1_1_Arm_R_V3_Val0_0_0_dx(i, j) = 0
@@ -388,8 +388,8 @@ Partial Public Class Form1
 
     Private Sub MoveTeki1_1_Arm_R_V3_Val0_0_0()
         Dim i As Integer, j As Integer
-        For i = 0 To 64
-            For j = 0 To 59
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_Arm_R_V3_Val0_0_0_MAX
                 If ch_Teki1_1_Arm_R_V3_Val0_0_0_active(i, j) = 1 Then
                     ch_Teki1_1_Arm_R_V3_Val0_0_0_x(i, j) = ch_Teki1_1_Arm_R_V3_Val0_0_0_x(i, j) + ch_Teki1_1_Arm_R_V3_Val0_0_0_dx(i, j) * System.Math.Cos(ch_Teki1_1_Arm_R_V3_Val0_0_0_dr(i, j))
                     ch_Teki1_1_Arm_R_V3_Val0_0_0_y(i, j) = ch_Teki1_1_Arm_R_V3_Val0_0_0_y(i, j) + ch_Teki1_1_Arm_R_V3_Val0_0_0_dy(i, j) * System.Math.Sin(ch_Teki1_1_Arm_R_V3_Val0_0_0_dr(i, j))
@@ -418,7 +418,7 @@ Partial Public Class Form1
         Dim i As Integer, j As Integer, g As Graphics, m As Drawing2D.Matrix, u As Integer
         If m_Back_No = 4 Then
             For i = 13 To 15
-                For j = 0 To 59
+                For j = 0 To ch_Teki1_1_Arm_R_V3_Val0_0_0_MAX
                     If ch_Teki1_1_Arm_R_V3_Val0_0_0_active(i, j) = 1 Then
                         m = New Drawing2D.Matrix
                         u = (ch_Teki1_1_Arm_R_V3_Val0_0_0_dr(i, j) * 180 / System.Math.PI) - 90

@@ -10,8 +10,8 @@ Partial Public Class Form1
         Dim Kazu0 As Integer
         Dim Kazu1 As Integer
 
-        For Kazu0 = 0 To 64
-            For Kazu1 = 0 To 99
+        For Kazu0 = 0 To ch_Teki1_1_MAX
+            For Kazu1 = 0 To ch_Teki1_1_Arm_L_V5_Val0_0_0_MAX
                 ' Parks every slot far to the right of the play area, inactive and with zero
                 ' speed, so nothing moves or is drawn until Put fills it.
                 ch_Teki1_1_Arm_L_V5_Val0_0_0_x(Kazu0, Kazu1) = B270 + 1200 + 1350
@@ -153,8 +153,8 @@ Partial Public Class Form1
         Dim Kazu0 As Integer
         Dim Kazu1 As Integer
 
-        For Kazu0 = 0 To 64
-            For Kazu1 = 0 To 99
+        For Kazu0 = 0 To ch_Teki1_1_MAX
+            For Kazu1 = 0 To ch_Teki1_1_Arm_L_V5_Val0_0_0_MAX
                 If ch_Teki1_1_Arm_L_V5_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
                     '移動
                     ch_Teki1_1_Arm_L_V5_Val0_0_0_x(Kazu0, Kazu1) += ch_Teki1_1_Arm_L_V5_Val0_0_0_dx(Kazu0, Kazu1) * Math.Cos(ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1))
@@ -201,7 +201,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             ' Only indices 32 to 39 are drawn, the same range that Put positions.
             For Kazu0 = 32 To 39
-                For Kazu1 = 0 To 99
+                For Kazu1 = 0 To ch_Teki1_1_Arm_L_V5_Val0_0_0_MAX
                     If ch_Teki1_1_Arm_L_V5_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
                         Dim g As System.Drawing.Graphics
                         Dim myMatrix As New System.Drawing.Drawing2D.Matrix()
@@ -234,8 +234,8 @@ Partial Public Class Form1
         Dim Kazu0 As Integer
         Dim Kazu1 As Integer
 
-        For Kazu0 = 0 To 64
-            For Kazu1 = 0 To 99
+        For Kazu0 = 0 To ch_Teki1_1_MAX
+            For Kazu1 = 0 To ch_Teki1_1_Arm_R_V5_Val0_0_0_MAX
                 ch_Teki1_1_Arm_R_V5_Val0_0_0_x(Kazu0, Kazu1) = B270 + 1200 + 1350
                 ch_Teki1_1_Arm_R_V5_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
                 ch_Teki1_1_Arm_R_V5_Val0_0_0_dx(Kazu0, Kazu1) = 0
@@ -355,8 +355,8 @@ Partial Public Class Form1
         Dim Kazu0 As Integer
         Dim Kazu1 As Integer
 
-        For Kazu0 = 0 To 64
-            For Kazu1 = 0 To 99
+        For Kazu0 = 0 To ch_Teki1_1_MAX
+            For Kazu1 = 0 To ch_Teki1_1_Arm_R_V5_Val0_0_0_MAX
                 If ch_Teki1_1_Arm_R_V5_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
                     '移動
                     ch_Teki1_1_Arm_R_V5_Val0_0_0_x(Kazu0, Kazu1) += ch_Teki1_1_Arm_R_V5_Val0_0_0_dx(Kazu0, Kazu1) * Math.Cos(ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1))
@@ -391,7 +391,7 @@ Partial Public Class Form1
 
         If m_Back_No = 4 Then
             For Kazu0 = 32 To 39
-                For Kazu1 = 0 To 99
+                For Kazu1 = 0 To ch_Teki1_1_Arm_R_V5_Val0_0_0_MAX
                     If ch_Teki1_1_Arm_R_V5_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
                         Dim g As System.Drawing.Graphics
                         Dim myMatrix As New System.Drawing.Drawing2D.Matrix()
@@ -418,9 +418,9 @@ Partial Public Class Form1
         Dim Kazu0 As Integer
         Dim Kazu1 As Integer
 
-        For Kazu0 = 0 To 64
+        For Kazu0 = 0 To ch_Teki1_1_MAX
             ' This group keeps 20 slots per arm index instead of 100.
-            For Kazu1 = 0 To 19
+            For Kazu1 = 0 To ch_Teki1_1_Setuno_L_V1_Val0_0_0_MAX
                 ch_Teki1_1_Setuno_L_V1_Val0_0_0_x(Kazu0, Kazu1) = B270 + 1200 + 1350
                 ch_Teki1_1_Setuno_L_V1_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
                 ch_Teki1_1_Setuno_L_V1_Val0_0_0_dx(Kazu0, Kazu1) = 0

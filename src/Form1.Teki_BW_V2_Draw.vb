@@ -23,7 +23,7 @@ Partial Public Class Form1
             For d As Integer = 16 To 19
 
                 ' Each group has slots 0 to 39, which is 40 enemies per group.
-                For e As Integer = 0 To 39
+                For e As Integer = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     ' Only a flag of exactly 1 draws. Any other value skips the slot.
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(d, e) = 1 Then
 
@@ -57,7 +57,7 @@ Partial Public Class Form1
 
             For d As Integer = 28 To 33
 
-                For e As Integer = 0 To 39
+                For e As Integer = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(d, e) = 1 Then
 
                         mat = New Drawing2D.Matrix()
@@ -82,7 +82,7 @@ Partial Public Class Form1
 
             For d As Integer = 43 To 46
 
-                For e As Integer = 0 To 39
+                For e As Integer = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(d, e) = 1 Then
 
                         mat = New Drawing2D.Matrix()
@@ -108,7 +108,7 @@ Partial Public Class Form1
             ' ends up on top.
             For d As Integer = 56 To 56
 
-                For e As Integer = 0 To 39
+                For e As Integer = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(d, e) = 1 Then
 
                         mat = New Drawing2D.Matrix()
@@ -137,7 +137,7 @@ Partial Public Class Form1
             ' on the stage and the group together, not on the group alone.
             For d As Integer = 0 To 7
 
-                For e As Integer = 0 To 39
+                For e As Integer = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(d, e) = 1 Then
 
                         mat = New Drawing2D.Matrix()
@@ -157,7 +157,7 @@ Partial Public Class Form1
 
             For d As Integer = 28 To 33
 
-                For e As Integer = 0 To 39
+                For e As Integer = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(d, e) = 1 Then
 
                         mat = New Drawing2D.Matrix()
@@ -178,7 +178,7 @@ Partial Public Class Form1
             ' This group uses the same image and offsets as groups 28 to 33 in this stage.
             For d As Integer = 43 To 46
 
-                For e As Integer = 0 To 39
+                For e As Integer = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(d, e) = 1 Then
 
                         mat = New Drawing2D.Matrix()
@@ -198,7 +198,7 @@ Partial Public Class Form1
 
             For d As Integer = 56 To 56
 
-                For e As Integer = 0 To 39
+                For e As Integer = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(d, e) = 1 Then
 
                         mat = New Drawing2D.Matrix()
@@ -226,7 +226,7 @@ Partial Public Class Form1
             ' Groups 6 to 9 in this stage use the same 20 by 46 sprite as groups 26 to 38 below.
             For d As Integer = 6 To 9
 
-                For e As Integer = 0 To 39
+                For e As Integer = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(d, e) = 1 Then
 
                         mat = New Drawing2D.Matrix()
@@ -255,7 +255,7 @@ Partial Public Class Form1
             ' keep that cover, or some slots will draw nothing or draw twice.
             For d As Integer = 16 To 45
 
-                For e As Integer = 0 To 39
+                For e As Integer = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(d, e) = 1 Then
 
                         mat = New Drawing2D.Matrix()
@@ -290,7 +290,7 @@ Partial Public Class Form1
 
             For d As Integer = 56 To 56
 
-                For e As Integer = 0 To 39
+                For e As Integer = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(d, e) = 1 Then
 
                         mat = New Drawing2D.Matrix()
@@ -319,7 +319,7 @@ Partial Public Class Form1
             ' size and offsets.
             For d As Integer = 0 To 15
 
-                For e As Integer = 0 To 39
+                For e As Integer = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(d, e) = 1 Then
 
                         mat = New Drawing2D.Matrix()
@@ -346,7 +346,7 @@ Partial Public Class Form1
             ' The three checks below cover 28 to 39 completely and without overlap.
             For d As Integer = 28 To 39
 
-                For e As Integer = 0 To 39
+                For e As Integer = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(d, e) = 1 Then
 
                         mat = New Drawing2D.Matrix()
@@ -378,7 +378,7 @@ Partial Public Class Form1
 
             For d As Integer = 56 To 56
 
-                For e As Integer = 0 To 39
+                For e As Integer = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(d, e) = 1 Then
 
                         mat = New Drawing2D.Matrix()
@@ -406,7 +406,7 @@ Partial Public Class Form1
             ' Groups 13 to 15 and 16 to 19 cover this loop between them.
             For d As Integer = 13 To 19
 
-                For e As Integer = 0 To 39
+                For e As Integer = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(d, e) = 1 Then
 
                         mat = New Drawing2D.Matrix()
@@ -431,7 +431,7 @@ Partial Public Class Form1
 
             For d As Integer = 26 To 35
 
-                For e As Integer = 0 To 39
+                For e As Integer = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(d, e) = 1 Then
 
                         mat = New Drawing2D.Matrix()
@@ -462,7 +462,7 @@ Partial Public Class Form1
             ' This is the tallest regular sprite, 20 by 52, so the y offset is -26.
             For d As Integer = 44 To 47
 
-                For e As Integer = 0 To 39
+                For e As Integer = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(d, e) = 1 Then
 
                         mat = New Drawing2D.Matrix()
@@ -483,7 +483,7 @@ Partial Public Class Form1
             ' This boss sprite is 24 by 52, centred with offsets -12 and -26.
             For d As Integer = 56 To 56
 
-                For e As Integer = 0 To 39
+                For e As Integer = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(d, e) = 1 Then
 
                         mat = New Drawing2D.Matrix()

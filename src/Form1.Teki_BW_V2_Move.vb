@@ -9,8 +9,8 @@ Partial Public Class Form1
     Private Sub MoveTeki1_1_BW_V2_Val0_0_0()
         ' The first index picks the enemy that fired and the second one of its 40 bullets. Every
         ' ch_Teki1_1_BW_V2_Val0_0_0 array must therefore allow indexes up to at least (64, 39).
-        For Ti As Integer = 0 To 64
-            For i As Integer = 0 To 39
+        For Ti As Integer = 0 To ch_Teki1_1_MAX
+            For i As Integer = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                 ' Only bullets flagged 1 are touched. Parked bullets keep their parked position
                 ' and zero speed until something else reactivates them.
                 If ch_Teki1_1_BW_V2_Val0_0_0_active(Ti, i) = 1 Then

@@ -17,8 +17,8 @@ Partial Public Class Form1
 		Dim Kazu0 As Integer
 		Dim Kazu1 As Integer
 
-		For Kazu0 = 0 To 64
-			For Kazu1 = 0 To 39
+		For Kazu0 = 0 To ch_Teki1_1_MAX
+			For Kazu1 = 0 To ch_Teki1_1_BW_V2_Val1_0_0_MAX
 				' Idle slots are parked at x = B270 + 2550, vertically centred on (B480 - 10) / 2,
 				' until a launch moves them.
 				ch_Teki1_1_BW_V2_Val1_0_0_x(Kazu0, Kazu1) = B270 + 2550

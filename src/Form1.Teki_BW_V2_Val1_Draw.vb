@@ -21,7 +21,7 @@ Partial Public Class Form1
 
             For i As Integer = 43 To 47
 
-                For j As Integer = 0 To 39
+                For j As Integer = 0 To ch_Teki1_1_BW_V2_Val1_0_0_MAX
 
                     ' Only the value 1 counts as active. Zero or any other value skips the entry.
                     If ch_Teki1_1_BW_V2_Val1_0_0_active(i, j) = 1 Then
@@ -61,7 +61,7 @@ Partial Public Class Form1
             ' of any enemy it overlaps.
             For i As Integer = 56 To 56
 
-                For j As Integer = 0 To 39
+                For j As Integer = 0 To ch_Teki1_1_BW_V2_Val1_0_0_MAX
 
                     If ch_Teki1_1_BW_V2_Val1_0_0_active(i, j) = 1 Then
 
@@ -87,7 +87,7 @@ Partial Public Class Form1
 
             For i As Integer = 28 To 33
 
-                For j As Integer = 0 To 39
+                For j As Integer = 0 To ch_Teki1_1_BW_V2_Val1_0_0_MAX
 
                     If ch_Teki1_1_BW_V2_Val1_0_0_active(i, j) = 1 Then
 
@@ -108,7 +108,7 @@ Partial Public Class Form1
 
             For i As Integer = 56 To 56
 
-                For j As Integer = 0 To 39
+                For j As Integer = 0 To ch_Teki1_1_BW_V2_Val1_0_0_MAX
 
                     If ch_Teki1_1_BW_V2_Val1_0_0_active(i, j) = 1 Then
 
@@ -133,7 +133,7 @@ Partial Public Class Form1
 
             For i As Integer = 20 To 25
 
-                For j As Integer = 0 To 39
+                For j As Integer = 0 To ch_Teki1_1_BW_V2_Val1_0_0_MAX
 
                     If ch_Teki1_1_BW_V2_Val1_0_0_active(i, j) = 1 Then
 
@@ -154,7 +154,7 @@ Partial Public Class Form1
 
             For i As Integer = 39 To 39
 
-                For j As Integer = 0 To 39
+                For j As Integer = 0 To ch_Teki1_1_BW_V2_Val1_0_0_MAX
 
                     If ch_Teki1_1_BW_V2_Val1_0_0_active(i, j) = 1 Then
 
@@ -175,7 +175,7 @@ Partial Public Class Form1
 
             For i As Integer = 56 To 56
 
-                For j As Integer = 0 To 39
+                For j As Integer = 0 To ch_Teki1_1_BW_V2_Val1_0_0_MAX
 
                     If ch_Teki1_1_BW_V2_Val1_0_0_active(i, j) = 1 Then
 
@@ -201,7 +201,7 @@ Partial Public Class Form1
 
             For i As Integer = 28 To 39
 
-                For j As Integer = 0 To 39
+                For j As Integer = 0 To ch_Teki1_1_BW_V2_Val1_0_0_MAX
 
                     If ch_Teki1_1_BW_V2_Val1_0_0_active(i, j) = 1 Then
 
@@ -235,7 +235,7 @@ Partial Public Class Form1
 
             For i As Integer = 56 To 56
 
-                For j As Integer = 0 To 39
+                For j As Integer = 0 To ch_Teki1_1_BW_V2_Val1_0_0_MAX
 
                     If ch_Teki1_1_BW_V2_Val1_0_0_active(i, j) = 1 Then
 
@@ -261,7 +261,7 @@ Partial Public Class Form1
 
             For i As Integer = 13 To 15
 
-                For j As Integer = 0 To 39
+                For j As Integer = 0 To ch_Teki1_1_BW_V2_Val1_0_0_MAX
 
                     If ch_Teki1_1_BW_V2_Val1_0_0_active(i, j) = 1 Then
 
@@ -282,7 +282,7 @@ Partial Public Class Form1
 
             For i As Integer = 26 To 35
 
-                For j As Integer = 0 To 39
+                For j As Integer = 0 To ch_Teki1_1_BW_V2_Val1_0_0_MAX
 
                     If ch_Teki1_1_BW_V2_Val1_0_0_active(i, j) = 1 Then
 
@@ -312,7 +312,7 @@ Partial Public Class Form1
 
             For i As Integer = 44 To 47
 
-                For j As Integer = 0 To 39
+                For j As Integer = 0 To ch_Teki1_1_BW_V2_Val1_0_0_MAX
 
                     If ch_Teki1_1_BW_V2_Val1_0_0_active(i, j) = 1 Then
 
@@ -333,7 +333,7 @@ Partial Public Class Form1
 
             For i As Integer = 56 To 56
 
-                For j As Integer = 0 To 39
+                For j As Integer = 0 To ch_Teki1_1_BW_V2_Val1_0_0_MAX
 
                     If ch_Teki1_1_BW_V2_Val1_0_0_active(i, j) = 1 Then
 
@@ -363,9 +363,9 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub InitTeki1_1_BW_V2_Val2_0_0()
 
-        For i As Integer = 0 To 64
+        For i As Integer = 0 To ch_Teki1_1_MAX
 
-            For j As Integer = 0 To 39
+            For j As Integer = 0 To ch_Teki1_1_BW_V2_Val2_0_0_MAX
 
                 ' Every entry starts at the same x, 2550 past B270, so all of them begin stacked
                 ' on one point until something moves them.

@@ -15,8 +15,8 @@ Partial Public Class Form1
 
         ' Both loops index every bullet array, so each must be dimensioned at least (64, 39). Only
         ' slots with active = 1 are moved or tested.
-        For i = 0 To 64
-            For j = 0 To 39 '40Hz1回動き
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_BW_V2_Val1_0_0_MAX '40Hz1回動き
                 If ch_Teki1_1_BW_V2_Val1_0_0_active(i, j) = 1 Then
 
                     ' m_Back_No picks which rows bend, and each listed row takes one tick of its

@@ -160,8 +160,8 @@ Partial Public Class Form1
     End Sub
     Private Sub MoveTeki1_1_BW_V2_Val2_0_0()
         ' These bounds assume every per-bullet array holds at least 65 enemies by 40 slots.
-        For i As Integer = 0 To 64
-            For j As Integer = 0 To 39
+        For i As Integer = 0 To ch_Teki1_1_MAX
+            For j As Integer = 0 To ch_Teki1_1_BW_V2_Val2_0_0_MAX
                 If Me.ch_Teki1_1_BW_V2_Val2_0_0_active(i, j) = 1 Then
                     If m_Back_No = 2 Then
                         If i = 56 Then

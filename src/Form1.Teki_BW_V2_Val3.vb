@@ -19,7 +19,7 @@ Partial Public Class Form1
 
         If m_Back_No = 2 Then
             For i = 56 To 56
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_BW_V2_Val2_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val2_0_0_active(i, j) = 1 Then
                         ro = New Drawing2D.Matrix
                         ' The angle is rounded to whole degrees by CInt. It turns about the
@@ -42,7 +42,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
 
             For i = 32 To 35
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_BW_V2_Val2_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val2_0_0_active(i, j) = 1 Then
                         ro = New Drawing2D.Matrix
                         ro.RotateAt(CInt(ch_Teki1_1_BW_V2_Val2_0_0_dr(i, j) * 180 / Math.PI - 90), New Point(CInt(ch_Teki1_1_BW_V2_Val2_0_0_x(i, j)), CInt(ch_Teki1_1_BW_V2_Val2_0_0_y(i, j))))
@@ -57,7 +57,7 @@ Partial Public Class Form1
 
 
             For i = 56 To 56
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_BW_V2_Val2_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val2_0_0_active(i, j) = 1 Then
                         ro = New Drawing2D.Matrix
                         ro.RotateAt(CInt(ch_Teki1_1_BW_V2_Val2_0_0_dr(i, j) * 180 / Math.PI - 90), New Point(CInt(ch_Teki1_1_BW_V2_Val2_0_0_x(i, j)), CInt(ch_Teki1_1_BW_V2_Val2_0_0_y(i, j))))
@@ -74,7 +74,7 @@ Partial Public Class Form1
 
         If m_Back_No = 5 Then
             For i = 13 To 15
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_BW_V2_Val2_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val2_0_0_active(i, j) = 1 Then
                         ro = New Drawing2D.Matrix
                         ro.RotateAt(CInt(ch_Teki1_1_BW_V2_Val2_0_0_dr(i, j) * 180 / Math.PI - 90), New Point(CInt(ch_Teki1_1_BW_V2_Val2_0_0_x(i, j)), CInt(ch_Teki1_1_BW_V2_Val2_0_0_y(i, j))))
@@ -88,7 +88,7 @@ Partial Public Class Form1
             Next
 
             For i = 26 To 29
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_BW_V2_Val2_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val2_0_0_active(i, j) = 1 Then
                         ro = New Drawing2D.Matrix
                         ro.RotateAt(CInt(ch_Teki1_1_BW_V2_Val2_0_0_dr(i, j) * 180 / Math.PI - 90), New Point(CInt(ch_Teki1_1_BW_V2_Val2_0_0_x(i, j)), CInt(ch_Teki1_1_BW_V2_Val2_0_0_y(i, j))))
@@ -102,7 +102,7 @@ Partial Public Class Form1
             Next
 
             For i = 56 To 56
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_BW_V2_Val2_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val2_0_0_active(i, j) = 1 Then
                         ro = New Drawing2D.Matrix
                         ro.RotateAt(CInt(ch_Teki1_1_BW_V2_Val2_0_0_dr(i, j) * 180 / Math.PI - 90), New Point(CInt(ch_Teki1_1_BW_V2_Val2_0_0_x(i, j)), CInt(ch_Teki1_1_BW_V2_Val2_0_0_y(i, j))))
@@ -127,8 +127,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub InitTeki1_1_BW_V2_Val3_0_0()
         Dim Kazu0, Kazu1 As Integer
-        For Kazu0 = 0 To 64
-            For Kazu1 = 0 To 39
+        For Kazu0 = 0 To ch_Teki1_1_MAX
+            For Kazu1 = 0 To ch_Teki1_1_BW_V2_Val3_0_0_MAX
                 ' Inactive bullets are parked at this fixed point until a put moves them next to
                 ' their enemy.
                 ch_Teki1_1_BW_V2_Val3_0_0_x(Kazu0, Kazu1) = B270 + 2550

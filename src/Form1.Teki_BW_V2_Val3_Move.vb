@@ -13,8 +13,8 @@ Partial Public Class Form1
         Dim de As Integer
         Dim dx As Integer
         ' The loop bounds must stay within the array sizes, or the index goes out of range.
-        For dx = 0 To 64
-            For de = 0 To 39
+        For dx = 0 To ch_Teki1_1_MAX
+            For de = 0 To ch_Teki1_1_BW_V2_Val3_0_0_MAX
                 If 1 = ch_Teki1_1_BW_V2_Val3_0_0_active(dx, de) Then
                     '白黒中ボス02
                     If m_Back_No = 2 Then
@@ -178,7 +178,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
             '白黒中ボス04弾道
             For dx = 56 To 56
-                For de = 0 To 39
+                For de = 0 To ch_Teki1_1_BW_V2_Val3_0_0_MAX
                     If 1 = ch_Teki1_1_BW_V2_Val3_0_0_active(dx, de) Then
                         trans = New System.Drawing.Drawing2D.Matrix
                         ' The sprite art points down the image, so 90 deg is subtracted: a bullet
@@ -209,7 +209,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             '白黒中ボス02弾道
             For dx = 32 To 35
-                For de = 0 To 39
+                For de = 0 To ch_Teki1_1_BW_V2_Val3_0_0_MAX
                     If 1 = ch_Teki1_1_BW_V2_Val3_0_0_active(dx, de) Then
                         trans = New System.Drawing.Drawing2D.Matrix
                         trans.RotateAt(CInt(-90.0# + ch_Teki1_1_BW_V2_Val3_0_0_dr(dx, de) * 180.0# / Math.PI),
@@ -233,7 +233,7 @@ Partial Public Class Form1
             Next
             '白黒中ボス04弾道
             For dx = 56 To 56
-                For de = 0 To 39
+                For de = 0 To ch_Teki1_1_BW_V2_Val3_0_0_MAX
                     If 1 = ch_Teki1_1_BW_V2_Val3_0_0_active(dx, de) Then
                         trans = New System.Drawing.Drawing2D.Matrix
                         trans.RotateAt(CInt(-90.0# + ch_Teki1_1_BW_V2_Val3_0_0_dr(dx, de) * 180.0# / Math.PI),
@@ -257,7 +257,7 @@ Partial Public Class Form1
         If m_Back_No = 5 Then
             '白黒中ボス02弾道
             For dx = 13 To 15
-                For de = 0 To 39
+                For de = 0 To ch_Teki1_1_BW_V2_Val3_0_0_MAX
                     If 1 = ch_Teki1_1_BW_V2_Val3_0_0_active(dx, de) Then
                         trans = New System.Drawing.Drawing2D.Matrix
                         trans.RotateAt(CInt(-90.0# + ch_Teki1_1_BW_V2_Val3_0_0_dr(dx, de) * 180.0# / Math.PI),
@@ -280,7 +280,7 @@ Partial Public Class Form1
             Next
             '白黒中ボス04弾道
             For dx = 56 To 56
-                For de = 0 To 39
+                For de = 0 To ch_Teki1_1_BW_V2_Val3_0_0_MAX
                     If 1 = ch_Teki1_1_BW_V2_Val3_0_0_active(dx, de) Then
                         trans = New System.Drawing.Drawing2D.Matrix
                         trans.RotateAt(CInt(-90.0# + ch_Teki1_1_BW_V2_Val3_0_0_dr(dx, de) * 180.0# / Math.PI),

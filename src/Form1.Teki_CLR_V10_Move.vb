@@ -15,7 +15,7 @@ Partial Public Class Form1
     Private Sub MoveTeki1_1_CLR_V10_Val0_0_0()
         ' The row range 0 to 64 is fixed here, so the arrays need a first dimension of at least 65
         ' and a second of at least MAX + 1 (200), or the loop throws IndexOutOfRangeException.
-        For Num As Integer = 0 To 64
+        For Num As Integer = 0 To ch_Teki1_1_MAX
             For Num1 As Integer = 0 To ch_Teki1_1_CLR_V10_Val0_0_0_MAX
                 If ch_Teki1_1_CLR_V10_Val0_0_0_active(Num, Num1) = 1 Then
                     ' Only these rows steer: row 56 on stages 1 to 4, plus rows 43 to 46 on stage
@@ -329,7 +329,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub InitTeki1_1_C_V7_Val0_0_0()
 
-        For Num As Integer = 0 To 64
+        For Num As Integer = 0 To ch_Teki1_1_MAX
             For Num1 As Integer = 0 To ch_Teki1_1_C_V7_Val0_0_0_MAX
                 ch_Teki1_1_C_V7_Val0_0_0_x(Num, Num1) = B270 + 2550
                 ch_Teki1_1_C_V7_Val0_0_0_y(Num, Num1) = (B480 - 10) / 2

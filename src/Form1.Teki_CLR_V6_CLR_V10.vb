@@ -41,8 +41,8 @@ Partial Public Class Form1
     '--------------------------------------------------------------------------------------------
     Private Sub MoveTeki1_1_CLR_V6_Val0_0_0()
         Dim i, j As Integer
-        For i = 0 To 64
-            For j = 0 To 119
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_CLR_V6_Val0_0_0_MAX
                 If ch_Teki1_1_CLR_V6_Val0_0_0_active(i, j) = 1 Then
                     If (m_Back_No = 2 And i = 56) Or (m_Back_No = 3 And i = 56) Or (m_Back_No = 4 And ((i >= 28 And i <= 31) Or (i = 56))) Then
                         ' drt counts steering ticks and only advances for the emitters this stage
@@ -154,7 +154,7 @@ Partial Public Class Form1
         Dim i, j As Integer
         If m_Back_No = 2 Then
             For i = 56 To 56
-                For j = 0 To 119
+                For j = 0 To ch_Teki1_1_CLR_V6_Val0_0_0_MAX
                     If ch_Teki1_1_CLR_V6_Val0_0_0_active(i, j) = 1 Then
                         ' Bullets with a nonzero bonbon are skipped here but are still moved and
                         ' hit-tested by Move.
@@ -178,7 +178,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 3 Then
             For i = 56 To 56
-                For j = 0 To 119
+                For j = 0 To ch_Teki1_1_CLR_V6_Val0_0_0_MAX
                     If ch_Teki1_1_CLR_V6_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_CLR_V6_Val0_0_0_bonbon(i, j) = 0 Then
                             Dim mat As New System.Drawing.Drawing2D.Matrix()
@@ -197,7 +197,7 @@ Partial Public Class Form1
             ' Stage 4 draws emitters 28 to 31 with their own 22 by 48 sprite and draws emitter 56
             ' below with the stage 3 boss sprite.
             For i = 28 To 31
-                For j = 0 To 119
+                For j = 0 To ch_Teki1_1_CLR_V6_Val0_0_0_MAX
                     If ch_Teki1_1_CLR_V6_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_CLR_V6_Val0_0_0_bonbon(i, j) = 0 Then
                             Dim mat As New System.Drawing.Drawing2D.Matrix()
@@ -212,7 +212,7 @@ Partial Public Class Form1
                 Next
             Next
             For i = 56 To 56
-                For j = 0 To 119
+                For j = 0 To ch_Teki1_1_CLR_V6_Val0_0_0_MAX
                     If ch_Teki1_1_CLR_V6_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_CLR_V6_Val0_0_0_bonbon(i, j) = 0 Then
                             Dim mat As New System.Drawing.Drawing2D.Matrix()
@@ -231,7 +231,7 @@ Partial Public Class Form1
     '--------------------------------------------------------------------------------------------
     Private Sub InitTeki1_1_CLR_V10_Val0_0_0()
         ' Covers all 65 emitters, each with MAX + 1 slots.
-        For i As Integer = 0 To 64
+        For i As Integer = 0 To ch_Teki1_1_MAX
             For j As Integer = 0 To ch_Teki1_1_CLR_V10_Val0_0_0_MAX
                 ' This rest position matches the one Move gives to bullets leaving the field.
                 ch_Teki1_1_CLR_V10_Val0_0_0_x(i, j) = B270 + 2550

@@ -103,10 +103,10 @@ Partial Public Class Form1
     Private Sub MoveTeki1_1_C_V1_Val0_0_0()
 
         '敵の移動処理
-        For i As Integer = 0 To 64 Step 1
+        For i As Integer = 0 To ch_Teki1_1_MAX Step 1
             ' Move scans all 65 enemy indices whatever the background, and 20 slots per enemy in
             ' these V1 arrays.
-            For j As Integer = 0 To 19 Step 1
+            For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
 
                 ' Parked slots are skipped entirely, so they neither move nor hit.
                 If ch_Teki1_1_C_V1_Val0_0_0_active(i, j) = 1 Then
@@ -170,7 +170,7 @@ Partial Public Class Form1
 
             '敵１-１種類目弾１種類目（独自)
             For i As Integer = 0 To 15 Step 1
-                For j As Integer = 0 To 19 Step 1
+                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
                     If ch_Teki1_1_C_V1_Val0_0_0_active(i, j) = 1 Then
                         ' The sprite is rotated by -90 + dr in degrees, rounded to a whole degree
                         ' by CType. When dr = π/2 (moving down) the angle is 0 and the sprite is
@@ -212,7 +212,7 @@ Partial Public Class Form1
 
             '敵１-１種類目弾２種類目（独自)
             For i As Integer = 28 To 36 Step 1
-                For j As Integer = 0 To 19 Step 1
+                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
                     If ch_Teki1_1_C_V1_Val0_0_0_active(i, j) = 1 Then
                         Dim mt As New Matrix      '回転用ワールド変換行列
                         'テクスチャマッピング用
@@ -248,7 +248,7 @@ Partial Public Class Form1
 
             '敵１-１種類目弾１種類目（独自)
             For i As Integer = 0 To 3 Step 1
-                For j As Integer = 0 To 19 Step 1
+                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
                     If ch_Teki1_1_C_V1_Val0_0_0_active(i, j) = 1 Then
                         Dim mt As New Matrix      '回転用ワールド変換行列
                         'テクスチャマッピング用
@@ -268,7 +268,7 @@ Partial Public Class Form1
             Next
             '敵１-１種類目弾２種類目（独自)
             For i As Integer = 10 To 15 Step 1
-                For j As Integer = 0 To 19 Step 1
+                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
                     If ch_Teki1_1_C_V1_Val0_0_0_active(i, j) = 1 Then
                         Dim mt As New Matrix      '回転用ワールド変換行列
                         'テクスチャマッピング用
@@ -291,7 +291,7 @@ Partial Public Class Form1
             For i As Integer = 56 To 56 Step 1
                 ' The For loop runs only index 56. In each of backgrounds 2 to 5 this index is
                 ' drawn with a different PicBoss image and size.
-                For j As Integer = 0 To 19 Step 1
+                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
                     If ch_Teki1_1_C_V1_Val0_0_0_active(i, j) = 1 Then
                         Dim mt As New Matrix      '回転用ワールド変換行列
                         'テクスチャマッピング用
@@ -317,7 +317,7 @@ Partial Public Class Form1
 
             '敵１-１種類目弾１種類目（独自)
             For i As Integer = 13 To 25 Step 1
-                For j As Integer = 0 To 19 Step 1
+                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
                     If ch_Teki1_1_C_V1_Val0_0_0_active(i, j) = 1 Then
                         Dim mt As New Matrix      '回転用ワールド変換行列
                         'テクスチャマッピング用
@@ -337,7 +337,7 @@ Partial Public Class Form1
             Next
             '敵１-１種類目弾２種類目（独自)
             For i As Integer = 39 To 39 Step 1
-                For j As Integer = 0 To 19 Step 1
+                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
                     If ch_Teki1_1_C_V1_Val0_0_0_active(i, j) = 1 Then
                         Dim mt As New Matrix      '回転用ワールド変換行列
                         'テクスチャマッピング用
@@ -358,7 +358,7 @@ Partial Public Class Form1
 
             '敵１-１種類目弾３種類目（独自)
             For i As Integer = 56 To 56 Step 1
-                For j As Integer = 0 To 19 Step 1
+                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
                     If ch_Teki1_1_C_V1_Val0_0_0_active(i, j) = 1 Then
                         Dim mt As New Matrix      '回転用ワールド変換行列
                         'テクスチャマッピング用
@@ -384,7 +384,7 @@ Partial Public Class Form1
 
             '敵１-１種類目弾１種類目（独自)
             For i As Integer = 0 To 3 Step 1
-                For j As Integer = 0 To 19 Step 1
+                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
                     If ch_Teki1_1_C_V1_Val0_0_0_active(i, j) = 1 Then
                         Dim mt As New Matrix      '回転用ワールド変換行列
                         'テクスチャマッピング用
@@ -404,7 +404,7 @@ Partial Public Class Form1
             Next
             '敵１-１種類目弾２種類目（独自)
             For i As Integer = 16 To 27 Step 1
-                For j As Integer = 0 To 19 Step 1
+                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
                     If ch_Teki1_1_C_V1_Val0_0_0_active(i, j) = 1 Then
                         Dim mt As New Matrix      '回転用ワールド変換行列
                         'テクスチャマッピング用
@@ -425,7 +425,7 @@ Partial Public Class Form1
 
             '敵１-１種類目弾３種類目（独自)
             For i As Integer = 56 To 56 Step 1
-                For j As Integer = 0 To 19 Step 1
+                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
                     If ch_Teki1_1_C_V1_Val0_0_0_active(i, j) = 1 Then
                         Dim mt As New Matrix      '回転用ワールド変換行列
                         'テクスチャマッピング用
@@ -451,7 +451,7 @@ Partial Public Class Form1
 
             '敵１-１種類目弾１種類目（独自)
             For i As Integer = 0 To 3 Step 1
-                For j As Integer = 0 To 19 Step 1
+                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
                     If ch_Teki1_1_C_V1_Val0_0_0_active(i, j) = 1 Then
                         Dim mt As New Matrix      '回転用ワールド変換行列
                         'テクスチャマッピング用
@@ -471,7 +471,7 @@ Partial Public Class Form1
             Next
             '敵１-１種類目弾２種類目（独自)
             For i As Integer = 16 To 25 Step 1
-                For j As Integer = 0 To 19 Step 1
+                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
                     If ch_Teki1_1_C_V1_Val0_0_0_active(i, j) = 1 Then
                         Dim mt As New Matrix      '回転用ワールド変換行列
                         'テクスチャマッピング用
@@ -502,7 +502,7 @@ Partial Public Class Form1
 
             '敵１-１種類目弾３種類目（独自)
             For i As Integer = 56 To 56 Step 1
-                For j As Integer = 0 To 19 Step 1
+                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
                     If ch_Teki1_1_C_V1_Val0_0_0_active(i, j) = 1 Then
                         Dim mt As New Matrix      '回転用ワールド変換行列
                         'テクスチャマッピング用
@@ -529,10 +529,10 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_C_V2_Val0_0_0()
 
         '敵の初期化１
-        For i As Integer = 0 To 64 Step 1
+        For i As Integer = 0 To ch_Teki1_1_MAX Step 1
             ' These are the V2 arrays, which hold 40 slots per enemy. The V1 routines above use
             ' only 20, so this loop does not reset the V1 arrays.
-            For j As Integer = 0 To 39 Step 1
+            For j As Integer = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX Step 1
                 ' These are the same parking values that Move writes when a V1 bullet leaves the
                 ' screen. Active = 0 below keeps the slot out of use until it is set again.
                 ch_Teki1_1_C_V2_Val0_0_0_x(i, j) = B270 + 2550

@@ -22,7 +22,7 @@ Partial Public Class Form1
             ' arrays must therefore reach at least (56, 39), or indexing throws
             ' IndexOutOfRangeException.
             For tx = 34 To 36
-                For ty = 0 To 39
+                For ty = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
                     ' Only a flag of exactly 1 draws. Any other value leaves the slot undrawn.
                     If ch_Teki1_1_C_V2_Val0_0_0_active(tx, ty) = 1 Then
 
@@ -61,7 +61,7 @@ Partial Public Class Form1
             Next
 
             For tx = 43 To 47
-                For ty = 0 To 39
+                For ty = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
                     If ch_Teki1_1_C_V2_Val0_0_0_active(tx, ty) = 1 Then
 
                         mtrx = New System.Drawing.Drawing2D.Matrix
@@ -84,7 +84,7 @@ Partial Public Class Form1
             ' Row 56 holds the boss in every stage. Only the image and its size change from stage
             ' to stage.
             For tx = 56 To 56
-                For ty = 0 To 39
+                For ty = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
                     If ch_Teki1_1_C_V2_Val0_0_0_active(tx, ty) = 1 Then
 
                         mtrx = New System.Drawing.Drawing2D.Matrix
@@ -111,7 +111,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
 
             For tx = 0 To 3
-                For ty = 0 To 39
+                For ty = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
                     If ch_Teki1_1_C_V2_Val0_0_0_active(tx, ty) = 1 Then
 
                         mtrx = New System.Drawing.Drawing2D.Matrix
@@ -132,7 +132,7 @@ Partial Public Class Form1
             Next
 
             For tx = 16 To 19
-                For ty = 0 To 39
+                For ty = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
                     If ch_Teki1_1_C_V2_Val0_0_0_active(tx, ty) = 1 Then
 
                         mtrx = New System.Drawing.Drawing2D.Matrix
@@ -152,7 +152,7 @@ Partial Public Class Form1
             Next
 
             For tx = 28 To 33
-                For ty = 0 To 39
+                For ty = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
                     If ch_Teki1_1_C_V2_Val0_0_0_active(tx, ty) = 1 Then
 
                         mtrx = New System.Drawing.Drawing2D.Matrix
@@ -172,7 +172,7 @@ Partial Public Class Form1
             Next
 
             For tx = 56 To 56
-                For ty = 0 To 39
+                For ty = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
                     If ch_Teki1_1_C_V2_Val0_0_0_active(tx, ty) = 1 Then
 
                         mtrx = New System.Drawing.Drawing2D.Matrix
@@ -197,7 +197,7 @@ Partial Public Class Form1
         If m_Back_No = 3 Then
 
             For tx = 13 To 25
-                For ty = 0 To 39
+                For ty = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
                     If ch_Teki1_1_C_V2_Val0_0_0_active(tx, ty) = 1 Then
 
                         mtrx = New System.Drawing.Drawing2D.Matrix
@@ -218,7 +218,7 @@ Partial Public Class Form1
             Next
 
             For tx = 39 To 39
-                For ty = 0 To 39
+                For ty = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
                     If ch_Teki1_1_C_V2_Val0_0_0_active(tx, ty) = 1 Then
 
                         mtrx = New System.Drawing.Drawing2D.Matrix
@@ -239,7 +239,7 @@ Partial Public Class Form1
             Next
 
             For tx = 56 To 56
-                For ty = 0 To 39
+                For ty = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
                     If ch_Teki1_1_C_V2_Val0_0_0_active(tx, ty) = 1 Then
 
                         mtrx = New System.Drawing.Drawing2D.Matrix
@@ -267,7 +267,7 @@ Partial Public Class Form1
 
 
             For tx = 56 To 56
-                For ty = 0 To 39
+                For ty = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
                     If ch_Teki1_1_C_V2_Val0_0_0_active(tx, ty) = 1 Then
 
                         mtrx = New System.Drawing.Drawing2D.Matrix
@@ -294,7 +294,7 @@ Partial Public Class Form1
         If m_Back_No = 5 Then
 
             For tx = 13 To 15
-                For ty = 0 To 39
+                For ty = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
                     If ch_Teki1_1_C_V2_Val0_0_0_active(tx, ty) = 1 Then
 
                         mtrx = New System.Drawing.Drawing2D.Matrix
@@ -315,7 +315,7 @@ Partial Public Class Form1
             Next
 
             For tx = 56 To 56
-                For ty = 0 To 39
+                For ty = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
                     If ch_Teki1_1_C_V2_Val0_0_0_active(tx, ty) = 1 Then
 
                         mtrx = New System.Drawing.Drawing2D.Matrix
@@ -349,8 +349,8 @@ Partial Public Class Form1
         Dim ty As Integer
         Dim tx As Integer
 
-        For tx = 0 To 64
-            For ty = 0 To 39
+        For tx = 0 To ch_Teki1_1_MAX
+            For ty = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
 
                 ' Every slot starts at the same x, 2550 past B270; with B270 at 270 that is 2820.
                 ch_Teki1_1_C_V2_Val1_0_0_x(tx, ty) = 2550 + B270

@@ -28,10 +28,10 @@ Partial Public Class Form1
     Private Sub MoveTeki1_1_C_V2_Val0_0_0()
         Dim i As Integer, j As Integer
         'シューティングタイプ１：敵の動き２：数本のレーザービームを発射する。
-        For i = 0 To 64
+        For i = 0 To ch_Teki1_1_MAX
             ' j 0 to 19 and 20 to 39 are the two screen halves tested below, so every j falls in
             ' exactly one of them.
-            For j = 0 To 39
+            For j = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
                 '敵が動作中である場合
                 If ch_Teki1_1_C_V2_Val0_0_0_active(i, j) = 1 Then
                     '背景1(密林)：RT

@@ -235,8 +235,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub MoveTeki1_1_C_V2_Val1_0_0()
         Dim Kazu0, Kazu1 As Integer
-        For Kazu0 = 0 To 64
-            For Kazu1 = 0 To 39
+        For Kazu0 = 0 To ch_Teki1_1_MAX
+            For Kazu1 = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                 If ch_Teki1_1_C_V2_Val1_0_0_active(Kazu0, Kazu1) = 1 Then
                     If m_Back_No = 1 Then
                         If (Kazu0 >= 43 And Kazu0 <= 47) Or Kazu0 = 56 Then

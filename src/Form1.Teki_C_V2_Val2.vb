@@ -21,7 +21,7 @@ Partial Public Class Form1
         Dim m As Drawing2D.Matrix
         If m_Back_No = 1 Then
             For i = 43 To 47
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                     If ch_Teki1_1_C_V2_Val1_0_0_active(i, j) = 1 Then
                         m = New Drawing2D.Matrix
                         ' The sprite is drawn unrotated when dr = PI/2, and dr = PI turns it 90
@@ -39,7 +39,7 @@ Partial Public Class Form1
                 Next
             Next
             For i = 56 To 56
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                     If ch_Teki1_1_C_V2_Val1_0_0_active(i, j) = 1 Then
                         m = New Drawing2D.Matrix
                         m.RotateAt(CInt(-90.0# + ch_Teki1_1_C_V2_Val1_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j)), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j))))
@@ -52,7 +52,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 2 Then
             For i = 28 To 33
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                     If ch_Teki1_1_C_V2_Val1_0_0_active(i, j) = 1 Then
                         m = New Drawing2D.Matrix
                         m.RotateAt(CInt(-90.0# + ch_Teki1_1_C_V2_Val1_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j)), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j))))
@@ -63,7 +63,7 @@ Partial Public Class Form1
                 Next
             Next
             For i = 56 To 56
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                     If ch_Teki1_1_C_V2_Val1_0_0_active(i, j) = 1 Then
                         m = New Drawing2D.Matrix
                         m.RotateAt(CInt(-90.0# + ch_Teki1_1_C_V2_Val1_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j)), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j))))
@@ -76,7 +76,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 3 Then
             For i = 20 To 25
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                     If ch_Teki1_1_C_V2_Val1_0_0_active(i, j) = 1 Then
                         m = New Drawing2D.Matrix
                         m.RotateAt(CInt(-90.0# + ch_Teki1_1_C_V2_Val1_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j)), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j))))
@@ -87,7 +87,7 @@ Partial Public Class Form1
                 Next
             Next
             For i = 56 To 56
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                     If ch_Teki1_1_C_V2_Val1_0_0_active(i, j) = 1 Then
                         m = New Drawing2D.Matrix
                         m.RotateAt(CInt(-90.0# + ch_Teki1_1_C_V2_Val1_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j)), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j))))
@@ -101,7 +101,7 @@ Partial Public Class Form1
         ' Stage 4 draws only the boss row.
         If m_Back_No = 4 Then
             For i = 56 To 56
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                     If ch_Teki1_1_C_V2_Val1_0_0_active(i, j) = 1 Then
                         m = New Drawing2D.Matrix
                         m.RotateAt(CInt(-90.0# + ch_Teki1_1_C_V2_Val1_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j)), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j))))
@@ -114,7 +114,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 5 Then
             For i = 13 To 15
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                     If ch_Teki1_1_C_V2_Val1_0_0_active(i, j) = 1 Then
                         m = New Drawing2D.Matrix
                         m.RotateAt(CInt(-90.0# + ch_Teki1_1_C_V2_Val1_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j)), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j))))
@@ -125,7 +125,7 @@ Partial Public Class Form1
                 Next
             Next
             For i = 56 To 56
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                     If ch_Teki1_1_C_V2_Val1_0_0_active(i, j) = 1 Then
                         m = New Drawing2D.Matrix
                         m.RotateAt(CInt(-90.0# + ch_Teki1_1_C_V2_Val1_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_C_V2_Val1_0_0_x(i, j)), CInt(ch_Teki1_1_C_V2_Val1_0_0_y(i, j))))
@@ -144,8 +144,8 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_C_V2_Val2_0_0()
         Dim i As Integer
         Dim j As Integer
-        For i = 0 To 64
-            For j = 0 To 39
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_C_V2_Val2_0_0_MAX
                 ' Every slot starts parked 2550 px beyond B270 with zero speed and inactive. The
                 ' arrays need bounds of at least (64, 39), and cnt at least 64, before this runs.
                 ch_Teki1_1_C_V2_Val2_0_0_x(i, j) = B270 + 2550
@@ -285,8 +285,8 @@ Partial Public Class Form1
     Private Sub MoveTeki1_1_C_V2_Val2_0_0()
         Dim i As Integer
         Dim j As Integer
-        For i = 0 To 64
-            For j = 0 To 39
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_C_V2_Val2_0_0_MAX
                 If ch_Teki1_1_C_V2_Val2_0_0_active(i, j) = 1 Then
                     If m_Back_No = 1 Then
                         If i >= 43 And i <= 47 Then

@@ -143,7 +143,7 @@ Partial Public Class Form1
         Dim Kazu0 As Integer
         Dim Kazu1 As Integer
 
-        For Kazu0 = 0 To 64
+        For Kazu0 = 0 To ch_Teki1_1_MAX
             For Kazu1 = 0 To ch_Teki1_1_C_V7_Val0_0_0_MAX
                 If ch_Teki1_1_C_V7_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
                     ' Angles are in radians with y growing downward, so pi/2 moves straight down.
@@ -223,8 +223,8 @@ Partial Public Class Form1
         Dim Kazu0 As Integer
         Dim Kazu1 As Integer
 
-        For Kazu0 = 0 To 64
-            For Kazu1 = 0 To 39
+        For Kazu0 = 0 To ch_Teki1_1_MAX
+            For Kazu1 = 0 To ch_Teki1_1_GZ_V2_Val0_0_0_MAX
                 ch_Teki1_1_GZ_V2_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
                 ch_Teki1_1_GZ_V2_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
                 ch_Teki1_1_GZ_V2_Val0_0_0_dx(Kazu0, Kazu1) = 0

@@ -10,8 +10,8 @@ Partial Public Class Form1
     Private Sub MoveTeki1_1_GZ_B_V2_Val0_0_0()
         Dim i As Integer
         Dim j As Integer
-        For i = 0 To 64
-            For j = 0 To 39
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_GZ_B_V2_Val0_0_0_MAX
                 If (ch_Teki1_1_GZ_B_V2_Val0_0_0_active(i, j) = 1) Then
                     If (m_Back_No = 1) Then
                         If (i >= 34 And i <= 36) Then
@@ -192,7 +192,7 @@ Partial Public Class Form1
         If (m_Back_No = 1) Then
             i = 34
             Do While i <= 36
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_GZ_B_V2_Val0_0_0_MAX
                     If (ch_Teki1_1_GZ_B_V2_Val0_0_0_active(i, j) = 1) Then
                         Dim myMatrix As New System.Drawing.Drawing2D.Matrix()
                         ' Converts the heading from radians to degrees, and CInt rounds the result
@@ -220,7 +220,7 @@ Partial Public Class Form1
         If (m_Back_No = 2) Then
             i = 18
             Do While i <= 19
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_GZ_B_V2_Val0_0_0_MAX
                     If (ch_Teki1_1_GZ_B_V2_Val0_0_0_active(i, j) = 1) Then
                         Dim myMatrix As New System.Drawing.Drawing2D.Matrix()
                         myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_GZ_B_V2_Val0_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_GZ_B_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_GZ_B_V2_Val0_0_0_y(i, j))))
@@ -237,7 +237,7 @@ Partial Public Class Form1
             Loop
             i = 40
             Do While i <= 42
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_GZ_B_V2_Val0_0_0_MAX
                     If (ch_Teki1_1_GZ_B_V2_Val0_0_0_active(i, j) = 1) Then
                         Dim myMatrix As New System.Drawing.Drawing2D.Matrix()
                         myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_GZ_B_V2_Val0_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_GZ_B_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_GZ_B_V2_Val0_0_0_y(i, j))))
@@ -261,8 +261,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub InitTeki1_1_GZ_B_V2_Val1_0_0()
         Dim i, j As Integer
-        For i = 0 To 64
-            For j = 0 To 39
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_GZ_B_V2_Val1_0_0_MAX
                 ch_Teki1_1_GZ_B_V2_Val1_0_0_x(i, j) = B270 + 2550
                 ch_Teki1_1_GZ_B_V2_Val1_0_0_y(i, j) = (B480 - 10) / 2
                 ch_Teki1_1_GZ_B_V2_Val1_0_0_dx(i, j) = 0

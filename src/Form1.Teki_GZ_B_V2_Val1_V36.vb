@@ -5,8 +5,8 @@ Partial Public Class Form1
 
         Dim i0, i1 As Integer
 
-        For i0 = 0 To 64
-            For i1 = 0 To 39
+        For i0 = 0 To ch_Teki1_1_MAX
+            For i1 = 0 To ch_Teki1_1_GZ_B_V2_Val1_0_0_MAX
                 If ch_Teki1_1_GZ_B_V2_Val1_0_0_active(i0, i1) = 1 Then
 
                     ' Only groups 34–36 on stage 1 and 16–19 on stage 2 are steered here. Every
@@ -104,7 +104,7 @@ Partial Public Class Form1
 
         If m_Back_No = 1 Then
             For i0 = 34 To 36
-                For i1 = 0 To 39
+                For i1 = 0 To ch_Teki1_1_GZ_B_V2_Val1_0_0_MAX
                     If ch_Teki1_1_GZ_B_V2_Val1_0_0_active(i0, i1) = 1 Then
                         Dim mtrxObj As Drawing2D.Matrix = New Drawing2D.Matrix()
                         ' This rotates in whole degrees about the bullet's position. A heading of
@@ -125,7 +125,7 @@ Partial Public Class Form1
 
         If m_Back_No = 2 Then
             For i0 = 16 To 19
-                For i1 = 0 To 39
+                For i1 = 0 To ch_Teki1_1_GZ_B_V2_Val1_0_0_MAX
                     If ch_Teki1_1_GZ_B_V2_Val1_0_0_active(i0, i1) = 1 Then
                         Dim mtrxObj As Drawing2D.Matrix = New Drawing2D.Matrix()
                         mtrxObj.RotateAt(CInt(-90 + ch_Teki1_1_GZ_B_V2_Val1_0_0_dr(i0, i1) * 180 / Math.PI), New Point(ch_Teki1_1_GZ_B_V2_Val1_0_0_x(i0, i1), ch_Teki1_1_GZ_B_V2_Val1_0_0_y(i0, i1)))
@@ -149,8 +149,8 @@ Partial Public Class Form1
 
         Dim i0, i1 As Integer
 
-        For i0 = 0 To 64
-            For i1 = 0 To 35
+        For i0 = 0 To ch_Teki1_1_MAX
+            For i1 = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
                 ch_Teki1_1_V36_Val0_0_0_x(i0, i1) = B270 + 2550
                 ch_Teki1_1_V36_Val0_0_0_y(i0, i1) = (B480 - 10) / 2
 

@@ -18,8 +18,8 @@ Partial Public Class Form1
 	''' </summary>
 	Private Sub MoveTeki1_1_GZ_V2_Val0_0_0()
 		Dim i, j As Integer
-		For i = 0 To 64
-			For j = 0 To 39
+		For i = 0 To ch_Teki1_1_MAX
+			For j = 0 To ch_Teki1_1_GZ_V2_Val0_0_0_MAX
 				If ch_Teki1_1_GZ_V2_Val0_0_0_active(i, j) = 1 Then
 
 					If m_Back_No = 1 Then
@@ -246,7 +246,7 @@ Partial Public Class Form1
 
 		If m_Back_No = 1 Then
 			For i = 34 To 36
-				For j = 0 To 39
+				For j = 0 To ch_Teki1_1_GZ_V2_Val0_0_0_MAX
 					If ch_Teki1_1_GZ_V2_Val0_0_0_active(i, j) = 1 Then
 						myMatrix = New System.Drawing.Drawing2D.Matrix()
 						' The angle is in degrees, -90 plus the heading. A heading of PI*0.5 draws
@@ -267,7 +267,7 @@ Partial Public Class Form1
 				Next
 			Next
 			For i = 43 To 47
-				For j = 0 To 39
+				For j = 0 To ch_Teki1_1_GZ_V2_Val0_0_0_MAX
 					If ch_Teki1_1_GZ_V2_Val0_0_0_active(i, j) = 1 Then
 						myMatrix = New System.Drawing.Drawing2D.Matrix()
 						myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_GZ_V2_Val0_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_GZ_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_GZ_V2_Val0_0_0_y(i, j))))
@@ -286,7 +286,7 @@ Partial Public Class Form1
 
 		If m_Back_No = 2 Then
 			For i = 0 To 7
-				For j = 0 To 39
+				For j = 0 To ch_Teki1_1_GZ_V2_Val0_0_0_MAX
 					If ch_Teki1_1_GZ_V2_Val0_0_0_active(i, j) = 1 Then
 						myMatrix = New System.Drawing.Drawing2D.Matrix()
 						myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_GZ_V2_Val0_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_GZ_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_GZ_V2_Val0_0_0_y(i, j))))
@@ -301,7 +301,7 @@ Partial Public Class Form1
 				Next
 			Next
 			For i = 16 To 19
-				For j = 0 To 39
+				For j = 0 To ch_Teki1_1_GZ_V2_Val0_0_0_MAX
 					If ch_Teki1_1_GZ_V2_Val0_0_0_active(i, j) = 1 Then
 						myMatrix = New System.Drawing.Drawing2D.Matrix()
 						myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_GZ_V2_Val0_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_GZ_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_GZ_V2_Val0_0_0_y(i, j))))
@@ -316,7 +316,7 @@ Partial Public Class Form1
 				Next
 			Next
 			For i = 28 To 33
-				For j = 0 To 39
+				For j = 0 To ch_Teki1_1_GZ_V2_Val0_0_0_MAX
 					If ch_Teki1_1_GZ_V2_Val0_0_0_active(i, j) = 1 Then
 						myMatrix = New System.Drawing.Drawing2D.Matrix()
 						myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_GZ_V2_Val0_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_GZ_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_GZ_V2_Val0_0_0_y(i, j))))
@@ -331,7 +331,7 @@ Partial Public Class Form1
 				Next
 			Next
 			For i = 43 To 46
-				For j = 0 To 39
+				For j = 0 To ch_Teki1_1_GZ_V2_Val0_0_0_MAX
 					If ch_Teki1_1_GZ_V2_Val0_0_0_active(i, j) = 1 Then
 						myMatrix = New System.Drawing.Drawing2D.Matrix()
 						myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_GZ_V2_Val0_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_GZ_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_GZ_V2_Val0_0_0_y(i, j))))
@@ -349,7 +349,7 @@ Partial Public Class Form1
 
 		If m_Back_No = 3 Then
 			For i = 20 To 25
-				For j = 0 To 39
+				For j = 0 To ch_Teki1_1_GZ_V2_Val0_0_0_MAX
 					If ch_Teki1_1_GZ_V2_Val0_0_0_active(i, j) = 1 Then
 						myMatrix = New System.Drawing.Drawing2D.Matrix()
 						myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_GZ_V2_Val0_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_GZ_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_GZ_V2_Val0_0_0_y(i, j))))
@@ -364,7 +364,7 @@ Partial Public Class Form1
 		End If
 		If m_Back_No = 5 Then
 			For i = 48 To 53
-				For j = 0 To 39
+				For j = 0 To ch_Teki1_1_GZ_V2_Val0_0_0_MAX
 					If ch_Teki1_1_GZ_V2_Val0_0_0_active(i, j) = 1 Then
 						myMatrix = New System.Drawing.Drawing2D.Matrix()
 						myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_GZ_V2_Val0_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_GZ_V2_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_GZ_V2_Val0_0_0_y(i, j))))
@@ -388,8 +388,8 @@ Partial Public Class Form1
 	Private Sub InitTeki1_1_GZ_V2_Val1_0_0()
 		Dim i, j As Integer
 
-		For i = 0 To 64
-			For j = 0 To 39
+		For i = 0 To ch_Teki1_1_MAX
+			For j = 0 To ch_Teki1_1_GZ_V2_Val1_0_0_MAX
 				ch_Teki1_1_GZ_V2_Val1_0_0_x(i, j) = B270 + 2550
 				ch_Teki1_1_GZ_V2_Val1_0_0_y(i, j) = (B480 - 10) / 2
 				ch_Teki1_1_GZ_V2_Val1_0_0_dx(i, j) = 0

@@ -179,8 +179,8 @@ Partial Public Class Form1
 		Dim Kazu0 As Integer
 		Dim Kazu1 As Integer
 		' The bullet arrays must cover enemy 0 to 64 and slot 0 to 39.
-		For Kazu0 = 0 To 64
-			For Kazu1 = 0 To 39
+		For Kazu0 = 0 To ch_Teki1_1_MAX
+			For Kazu1 = 0 To ch_Teki1_1_GZ_V2_Val1_0_0_MAX
 				If (ch_Teki1_1_GZ_V2_Val1_0_0_active(Kazu0, Kazu1) = 1) Then
 
 					If (m_Back_No = 1) Then
@@ -374,7 +374,7 @@ Partial Public Class Form1
 			Dim Kazu0 As Integer
 			For Kazu0 = 34 To 36
 				Dim Kazu1 As Integer
-				For Kazu1 = 0 To 39
+				For Kazu1 = 0 To ch_Teki1_1_GZ_V2_Val1_0_0_MAX
 					If (ch_Teki1_1_GZ_V2_Val1_0_0_active(Kazu0, Kazu1) = 1) Then
 						Dim DgrMat As New Matrix()
 						' The angle is the heading in degrees minus 90, converted to whole
@@ -402,7 +402,7 @@ Partial Public Class Form1
 
 			For Kazu0 = 43 To 47
 				Dim Kazu1 As Integer
-				For Kazu1 = 0 To 39
+				For Kazu1 = 0 To ch_Teki1_1_GZ_V2_Val1_0_0_MAX
 					If (ch_Teki1_1_GZ_V2_Val1_0_0_active(Kazu0, Kazu1) = 1) Then
 						Dim DgrMat As New Matrix()
 						DgrMat.RotateAt(CType(-90 + ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) * 180 / PI, Integer), _
@@ -428,7 +428,7 @@ Partial Public Class Form1
 			Dim Kazu0 As Integer
 			For Kazu0 = 16 To 19
 				Dim Kazu1 As Integer
-				For Kazu1 = 0 To 39
+				For Kazu1 = 0 To ch_Teki1_1_GZ_V2_Val1_0_0_MAX
 					If (ch_Teki1_1_GZ_V2_Val1_0_0_active(Kazu0, Kazu1) = 1) Then
 						Dim DgrMat As New Matrix()
 						DgrMat.RotateAt(CType(-90 + ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) * 180 / PI, Integer), _
@@ -453,7 +453,7 @@ Partial Public Class Form1
 
 			For Kazu0 = 43 To 46
 				Dim Kazu1 As Integer
-				For Kazu1 = 0 To 39
+				For Kazu1 = 0 To ch_Teki1_1_GZ_V2_Val1_0_0_MAX
 					If (ch_Teki1_1_GZ_V2_Val1_0_0_active(Kazu0, Kazu1) = 1) Then
 						Dim DgrMat As New Matrix()
 						DgrMat.RotateAt(CType(-90 + ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) * 180 / PI, Integer), _
@@ -481,7 +481,7 @@ Partial Public Class Form1
 			Dim Kazu0 As Integer
 			For Kazu0 = 20 To 25
 				Dim Kazu1 As Integer
-				For Kazu1 = 0 To 39
+				For Kazu1 = 0 To ch_Teki1_1_GZ_V2_Val1_0_0_MAX
 					If (ch_Teki1_1_GZ_V2_Val1_0_0_active(Kazu0, Kazu1) = 1) Then
 						Dim DgrMat As New Matrix()
 						DgrMat.RotateAt(CType(-90 + ch_Teki1_1_GZ_V2_Val1_0_0_dr(Kazu0, Kazu1) * 180 / PI, Integer), _

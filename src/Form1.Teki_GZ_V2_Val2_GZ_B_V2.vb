@@ -26,8 +26,8 @@ Partial Public Class Form1
         Dim i As Integer
         Dim j As Integer
 
-        For j = 0 To 64
-            For i = 0 To 39
+        For j = 0 To ch_Teki1_1_MAX
+            For i = 0 To ch_Teki1_1_GZ_V2_Val2_0_0_MAX
                 ' Parks an idle slot far to the right of the view. Move parks a bullet at this
                 ' same spot when it leaves the screen.
                 ch_Teki1_1_GZ_V2_Val2_0_0_x(j, i) = B270 + 2550
@@ -215,8 +215,8 @@ Partial Public Class Form1
         Dim i As Integer
         Dim j As Integer
 
-        For j = 0 To 64
-            For i = 0 To 39
+        For j = 0 To ch_Teki1_1_MAX
+            For i = 0 To ch_Teki1_1_GZ_V2_Val2_0_0_MAX
                 ' Movement, the exit test and the hit test run for every active slot. Only the
                 ' heading changes are limited to stage 2, enemies 43–46.
                 If ch_Teki1_1_GZ_V2_Val2_0_0_active(j, i) = 1 Then
@@ -307,7 +307,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
 
             For j = 43 To 46
-                For i = 0 To 39
+                For i = 0 To ch_Teki1_1_GZ_V2_Val2_0_0_MAX
                     If ch_Teki1_1_GZ_V2_Val2_0_0_active(j, i) = 1 Then
                         Dim g0 As System.Drawing.Graphics
                         Dim m As New System.Drawing.Drawing2D.Matrix()
@@ -349,8 +349,8 @@ Partial Public Class Form1
         Dim i As Integer
         Dim j As Integer
 
-        For j = 0 To 64
-            For i = 0 To 39
+        For j = 0 To ch_Teki1_1_MAX
+            For i = 0 To ch_Teki1_1_GZ_B_V2_Val0_0_0_MAX
                 ch_Teki1_1_GZ_B_V2_Val0_0_0_x(j, i) = B270 + 2550
                 ch_Teki1_1_GZ_B_V2_Val0_0_0_y(j, i) = (B480 - 10) / 2
                 ch_Teki1_1_GZ_B_V2_Val0_0_0_dx(j, i) = 0

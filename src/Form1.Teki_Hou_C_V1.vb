@@ -183,8 +183,8 @@ Partial Public Class Form1
     ''' indices.
     ''' </summary>
     Private Sub MoveTeki1_1_Hou_C_V1_Val0_0_0()
-        For i As Integer = 0 To 64
-            For j As Integer = 0 To 19
+        For i As Integer = 0 To ch_Teki1_1_MAX
+            For j As Integer = 0 To ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX
                 If ch_Teki1_1_Hou_C_V1_Val0_0_0_active(i, j) = 1 Then
 
                     ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i, j) += ch_Teki1_1_Hou_C_V1_Val0_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_Hou_C_V1_Val0_0_0_dr(i, j))

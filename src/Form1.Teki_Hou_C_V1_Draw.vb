@@ -20,7 +20,7 @@ Partial Public Class Form1
             ' The arrays must hold at least rows 0 to 45 and columns 0 to 19, because stage 3
             ' reads up to row 45.
             For i1 = 16 To 27
-                For j1 = 0 To 19
+                For j1 = 0 To ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX
                     If ch_Teki1_1_Hou_C_V1_Val0_0_0_active(i1, j1) = 1 Then
                         myMatrix = New System.Drawing.Drawing2D.Matrix()
                         ' dr is in radians; subtracting 90 degrees means a dr of PI/2 gives no
@@ -47,7 +47,7 @@ Partial Public Class Form1
             ' This loop runs after the first, so these sprites are drawn over any earlier ones
             ' they overlap.
             For i1 = 37 To 42
-                For j1 = 0 To 19
+                For j1 = 0 To ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX
                     If ch_Teki1_1_Hou_C_V1_Val0_0_0_active(i1, j1) = 1 Then
                         myMatrix = New System.Drawing.Drawing2D.Matrix()
                         myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_Hou_C_V1_Val0_0_0_dr(i1, j1) * 180 / Math.PI), New System.Drawing.Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i1, j1)), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i1, j1))))
@@ -68,7 +68,7 @@ Partial Public Class Form1
             Dim j1 As Integer
 
             For i1 = 20 To 27
-                For j1 = 0 To 19
+                For j1 = 0 To ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX
                     If ch_Teki1_1_Hou_C_V1_Val0_0_0_active(i1, j1) = 1 Then
                         myMatrix = New System.Drawing.Drawing2D.Matrix()
                         myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_Hou_C_V1_Val0_0_0_dr(i1, j1) * 180 / Math.PI), New System.Drawing.Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i1, j1)), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i1, j1))))
@@ -86,7 +86,7 @@ Partial Public Class Form1
 
             ' Rows 34 to 42 reuse the same picture and size as rows 20 to 27.
             For i1 = 34 To 42
-                For j1 = 0 To 19
+                For j1 = 0 To ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX
                     If ch_Teki1_1_Hou_C_V1_Val0_0_0_active(i1, j1) = 1 Then
                         myMatrix = New System.Drawing.Drawing2D.Matrix()
                         myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_Hou_C_V1_Val0_0_0_dr(i1, j1) * 180 / Math.PI), New System.Drawing.Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i1, j1)), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i1, j1))))
@@ -107,7 +107,7 @@ Partial Public Class Form1
             Dim j1 As Integer
 
             For i1 = 0 To 38
-                For j1 = 0 To 19
+                For j1 = 0 To ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX
                     If ch_Teki1_1_Hou_C_V1_Val0_0_0_active(i1, j1) = 1 Then
                         myMatrix = New System.Drawing.Drawing2D.Matrix()
                         myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_Hou_C_V1_Val0_0_0_dr(i1, j1) * 180 / Math.PI), New System.Drawing.Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i1, j1)), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i1, j1))))
@@ -134,7 +134,7 @@ Partial Public Class Form1
 
             ' Row 39 falls in neither loop, so it is never drawn in stage 3.
             For i1 = 40 To 45
-                For j1 = 0 To 19
+                For j1 = 0 To ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX
                     If ch_Teki1_1_Hou_C_V1_Val0_0_0_active(i1, j1) = 1 Then
                         myMatrix = New System.Drawing.Drawing2D.Matrix()
                         myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_Hou_C_V1_Val0_0_0_dr(i1, j1) * 180 / Math.PI), New System.Drawing.Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i1, j1)), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i1, j1))))
@@ -155,7 +155,7 @@ Partial Public Class Form1
             Dim j1 As Integer
 
             For i1 = 4 To 6
-                For j1 = 0 To 19
+                For j1 = 0 To ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX
                     If ch_Teki1_1_Hou_C_V1_Val0_0_0_active(i1, j1) = 1 Then
                         myMatrix = New System.Drawing.Drawing2D.Matrix()
                         myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_Hou_C_V1_Val0_0_0_dr(i1, j1) * 180 / Math.PI), New System.Drawing.Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i1, j1)), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i1, j1))))
@@ -171,7 +171,7 @@ Partial Public Class Form1
 
 
             For i1 = 28 To 31
-                For j1 = 0 To 19
+                For j1 = 0 To ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX
                     If ch_Teki1_1_Hou_C_V1_Val0_0_0_active(i1, j1) = 1 Then
                         myMatrix = New System.Drawing.Drawing2D.Matrix()
                         myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_Hou_C_V1_Val0_0_0_dr(i1, j1) * 180 / Math.PI), New System.Drawing.Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i1, j1)), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i1, j1))))
@@ -192,7 +192,7 @@ Partial Public Class Form1
             Dim j1 As Integer
 
             For i1 = 4 To 12
-                For j1 = 0 To 19
+                For j1 = 0 To ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX
                     If ch_Teki1_1_Hou_C_V1_Val0_0_0_active(i1, j1) = 1 Then
                         myMatrix = New System.Drawing.Drawing2D.Matrix()
                         myMatrix.RotateAt(CInt(-90 + ch_Teki1_1_Hou_C_V1_Val0_0_0_dr(i1, j1) * 180 / Math.PI), New System.Drawing.Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(i1, j1)), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(i1, j1))))
@@ -230,8 +230,8 @@ Partial Public Class Form1
         Dim i1 As Integer
         Dim j1 As Integer
 
-        For i1 = 0 To 64
-            For j1 = 0 To 19
+        For i1 = 0 To ch_Teki1_1_MAX
+            For j1 = 0 To ch_Teki1_1_Hou_L_V1_Val0_0_0_MAX
                 ' Every entry gets the same x, offset 2550 from B270.
                 ch_Teki1_1_Hou_L_V1_Val0_0_0_x(i1, j1) = B270 + 2550
                 ' "/" gives a Double, so a half is kept. B480=480 gives 235, and B480=481 gives

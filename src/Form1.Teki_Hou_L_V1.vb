@@ -263,8 +263,8 @@ Partial Public Class Form1
 
         ' These loop bounds require the first dimension of every shot array to hold at least 65
         ' entries and the second at least 20.
-        For Kazu0 = 0 To 64
-            For Kazu1 = 0 To 19
+        For Kazu0 = 0 To ch_Teki1_1_MAX
+            For Kazu1 = 0 To ch_Teki1_1_Hou_L_V1_Val0_0_0_MAX
                 If ch_Teki1_1_Hou_L_V1_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
                     ch_Teki1_1_Hou_L_V1_Val0_0_0_x(Kazu0, Kazu1) += ch_Teki1_1_Hou_L_V1_Val0_0_0_dx(Kazu0, Kazu1) * System.Math.Cos(ch_Teki1_1_Hou_L_V1_Val0_0_0_dr(Kazu0, Kazu1))
                     ch_Teki1_1_Hou_L_V1_Val0_0_0_y(Kazu0, Kazu1) += ch_Teki1_1_Hou_L_V1_Val0_0_0_dy(Kazu0, Kazu1) * System.Math.Sin(ch_Teki1_1_Hou_L_V1_Val0_0_0_dr(Kazu0, Kazu1))

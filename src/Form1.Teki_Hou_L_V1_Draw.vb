@@ -12,8 +12,8 @@ Partial Public Class Form1
 		Dim i2 As Integer '状態
 
 		' Both bounds are inclusive, so this covers 65 units with 20 slots each.
-		For i1 = 0 To 64
-			For i2 = 0 To 19
+		For i1 = 0 To ch_Teki1_1_MAX
+			For i2 = 0 To ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX
 				' Every slot starts at the same x, offset 2550 from B270, whether or not it is
 				' active.
 				ch_Teki1_1_Hou_R_V1_Val0_0_0_x(i1, i2) = B270 + 2550

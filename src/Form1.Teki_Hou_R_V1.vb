@@ -223,8 +223,8 @@ Partial Public Class Form1
     End Sub
     Private Sub MoveTeki1_1_Hou_R_V1_Val0_0_0()
         ' This moves every active bullet of turrets 0 to 64 once per call.
-        For j As Integer = 0 To 64
-            For i As Integer = 0 To 19
+        For j As Integer = 0 To ch_Teki1_1_MAX
+            For i As Integer = 0 To ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX
                 If ch_Teki1_1_Hou_R_V1_Val0_0_0_active(j, i) = 1 Then
                     ' dx and dy are Integer but are multiplied by Double cos and sin, so the
                     ' positions stay fractional.

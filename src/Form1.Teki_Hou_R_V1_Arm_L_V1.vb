@@ -18,7 +18,7 @@ Partial Public Class Form1
 
         If m_Back_No = 1 Then
             For Kazu0 As Integer = 16 To 19
-                For Kazu1 As Integer = 0 To 19
+                For Kazu1 As Integer = 0 To ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX
                     If ch_Teki1_1_Hou_R_V1_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
 
                         Dim g As Graphics
@@ -40,7 +40,7 @@ Partial Public Class Form1
                 Next Kazu1
             Next Kazu0
             For Kazu0 As Integer = 34 To 36
-                For Kazu1 As Integer = 0 To 19
+                For Kazu1 As Integer = 0 To ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX
                     If ch_Teki1_1_Hou_R_V1_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
 
                         Dim g As Graphics
@@ -57,7 +57,7 @@ Partial Public Class Form1
                 Next Kazu1
             Next Kazu0
             For Kazu0 As Integer = 43 To 47
-                For Kazu1 As Integer = 0 To 19
+                For Kazu1 As Integer = 0 To ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX
                     If ch_Teki1_1_Hou_R_V1_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
 
                         Dim g As Graphics
@@ -78,7 +78,7 @@ Partial Public Class Form1
 
         If m_Back_No = 2 Then
             For Kazu0 As Integer = 40 To 46
-                For Kazu1 As Integer = 0 To 19
+                For Kazu1 As Integer = 0 To ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX
                     If ch_Teki1_1_Hou_R_V1_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
 
                         Dim g As Graphics
@@ -103,7 +103,7 @@ Partial Public Class Form1
 
         If m_Back_No = 3 Then
             For Kazu0 As Integer = 10 To 25
-                For Kazu1 As Integer = 0 To 19
+                For Kazu1 As Integer = 0 To ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX
                     If ch_Teki1_1_Hou_R_V1_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
 
                         Dim g As Graphics
@@ -118,7 +118,7 @@ Partial Public Class Form1
                 Next Kazu1
             Next Kazu0
             For Kazu0 As Integer = 39 To 39
-                For Kazu1 As Integer = 0 To 19
+                For Kazu1 As Integer = 0 To ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX
                     If ch_Teki1_1_Hou_R_V1_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
 
                         Dim g As Graphics
@@ -136,7 +136,7 @@ Partial Public Class Form1
 
         If m_Back_No = 4 Then
             For Kazu0 As Integer = 10 To 15
-                For Kazu1 As Integer = 0 To 19
+                For Kazu1 As Integer = 0 To ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX
                     If ch_Teki1_1_Hou_R_V1_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
 
                         Dim g As Graphics
@@ -151,7 +151,7 @@ Partial Public Class Form1
                 Next Kazu1
             Next Kazu0
             For Kazu0 As Integer = 28 To 31
-                For Kazu1 As Integer = 0 To 19
+                For Kazu1 As Integer = 0 To ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX
                     If ch_Teki1_1_Hou_R_V1_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
 
                         Dim g As Graphics
@@ -169,7 +169,7 @@ Partial Public Class Form1
 
         If m_Back_No = 5 Then
             For Kazu0 As Integer = 26 To 29
-                For Kazu1 As Integer = 0 To 19
+                For Kazu1 As Integer = 0 To ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX
                     If ch_Teki1_1_Hou_R_V1_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
 
                         Dim g As Graphics
@@ -186,7 +186,7 @@ Partial Public Class Form1
                 Next Kazu1
             Next Kazu0
             For Kazu0 As Integer = 40 To 43
-                For Kazu1 As Integer = 0 To 19
+                For Kazu1 As Integer = 0 To ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX
                     If ch_Teki1_1_Hou_R_V1_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
 
                         Dim g As Graphics
@@ -203,7 +203,7 @@ Partial Public Class Form1
                 Next Kazu1
             Next Kazu0
             For Kazu0 As Integer = 44 To 53
-                For Kazu1 As Integer = 0 To 19
+                For Kazu1 As Integer = 0 To ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX
                     If ch_Teki1_1_Hou_R_V1_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
 
                         Dim g As Graphics
@@ -225,7 +225,7 @@ Partial Public Class Form1
                 Next Kazu1
             Next Kazu0
             For Kazu0 As Integer = 55 To 55
-                For Kazu1 As Integer = 0 To 19
+                For Kazu1 As Integer = 0 To ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX
                     If ch_Teki1_1_Hou_R_V1_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
 
                         Dim g As Graphics
@@ -262,8 +262,8 @@ Partial Public Class Form1
         Dim Kazu1 As Integer
         Dim Kazu0 As Integer
 
-        For Kazu0 = 0 To 64
-            For Kazu1 = 0 To 19
+        For Kazu0 = 0 To ch_Teki1_1_MAX
+            For Kazu1 = 0 To ch_Teki1_1_Arm_L_V1_Val0_0_0_MAX
                 ch_Teki1_1_Arm_L_V1_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
                 ch_Teki1_1_Arm_L_V1_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
                 ch_Teki1_1_Arm_L_V1_Val0_0_0_dx(Kazu0, Kazu1) = 0
@@ -368,8 +368,8 @@ Partial Public Class Form1
         Dim Kazu1 As Integer
         Dim Kazu0 As Integer
 
-        For Kazu0 = 0 To 64
-            For Kazu1 = 0 To 19
+        For Kazu0 = 0 To ch_Teki1_1_MAX
+            For Kazu1 = 0 To ch_Teki1_1_Arm_L_V1_Val0_0_0_MAX
                 If ch_Teki1_1_Arm_L_V1_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
                     ch_Teki1_1_Arm_L_V1_Val0_0_0_x(Kazu0, Kazu1) += ch_Teki1_1_Arm_L_V1_Val0_0_0_dx(Kazu0, Kazu1) * Math.Cos(ch_Teki1_1_Arm_L_V1_Val0_0_0_dr(Kazu0, Kazu1))
                     ch_Teki1_1_Arm_L_V1_Val0_0_0_y(Kazu0, Kazu1) += ch_Teki1_1_Arm_L_V1_Val0_0_0_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_Arm_L_V1_Val0_0_0_dr(Kazu0, Kazu1))
@@ -416,7 +416,7 @@ Partial Public Class Form1
 
         If m_Back_No = 5 Then
             For Kazu0 As Integer = 44 To 47
-                For Kazu1 As Integer = 0 To 19
+                For Kazu1 As Integer = 0 To ch_Teki1_1_Arm_L_V1_Val0_0_0_MAX
                     If ch_Teki1_1_Arm_L_V1_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
 
                         Dim g As Graphics

@@ -13,7 +13,7 @@ Partial Public Class Form1
         Dim ma As System.Drawing.Drawing2D.Matrix
 
         For i As Integer = 32 To 39
-            For j As Integer = 0 To 59
+            For j As Integer = 0 To ch_Teki1_1_Setuno_L_V3_Val0_0_0_MAX
                 If ch_Teki1_1_Setuno_L_V3_Val0_0_0_active(i, j) = 1 Then
                     ma = New System.Drawing.Drawing2D.Matrix
                     ' Rotation is the heading in degrees minus 90, rounded by CInt, so a heading
@@ -44,8 +44,8 @@ Partial Public Class Form1
 
         Dim i, j As Integer
 
-        For i = 0 To 64
-            For j = 0 To 59
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_Setuno_R_V3_Val0_0_0_MAX
                 ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(i, j) = B270 + 2550
                 ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(i, j) = (B480 - 10) / 2
                 ch_Teki1_1_Setuno_R_V3_Val0_0_0_dx(i, j) = 0
@@ -181,8 +181,8 @@ Partial Public Class Form1
 
         Dim i, j As Integer
 
-        For i = 0 To 64
-            For j = 0 To 59
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_Setuno_R_V3_Val0_0_0_MAX
                 If ch_Teki1_1_Setuno_R_V3_Val0_0_0_active(i, j) = 1 Then
                     ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(i, j) += ch_Teki1_1_Setuno_R_V3_Val0_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_Setuno_R_V3_Val0_0_0_dr(i, j))
                     ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(i, j) += ch_Teki1_1_Setuno_R_V3_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_Setuno_R_V3_Val0_0_0_dr(i, j))
@@ -224,7 +224,7 @@ Partial Public Class Form1
         Dim ma As System.Drawing.Drawing2D.Matrix
 
         For i As Integer = 32 To 39
-            For j As Integer = 0 To 59
+            For j As Integer = 0 To ch_Teki1_1_Setuno_R_V3_Val0_0_0_MAX
                 If ch_Teki1_1_Setuno_R_V3_Val0_0_0_active(i, j) = 1 Then
                     ma = New System.Drawing.Drawing2D.Matrix
                     ma.RotateAt(CInt(-90 + ch_Teki1_1_Setuno_R_V3_Val0_0_0_dr(i, j) * 180 / Math.PI), New System.Drawing.PointF(CInt(ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(i, j))))
@@ -251,8 +251,8 @@ Partial Public Class Form1
 
         Dim i, j As Integer
 
-        For i = 0 To 64
-            For j = 0 To 119
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_Setuno_L_V6_Val0_0_0_MAX
                 ch_Teki1_1_Setuno_L_V6_Val0_0_0_x(i, j) = B270 + 2550
                 ch_Teki1_1_Setuno_L_V6_Val0_0_0_y(i, j) = (B480 - 10) / 2
                 ch_Teki1_1_Setuno_L_V6_Val0_0_0_dx(i, j) = 0
@@ -381,8 +381,8 @@ Partial Public Class Form1
 
         Dim i, j As Integer
 
-        For i = 0 To 64
-            For j = 0 To 119
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_Setuno_L_V6_Val0_0_0_MAX
                 If ch_Teki1_1_Setuno_L_V6_Val0_0_0_active(i, j) = 1 Then
                     ch_Teki1_1_Setuno_L_V6_Val0_0_0_x(i, j) += ch_Teki1_1_Setuno_L_V6_Val0_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_Setuno_L_V6_Val0_0_0_dr(i, j))
                     ch_Teki1_1_Setuno_L_V6_Val0_0_0_y(i, j) += ch_Teki1_1_Setuno_L_V6_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_Setuno_L_V6_Val0_0_0_dr(i, j))
@@ -420,7 +420,7 @@ Partial Public Class Form1
         Dim ma As System.Drawing.Drawing2D.Matrix
 
         For i As Integer = 13 To 15
-            For j As Integer = 0 To 119
+            For j As Integer = 0 To ch_Teki1_1_Setuno_L_V6_Val0_0_0_MAX
                 If ch_Teki1_1_Setuno_L_V6_Val0_0_0_active(i, j) = 1 Then
                     ma = New System.Drawing.Drawing2D.Matrix
                     ma.RotateAt(CInt(-90 + ch_Teki1_1_Setuno_L_V6_Val0_0_0_dr(i, j) * 180 / Math.PI), New System.Drawing.PointF(CInt(ch_Teki1_1_Setuno_L_V6_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_Setuno_L_V6_Val0_0_0_y(i, j))))
@@ -443,8 +443,8 @@ Partial Public Class Form1
 
         Dim i, j As Integer
 
-        For i = 0 To 64
-            For j = 0 To 119
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_Setuno_R_V6_Val0_0_0_MAX
                 ch_Teki1_1_Setuno_R_V6_Val0_0_0_x(i, j) = B270 + 2550
                 ch_Teki1_1_Setuno_R_V6_Val0_0_0_y(i, j) = (B480 - 10) / 2
                 ch_Teki1_1_Setuno_R_V6_Val0_0_0_dx(i, j) = 0

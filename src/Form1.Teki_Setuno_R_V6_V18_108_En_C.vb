@@ -83,8 +83,8 @@ Partial Public Class Form1
     End Sub
     Private Sub MoveTeki1_1_Setuno_R_V6_Val0_0_0()  '動き
         ' The loops assume arrays of at least 65 by 120.
-        For Kazu0 As Integer = 0 To 64
-            For Kazu1 As Integer = 0 To 119
+        For Kazu0 As Integer = 0 To ch_Teki1_1_MAX
+            For Kazu1 As Integer = 0 To ch_Teki1_1_Setuno_R_V6_Val0_0_0_MAX
                 If ch_Teki1_1_Setuno_R_V6_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
                     ' Speed times the cosine and sine of dr gives a 9-pixel step along the
                     ' heading. At dr = 90° the step is (0, 9).
@@ -122,7 +122,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             ' Only emitters 13–15 on stage 4 are drawn, while Move updates all 65 emitters.
             For Kazu0 As Integer = 13 To 15
-                For Kazu1 As Integer = 0 To 119
+                For Kazu1 As Integer = 0 To ch_Teki1_1_Setuno_R_V6_Val0_0_0_MAX
                     If ch_Teki1_1_Setuno_R_V6_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
                         Dim g As Graphics
                         Dim m As New Matrix
@@ -152,8 +152,8 @@ Partial Public Class Form1
     ''' already be at least that size.
     ''' </summary>
     Private Sub InitTeki1_1_V18_108_En_C_Val0_0_0()  '初期化
-        For Kazu0 As Integer = 0 To 64
-            For Kazu1 As Integer = 0 To 107
+        For Kazu0 As Integer = 0 To ch_Teki1_1_MAX
+            For Kazu1 As Integer = 0 To ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX
                 ch_Teki1_1_V18_108_En_C_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
                 ch_Teki1_1_V18_108_En_C_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
                 ch_Teki1_1_V18_108_En_C_Val0_0_0_dx(Kazu0, Kazu1) = 0
@@ -302,8 +302,8 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub MoveTeki1_1_V18_108_En_C_Val0_0_0()  '動き
-        For Kazu0 As Integer = 0 To 64
-            For Kazu1 As Integer = 0 To 107
+        For Kazu0 As Integer = 0 To ch_Teki1_1_MAX
+            For Kazu1 As Integer = 0 To ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX
                 If ch_Teki1_1_V18_108_En_C_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
                     ch_Teki1_1_V18_108_En_C_Val0_0_0_x(Kazu0, Kazu1) += ch_Teki1_1_V18_108_En_C_Val0_0_0_dx(Kazu0, Kazu1) * Cos(ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(Kazu0, Kazu1))
                     ch_Teki1_1_V18_108_En_C_Val0_0_0_y(Kazu0, Kazu1) += ch_Teki1_1_V18_108_En_C_Val0_0_0_dy(Kazu0, Kazu1) * Sin(ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(Kazu0, Kazu1))

@@ -104,8 +104,8 @@ Partial Public Class Form1
 		Dim Kazu0 As Integer
 		Dim Kazu1 As Integer
 		' Walks all 65 rows, not only the rows that fire, so every active shot moves and can hit.
-		For Kazu0 = 0 To 64
-			For Kazu1 = 0 To 19
+		For Kazu0 = 0 To ch_Teki1_1_MAX
+			For Kazu1 = 0 To ch_Teki1_1_Setuno_L_V1_Val0_0_0_MAX
 				If ch_Teki1_1_Setuno_L_V1_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
 					'3．弾移動　弾の発射先に関しては，以下を基本している。
 					'    キャラ移動力×2＋基本スピード
@@ -164,7 +164,7 @@ Partial Public Class Form1
 			For Kazu0 = 44 To 47
 				' Only rows 44 to 47 are drawn, and only when m_Back_No is 5, matching the rows
 				' that fire.
-				For Kazu1 = 0 To 19
+				For Kazu1 = 0 To ch_Teki1_1_Setuno_L_V1_Val0_0_0_MAX
 					If ch_Teki1_1_Setuno_L_V1_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
 						'キャラの回転
 						Dim bmp__1 As Graphics
@@ -201,8 +201,8 @@ Partial Public Class Form1
 		Dim Kazu0 As Integer
 		' Clears 65 rows of 20 slots, the same ranges Move and Draw walk.
 		Dim Kazu1 As Integer
-		For Kazu0 = 0 To 64
-			For Kazu1 = 0 To 19
+		For Kazu0 = 0 To ch_Teki1_1_MAX
+			For Kazu1 = 0 To ch_Teki1_1_Setuno_R_V1_Val0_0_0_MAX
 				' These are the same parked values Move writes when a shot leaves the screen.
 				ch_Teki1_1_Setuno_R_V1_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
 				ch_Teki1_1_Setuno_R_V1_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 1 * 10) / 2
@@ -308,8 +308,8 @@ Partial Public Class Form1
 	Private Sub MoveTeki1_1_Setuno_R_V1_Val0_0_0()
 		Dim Kazu0 As Integer
 		Dim Kazu1 As Integer
-		For Kazu0 = 0 To 64
-			For Kazu1 = 0 To 19
+		For Kazu0 = 0 To ch_Teki1_1_MAX
+			For Kazu1 = 0 To ch_Teki1_1_Setuno_R_V1_Val0_0_0_MAX
 				If ch_Teki1_1_Setuno_R_V1_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
 					'3．弾移動
 					'   弾の発射先に関しては，以下を基本している。
@@ -355,7 +355,7 @@ Partial Public Class Form1
 			'12．アニメーション移動　マルチアニメ時は特に：ダメージ抽出用初期設定を若干上回り　Kazu0 領域内でアニメを動かす。	
 			'  初期位置は＜【※】Teki1_1_Setuno_R_V1_Val0_0_0_MAX; Teki1_1_Setuno_R_V1_Val0_0_0_MIN＞に設定
 			For Kazu0 = 44 To 47
-				For Kazu1 = 0 To 19
+				For Kazu1 = 0 To ch_Teki1_1_Setuno_R_V1_Val0_0_0_MAX
 					If ch_Teki1_1_Setuno_R_V1_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
 						'キャラの回転
 						Dim bmp__1 As Graphics
@@ -384,9 +384,9 @@ Partial Public Class Form1
 		'３．弾ｘｙ移動量　　お邪魔している站倒　ＹのＹ成分
 		Dim Kazu0 As Integer
 		Dim Kazu1 As Integer
-		For Kazu0 = 0 To 64
+		For Kazu0 = 0 To ch_Teki1_1_MAX
 			' There are 60 slots per row, forming three fans of 20.
-			For Kazu1 = 0 To 59
+			For Kazu1 = 0 To ch_Teki1_1_Setuno_L_V3_Val0_0_0_MAX
 				ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
 				ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 1 * 10) / 2
 				ch_Teki1_1_Setuno_L_V3_Val0_0_0_dx(Kazu0, Kazu1) = 0
@@ -519,10 +519,10 @@ Partial Public Class Form1
 	Private Sub MoveTeki1_1_Setuno_L_V3_Val0_0_0()
 		Dim Kazu0 As Integer
 		Dim Kazu1 As Integer
-		For Kazu0 = 0 To 64
+		For Kazu0 = 0 To ch_Teki1_1_MAX
 			' This must match the 60 slots InitTeki1_1_Setuno_L_V3_Val0_0_0 clears. Parking and
 			' the hit test work the same as in the V1 routines.
-			For Kazu1 = 0 To 59
+			For Kazu1 = 0 To ch_Teki1_1_Setuno_L_V3_Val0_0_0_MAX
 				If ch_Teki1_1_Setuno_L_V3_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
 					'3．弾移動　弾の発射先に関しては，以下を基本している。
 					'    キャラ移動力×2＋基本スピード

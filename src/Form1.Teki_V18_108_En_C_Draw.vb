@@ -22,7 +22,7 @@ Partial Public Class Form1
         If m_Back_No = 1 Then
             '敵キャラ１（弾）
             For j As Integer = 4 To 9
-                For i As Integer = 0 To 107
+                For i As Integer = 0 To ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX
                     If ch_Teki1_1_V18_108_En_C_Val0_0_0_active(j, i) = 1 Then
                         ' Each sprite gets a fresh matrix and a fresh Graphics, so one sprite's
                         ' rotation never stacks onto the next.
@@ -47,7 +47,7 @@ Partial Public Class Form1
 
             '敵キャラ１（大砲）
             For j As Integer = 20 To 42
-                For i As Integer = 0 To 107
+                For i As Integer = 0 To ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX
                     If ch_Teki1_1_V18_108_En_C_Val0_0_0_active(j, i) = 1 Then
                         mtrx = New System.Drawing.Drawing2D.Matrix()
                         mtrx.RotateAt(CInt(-90 + (ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(j, i) * 180 / Math.PI)), New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i), ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i)))
@@ -78,7 +78,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
             '敵キャラ１（弾）
             For j As Integer = 0 To 7
-                For i As Integer = 0 To 107
+                For i As Integer = 0 To ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX
                     If ch_Teki1_1_V18_108_En_C_Val0_0_0_active(j, i) = 1 Then
                         mtrx = New System.Drawing.Drawing2D.Matrix()
                         mtrx.RotateAt(CInt(-90 + (ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(j, i) * 180 / Math.PI)), New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i), ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i)))
@@ -92,7 +92,7 @@ Partial Public Class Form1
             Next
             ' Rows 8 and 9 are not drawn in this stage, so slots active there stay invisible.
             For j As Integer = 10 To 15
-                For i As Integer = 0 To 107
+                For i As Integer = 0 To ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX
                     If ch_Teki1_1_V18_108_En_C_Val0_0_0_active(j, i) = 1 Then
                         mtrx = New System.Drawing.Drawing2D.Matrix()
                         mtrx.RotateAt(CInt(-90 + (ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(j, i) * 180 / Math.PI)), New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i), ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i)))
@@ -109,7 +109,7 @@ Partial Public Class Form1
             For j As Integer = 56 To 56
                 ' The boss turret always sits in row 56. Each stage swaps in its own boss image
                 ' and size, and the offsets stay at half width and half height.
-                For i As Integer = 0 To 107
+                For i As Integer = 0 To ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX
                     If ch_Teki1_1_V18_108_En_C_Val0_0_0_active(j, i) = 1 Then
                         mtrx = New System.Drawing.Drawing2D.Matrix()
                         mtrx.RotateAt(CInt(-90 + (ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(j, i) * 180 / Math.PI)), New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i), ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i)))
@@ -128,7 +128,7 @@ Partial Public Class Form1
             '敵キャラ１（弾）
             For j As Integer = 0 To 9
                 ' Stage 3 draws rows 0 to 9, 26 to 45 and 56. Rows 10 to 25 are not drawn here.
-                For i As Integer = 0 To 107
+                For i As Integer = 0 To ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX
                     If ch_Teki1_1_V18_108_En_C_Val0_0_0_active(j, i) = 1 Then
                         mtrx = New System.Drawing.Drawing2D.Matrix()
                         mtrx.RotateAt(CInt(-90 + (ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(j, i) * 180 / Math.PI)), New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i), ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i)))
@@ -143,7 +143,7 @@ Partial Public Class Form1
 
             '敵キャラ１（弾）
             For j As Integer = 26 To 45
-                For i As Integer = 0 To 107
+                For i As Integer = 0 To ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX
                     If ch_Teki1_1_V18_108_En_C_Val0_0_0_active(j, i) = 1 Then
                         mtrx = New System.Drawing.Drawing2D.Matrix()
                         mtrx.RotateAt(CInt(-90 + (ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(j, i) * 180 / Math.PI)), New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i), ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i)))
@@ -170,7 +170,7 @@ Partial Public Class Form1
 
             '敵キャラ１（大砲）
             For j As Integer = 56 To 56
-                For i As Integer = 0 To 107
+                For i As Integer = 0 To ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX
                     If ch_Teki1_1_V18_108_En_C_Val0_0_0_active(j, i) = 1 Then
                         mtrx = New System.Drawing.Drawing2D.Matrix()
                         mtrx.RotateAt(CInt(-90 + (ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(j, i) * 180 / Math.PI)), New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i), ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i)))
@@ -188,7 +188,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             '敵キャラ１（弾）
             For j As Integer = 4 To 12
-                For i As Integer = 0 To 107
+                For i As Integer = 0 To ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX
                     If ch_Teki1_1_V18_108_En_C_Val0_0_0_active(j, i) = 1 Then
                         mtrx = New System.Drawing.Drawing2D.Matrix()
                         mtrx.RotateAt(CInt(-90 + (ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(j, i) * 180 / Math.PI)), New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i), ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i)))
@@ -203,7 +203,7 @@ Partial Public Class Form1
 
             '敵キャラ１（弾）
             For j As Integer = 20 To 27
-                For i As Integer = 0 To 107
+                For i As Integer = 0 To ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX
                     If ch_Teki1_1_V18_108_En_C_Val0_0_0_active(j, i) = 1 Then
                         mtrx = New System.Drawing.Drawing2D.Matrix()
                         mtrx.RotateAt(CInt(-90 + (ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(j, i) * 180 / Math.PI)), New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i), ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i)))
@@ -218,7 +218,7 @@ Partial Public Class Form1
 
             '敵キャラ１（大砲）
             For j As Integer = 56 To 56
-                For i As Integer = 0 To 107
+                For i As Integer = 0 To ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX
                     If ch_Teki1_1_V18_108_En_C_Val0_0_0_active(j, i) = 1 Then
                         mtrx = New System.Drawing.Drawing2D.Matrix()
                         mtrx.RotateAt(CInt(-90 + (ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(j, i) * 180 / Math.PI)), New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i), ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i)))
@@ -236,7 +236,7 @@ Partial Public Class Form1
         If m_Back_No = 5 Then
             '敵キャラ１（弾）
             For j As Integer = 4 To 12
-                For i As Integer = 0 To 107
+                For i As Integer = 0 To ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX
                     If ch_Teki1_1_V18_108_En_C_Val0_0_0_active(j, i) = 1 Then
                         mtrx = New System.Drawing.Drawing2D.Matrix()
                         mtrx.RotateAt(CInt(-90 + (ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(j, i) * 180 / Math.PI)), New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i), ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i)))
@@ -252,7 +252,7 @@ Partial Public Class Form1
             '敵キャラ１（弾）
             For j As Integer = 36 To 55
                 ' In this stage shots fill rows 36 to 55, which runs right up to the boss row.
-                For i As Integer = 0 To 107
+                For i As Integer = 0 To ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX
                     If ch_Teki1_1_V18_108_En_C_Val0_0_0_active(j, i) = 1 Then
                         mtrx = New System.Drawing.Drawing2D.Matrix()
                         mtrx.RotateAt(CInt(-90 + (ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(j, i) * 180 / Math.PI)), New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i), ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i)))
@@ -267,7 +267,7 @@ Partial Public Class Form1
 
             '敵キャラ１（大砲）
             For j As Integer = 56 To 56
-                For i As Integer = 0 To 107
+                For i As Integer = 0 To ch_Teki1_1_V18_108_En_C_Val0_0_0_MAX
                     If ch_Teki1_1_V18_108_En_C_Val0_0_0_active(j, i) = 1 Then
                         mtrx = New System.Drawing.Drawing2D.Matrix()
                         mtrx.RotateAt(CInt(-90 + (ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(j, i) * 180 / Math.PI)), New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(j, i), ch_Teki1_1_V18_108_En_C_Val0_0_0_y(j, i)))
@@ -286,11 +286,11 @@ Partial Public Class Form1
     '敵キャラ（雑魚１）
     Private Sub InitTeki1_1_V18_108_En_L_Val0_0_0()
         '敵キャラ１（雑魚）
-        For j As Integer = 0 To 64
+        For j As Integer = 0 To ch_Teki1_1_MAX
             ' Parks every small enemy. Position is set to a fixed spot, all motion and counters
             ' are cleared, and active is set to 0. This must run before a stage reuses these
             ' arrays, and after B270 and B480 have their values.
-            For i As Integer = 0 To 107
+            For i As Integer = 0 To ch_Teki1_1_V18_108_En_L_Val0_0_0_MAX
                 ' Parked 2550 pixels to the right of B270.
                 ch_Teki1_1_V18_108_En_L_Val0_0_0_x(j, i) = B270 + 2550
                 ' "/" is floating-point division, so an odd result keeps its half. For example,

@@ -143,8 +143,8 @@ Partial Public Class Form1
 		Dim ii As Integer
 		Dim j As Integer
 		' The bounds 64 and 107 require the arrays to be at least 65 by 108.
-		For ii = 0 To 64
-			For j = 0 To 107
+		For ii = 0 To ch_Teki1_1_MAX
+			For j = 0 To ch_Teki1_1_V18_108_En_L_Val0_0_0_MAX
 				If ch_Teki1_1_V18_108_En_L_Val0_0_0_active(ii, j) = 1 Then
 					ch_Teki1_1_V18_108_En_L_Val0_0_0_x(ii, j) = ch_Teki1_1_V18_108_En_L_Val0_0_0_x(ii, j) + ch_Teki1_1_V18_108_En_L_Val0_0_0_dx(ii, j) * Math.Cos(ch_Teki1_1_V18_108_En_L_Val0_0_0_dr(ii, j))
 					ch_Teki1_1_V18_108_En_L_Val0_0_0_y(ii, j) = ch_Teki1_1_V18_108_En_L_Val0_0_0_y(ii, j) + ch_Teki1_1_V18_108_En_L_Val0_0_0_dy(ii, j) * Math.Sin(ch_Teki1_1_V18_108_En_L_Val0_0_0_dr(ii, j))

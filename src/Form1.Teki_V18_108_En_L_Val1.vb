@@ -9,7 +9,7 @@ Partial Public Class Form1
 
         If (m_Back_No = 1) Then
             For j0 As Integer = 56 To 56
-                For j1 As Integer = 0 To 107
+                For j1 As Integer = 0 To ch_Teki1_1_V18_108_En_L_Val0_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_L_Val0_0_0_active(j0, j1) = 1) Then
                         Dim g As Graphics
                         Dim m As New System.Drawing.Drawing2D.Matrix()
@@ -33,7 +33,7 @@ Partial Public Class Form1
 
         If (m_Back_No = 2) Then
             For j0 As Integer = 56 To 56
-                For j1 As Integer = 0 To 107
+                For j1 As Integer = 0 To ch_Teki1_1_V18_108_En_L_Val0_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_L_Val0_0_0_active(j0, j1) = 1) Then
                         Dim g As Graphics
                         Dim m As New System.Drawing.Drawing2D.Matrix()
@@ -50,7 +50,7 @@ Partial Public Class Form1
 
         If (m_Back_No = 3) Then
             For j0 As Integer = 20 To 25
-                For j1 As Integer = 0 To 107
+                For j1 As Integer = 0 To ch_Teki1_1_V18_108_En_L_Val0_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_L_Val0_0_0_active(j0, j1) = 1) Then
                         Dim g As Graphics
                         Dim m As New System.Drawing.Drawing2D.Matrix()
@@ -64,7 +64,7 @@ Partial Public Class Form1
                 Next
             Next
             For j0 As Integer = 39 To 39
-                For j1 As Integer = 0 To 107
+                For j1 As Integer = 0 To ch_Teki1_1_V18_108_En_L_Val0_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_L_Val0_0_0_active(j0, j1) = 1) Then
                         Dim g As Graphics
                         Dim m As New System.Drawing.Drawing2D.Matrix()
@@ -78,7 +78,7 @@ Partial Public Class Form1
                 Next
             Next
             For j0 As Integer = 56 To 56
-                For j1 As Integer = 0 To 107
+                For j1 As Integer = 0 To ch_Teki1_1_V18_108_En_L_Val0_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_L_Val0_0_0_active(j0, j1) = 1) Then
                         Dim g As Graphics
                         Dim m As New System.Drawing.Drawing2D.Matrix()
@@ -95,7 +95,7 @@ Partial Public Class Form1
 
         If (m_Back_No = 4) Then
             For j0 As Integer = 32 To 39
-                For j1 As Integer = 0 To 107
+                For j1 As Integer = 0 To ch_Teki1_1_V18_108_En_L_Val0_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_L_Val0_0_0_active(j0, j1) = 1) Then
                         Dim g As Graphics
                         Dim m As New System.Drawing.Drawing2D.Matrix()
@@ -116,7 +116,7 @@ Partial Public Class Form1
                 Next
             Next
             For j0 As Integer = 56 To 56
-                For j1 As Integer = 0 To 107
+                For j1 As Integer = 0 To ch_Teki1_1_V18_108_En_L_Val0_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_L_Val0_0_0_active(j0, j1) = 1) Then
                         Dim g As Graphics
                         Dim m As New System.Drawing.Drawing2D.Matrix()
@@ -133,7 +133,7 @@ Partial Public Class Form1
 
         If (m_Back_No = 5) Then
             For j0 As Integer = 13 To 15
-                For j1 As Integer = 0 To 107
+                For j1 As Integer = 0 To ch_Teki1_1_V18_108_En_L_Val0_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_L_Val0_0_0_active(j0, j1) = 1) Then
                         Dim g As Graphics
                         Dim m As New System.Drawing.Drawing2D.Matrix()
@@ -147,7 +147,7 @@ Partial Public Class Form1
                 Next
             Next
             For j0 As Integer = 44 To 47
-                For j1 As Integer = 0 To 107
+                For j1 As Integer = 0 To ch_Teki1_1_V18_108_En_L_Val0_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_L_Val0_0_0_active(j0, j1) = 1) Then
                         Dim g As Graphics
                         Dim m As New System.Drawing.Drawing2D.Matrix()
@@ -161,7 +161,7 @@ Partial Public Class Form1
                 Next
             Next
             For j0 As Integer = 56 To 56
-                For j1 As Integer = 0 To 107
+                For j1 As Integer = 0 To ch_Teki1_1_V18_108_En_L_Val0_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_L_Val0_0_0_active(j0, j1) = 1) Then
                         Dim g As Graphics
                         Dim m As New System.Drawing.Drawing2D.Matrix()
@@ -184,8 +184,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub InitTeki1_1_V18_108_En_L_Val1_0_0()
         Dim i0 As Integer, i1 As Integer
-        For i0 = 0 To 64
-            For i1 = 0 To 107
+        For i0 = 0 To ch_Teki1_1_MAX
+            For i1 = 0 To ch_Teki1_1_V18_108_En_L_Val1_0_0_MAX
                 ch_Teki1_1_V18_108_En_L_Val1_0_0_x(i0, i1) = B270 + 2550
                 ch_Teki1_1_V18_108_En_L_Val1_0_0_y(i0, i1) = (B480 - 10) / 2
                 ch_Teki1_1_V18_108_En_L_Val1_0_0_dx(i0, i1) = 0

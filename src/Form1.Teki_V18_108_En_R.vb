@@ -15,8 +15,8 @@ Partial Public Class Form1
     Private Sub MoveTeki1_1_V18_108_En_L_Val1_0_0()
         ' 移動パターンは1のパターン
         Dim Kazu0, Kazu1 As Integer
-        For Kazu0 = 0 To 64
-            For Kazu1 = 0 To 107
+        For Kazu0 = 0 To ch_Teki1_1_MAX
+            For Kazu1 = 0 To ch_Teki1_1_V18_108_En_L_Val1_0_0_MAX
                 If ch_Teki1_1_V18_108_En_L_Val1_0_0_active(Kazu0, Kazu1) = 1 Then
                     ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) += ch_Teki1_1_V18_108_En_L_Val1_0_0_dx(Kazu0, Kazu1) * Math.Cos(ch_Teki1_1_V18_108_En_L_Val1_0_0_dr(Kazu0, Kazu1))
                     ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) += ch_Teki1_1_V18_108_En_L_Val1_0_0_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_V18_108_En_L_Val1_0_0_dr(Kazu0, Kazu1))
@@ -59,7 +59,7 @@ Partial Public Class Form1
 
         If m_Back_No = 3 Then
             Kazu0 = 39
-            For Kazu1 = 0 To 107
+            For Kazu1 = 0 To ch_Teki1_1_V18_108_En_L_Val1_0_0_MAX
                 If ch_Teki1_1_V18_108_En_L_Val1_0_0_active(Kazu0, Kazu1) = 1 Then
                     '// 回転した座標系を作成
                     Dim m As New Drawing2D.Matrix()
@@ -81,7 +81,7 @@ Partial Public Class Form1
 
         If m_Back_No = 4 Then
             Kazu0 = 56
-            For Kazu1 = 0 To 107
+            For Kazu1 = 0 To ch_Teki1_1_V18_108_En_L_Val1_0_0_MAX
                 If ch_Teki1_1_V18_108_En_L_Val1_0_0_active(Kazu0, Kazu1) = 1 Then
                     '// 回転した座標系を作成
                     Dim m As New Drawing2D.Matrix()
@@ -99,7 +99,7 @@ Partial Public Class Form1
 
         If m_Back_No = 5 Then
             For Kazu0 = 13 To 15
-                For Kazu1 = 0 To 107
+                For Kazu1 = 0 To ch_Teki1_1_V18_108_En_L_Val1_0_0_MAX
                     If ch_Teki1_1_V18_108_En_L_Val1_0_0_active(Kazu0, Kazu1) = 1 Then
                         '// 回転した座標系を作成
                         Dim m As New Drawing2D.Matrix()
@@ -115,7 +115,7 @@ Partial Public Class Form1
                 Next
             Next
             For Kazu0 = 44 To 47
-                For Kazu1 = 0 To 107
+                For Kazu1 = 0 To ch_Teki1_1_V18_108_En_L_Val1_0_0_MAX
                     If ch_Teki1_1_V18_108_En_L_Val1_0_0_active(Kazu0, Kazu1) = 1 Then
                         '// 回転した座標系を作成
                         Dim m As New Drawing2D.Matrix()
@@ -131,7 +131,7 @@ Partial Public Class Form1
                 Next
             Next
             Kazu0 = 56
-            For Kazu1 = 0 To 107
+            For Kazu1 = 0 To ch_Teki1_1_V18_108_En_L_Val1_0_0_MAX
                 If ch_Teki1_1_V18_108_En_L_Val1_0_0_active(Kazu0, Kazu1) = 1 Then
                     '// 回転した座標系を作成
                     Dim m As New Drawing2D.Matrix()
@@ -158,8 +158,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub InitTeki1_1_V18_108_En_R_Val0_0_0()
         Dim Kazu0, Kazu1 As Integer
-        For Kazu0 = 0 To 64
-            For Kazu1 = 0 To 107
+        For Kazu0 = 0 To ch_Teki1_1_MAX
+            For Kazu1 = 0 To ch_Teki1_1_V18_108_En_R_Val0_0_0_MAX
                 ch_Teki1_1_V18_108_En_R_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
                 ch_Teki1_1_V18_108_En_R_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
                 ch_Teki1_1_V18_108_En_R_Val0_0_0_dx(Kazu0, Kazu1) = 0
@@ -345,8 +345,8 @@ Partial Public Class Form1
 
     Private Sub MoveTeki1_1_V18_108_En_R_Val0_0_0()
         Dim Kazu0, Kazu1 As Integer
-        For Kazu0 = 0 To 64
-            For Kazu1 = 0 To 107
+        For Kazu0 = 0 To ch_Teki1_1_MAX
+            For Kazu1 = 0 To ch_Teki1_1_V18_108_En_R_Val0_0_0_MAX
                 If ch_Teki1_1_V18_108_En_R_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
                     ' dx and dy scale cos and sin of dr, so with both at 16 each step is 16 long.
                     ' x and y are Double, so fractional steps add up.

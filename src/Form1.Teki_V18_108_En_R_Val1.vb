@@ -13,7 +13,7 @@ Partial Public Class Form1
 
         If (m_Back_No = 1) Then
             For i As Integer = 56 To 56
-                For j As Integer = 0 To 107
+                For j As Integer = 0 To ch_Teki1_1_V18_108_En_R_Val0_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_R_Val0_0_0_active(i, j) = 1) Then
                         RotMatrix = New System.Drawing.Drawing2D.Matrix
                         ' dr is in radians. This converts it to degrees, subtracts 90, and CInt
@@ -41,7 +41,7 @@ Partial Public Class Form1
 
         If (m_Back_No = 2) Then
             For i As Integer = 56 To 56
-                For j As Integer = 0 To 107
+                For j As Integer = 0 To ch_Teki1_1_V18_108_En_R_Val0_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_R_Val0_0_0_active(i, j) = 1) Then
                         RotMatrix = New System.Drawing.Drawing2D.Matrix
                         RotMatrix.RotateAt(CInt(0 * 180 / Math.PI + ch_Teki1_1_V18_108_En_R_Val0_0_0_dr(i, j) * 180 / Math.PI - 90), New System.Drawing.Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j))))
@@ -61,7 +61,7 @@ Partial Public Class Form1
             ' Stage 3 has three bullet groups with different sprites: rows 20 to 25, row 39 and
             ' row 56.
             For i As Integer = 20 To 25
-                For j As Integer = 0 To 107
+                For j As Integer = 0 To ch_Teki1_1_V18_108_En_R_Val0_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_R_Val0_0_0_active(i, j) = 1) Then
                         RotMatrix = New System.Drawing.Drawing2D.Matrix
                         RotMatrix.RotateAt(CInt(0 * 180 / Math.PI + ch_Teki1_1_V18_108_En_R_Val0_0_0_dr(i, j) * 180 / Math.PI - 90), New System.Drawing.Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j))))
@@ -77,7 +77,7 @@ Partial Public Class Form1
             Next i
 
             For i As Integer = 39 To 39
-                For j As Integer = 0 To 107
+                For j As Integer = 0 To ch_Teki1_1_V18_108_En_R_Val0_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_R_Val0_0_0_active(i, j) = 1) Then
                         RotMatrix = New System.Drawing.Drawing2D.Matrix
                         RotMatrix.RotateAt(CInt(0 * 180 / Math.PI + ch_Teki1_1_V18_108_En_R_Val0_0_0_dr(i, j) * 180 / Math.PI - 90), New System.Drawing.Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j))))
@@ -93,7 +93,7 @@ Partial Public Class Form1
             Next i
 
             For i As Integer = 56 To 56
-                For j As Integer = 0 To 107
+                For j As Integer = 0 To ch_Teki1_1_V18_108_En_R_Val0_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_R_Val0_0_0_active(i, j) = 1) Then
                         RotMatrix = New System.Drawing.Drawing2D.Matrix
                         RotMatrix.RotateAt(CInt(0 * 180 / Math.PI + ch_Teki1_1_V18_108_En_R_Val0_0_0_dr(i, j) * 180 / Math.PI - 90), New System.Drawing.Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j))))
@@ -111,7 +111,7 @@ Partial Public Class Form1
 
         If (m_Back_No = 4) Then
             For i As Integer = 32 To 39
-                For j As Integer = 0 To 107
+                For j As Integer = 0 To ch_Teki1_1_V18_108_En_R_Val0_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_R_Val0_0_0_active(i, j) = 1) Then
                         RotMatrix = New System.Drawing.Drawing2D.Matrix
                         RotMatrix.RotateAt(CInt(0 * 180 / Math.PI + ch_Teki1_1_V18_108_En_R_Val0_0_0_dr(i, j) * 180 / Math.PI - 90), New System.Drawing.Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j))))
@@ -131,7 +131,7 @@ Partial Public Class Form1
             Next i
 
             For i As Integer = 56 To 56
-                For j As Integer = 0 To 107
+                For j As Integer = 0 To ch_Teki1_1_V18_108_En_R_Val0_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_R_Val0_0_0_active(i, j) = 1) Then
                         RotMatrix = New System.Drawing.Drawing2D.Matrix
                         RotMatrix.RotateAt(CInt(0 * 180 / Math.PI + ch_Teki1_1_V18_108_En_R_Val0_0_0_dr(i, j) * 180 / Math.PI - 90), New System.Drawing.Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j))))
@@ -149,7 +149,7 @@ Partial Public Class Form1
 
         If (m_Back_No = 5) Then
             For i As Integer = 13 To 15
-                For j As Integer = 0 To 107
+                For j As Integer = 0 To ch_Teki1_1_V18_108_En_R_Val0_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_R_Val0_0_0_active(i, j) = 1) Then
                         RotMatrix = New System.Drawing.Drawing2D.Matrix
                         RotMatrix.RotateAt(CInt(0 * 180 / Math.PI + ch_Teki1_1_V18_108_En_R_Val0_0_0_dr(i, j) * 180 / Math.PI - 90), New System.Drawing.Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j))))
@@ -165,7 +165,7 @@ Partial Public Class Form1
             Next i
 
             For i As Integer = 44 To 47
-                For j As Integer = 0 To 107
+                For j As Integer = 0 To ch_Teki1_1_V18_108_En_R_Val0_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_R_Val0_0_0_active(i, j) = 1) Then
                         RotMatrix = New System.Drawing.Drawing2D.Matrix
                         RotMatrix.RotateAt(CInt(0 * 180 / Math.PI + ch_Teki1_1_V18_108_En_R_Val0_0_0_dr(i, j) * 180 / Math.PI - 90), New System.Drawing.Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j))))
@@ -181,7 +181,7 @@ Partial Public Class Form1
             Next i
 
             For i As Integer = 56 To 56
-                For j As Integer = 0 To 107
+                For j As Integer = 0 To ch_Teki1_1_V18_108_En_R_Val0_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_R_Val0_0_0_active(i, j) = 1) Then
                         RotMatrix = New System.Drawing.Drawing2D.Matrix
                         RotMatrix.RotateAt(CInt(0 * 180 / Math.PI + ch_Teki1_1_V18_108_En_R_Val0_0_0_dr(i, j) * 180 / Math.PI - 90), New System.Drawing.Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j))))
@@ -206,8 +206,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub InitTeki1_1_V18_108_En_R_Val1_0_0()
 
-        For i As Integer = 0 To 64
-            For j As Integer = 0 To 107
+        For i As Integer = 0 To ch_Teki1_1_MAX
+            For j As Integer = 0 To ch_Teki1_1_V18_108_En_R_Val1_0_0_MAX
                 ch_Teki1_1_V18_108_En_R_Val1_0_0_x(i, j) = B270 + 850 * 3
                 ch_Teki1_1_V18_108_En_R_Val1_0_0_y(i, j) = (B480 - 10) / 2
                 ch_Teki1_1_V18_108_En_R_Val1_0_0_dx(i, j) = 0

@@ -28,8 +28,8 @@ Partial Public Class Form1
     Private Sub MoveTeki1_1_V18_108_En_R_Val1_0_0()
         ' Walks rows 0 to 64 and columns 0 to 107, so every array here must be at least that size
         ' or this throws IndexOutOfRangeException.
-        For i As Integer = 0 To 64
-            For j As Integer = 0 To 107
+        For i As Integer = 0 To ch_Teki1_1_MAX
+            For j As Integer = 0 To ch_Teki1_1_V18_108_En_R_Val1_0_0_MAX
                 If (ch_Teki1_1_V18_108_En_R_Val1_0_0_active(i, j) = 1) Then
                     ' dr is in radians and dx, dy scale its cosine and sine separately; e.g. dr =
                     ' π with dx = 6 moves x by -6 per frame.
@@ -81,7 +81,7 @@ Partial Public Class Form1
         Dim D As Graphics
         If (m_Back_No = 3) Then '35面
             For i As Integer = 39 To 39
-                For j As Integer = 0 To 107
+                For j As Integer = 0 To ch_Teki1_1_V18_108_En_R_Val1_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_R_Val1_0_0_active(i, j) = 1) Then
                         Dim X As New System.Drawing.Drawing2D.Matrix
                         ' 90 degrees are taken off the heading, so dr = π/2 draws unrotated and dr
@@ -113,7 +113,7 @@ Partial Public Class Form1
 
         If (m_Back_No = 4) Then 'ボス四面
             For i As Integer = 56 To 56
-                For j As Integer = 0 To 107
+                For j As Integer = 0 To ch_Teki1_1_V18_108_En_R_Val1_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_R_Val1_0_0_active(i, j) = 1) Then
                         Dim X As New System.Drawing.Drawing2D.Matrix
                         X.RotateAt(CInt(-90 + ch_Teki1_1_V18_108_En_R_Val1_0_0_dr(i, j) * 180 / Math.PI),
@@ -138,7 +138,7 @@ Partial Public Class Form1
 
         If (m_Back_No = 5) Then 'ストーン五面
             For i As Integer = 13 To 15
-                For j As Integer = 0 To 107
+                For j As Integer = 0 To ch_Teki1_1_V18_108_En_R_Val1_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_R_Val1_0_0_active(i, j) = 1) Then
                         Dim X As New System.Drawing.Drawing2D.Matrix
                         X.RotateAt(CInt(-90 + ch_Teki1_1_V18_108_En_R_Val1_0_0_dr(i, j) * 180 / Math.PI),
@@ -160,7 +160,7 @@ Partial Public Class Form1
                 Next
             Next
             For i As Integer = 44 To 47
-                For j As Integer = 0 To 107
+                For j As Integer = 0 To ch_Teki1_1_V18_108_En_R_Val1_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_R_Val1_0_0_active(i, j) = 1) Then
                         Dim X As New System.Drawing.Drawing2D.Matrix
                         X.RotateAt(CInt(-90 + ch_Teki1_1_V18_108_En_R_Val1_0_0_dr(i, j) * 180 / Math.PI),
@@ -181,7 +181,7 @@ Partial Public Class Form1
                 Next
             Next
             For i As Integer = 56 To 56
-                For j As Integer = 0 To 107
+                For j As Integer = 0 To ch_Teki1_1_V18_108_En_R_Val1_0_0_MAX
                     If (ch_Teki1_1_V18_108_En_R_Val1_0_0_active(i, j) = 1) Then
                         Dim X As New System.Drawing.Drawing2D.Matrix
                         X.RotateAt(CInt(-90 + ch_Teki1_1_V18_108_En_R_Val1_0_0_dr(i, j) * 180 / Math.PI),
@@ -212,8 +212,8 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_YW_V2_Val0_0_0()
         Dim i As Integer
         Dim j As Integer
-        For i = 0 To 64
-            For j = 0 To 39
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_YW_V2_Val0_0_0_MAX
                 ch_Teki1_1_YW_V2_Val0_0_0_x(i, j) = B270 + 2550
                 ch_Teki1_1_YW_V2_Val0_0_0_y(i, j) = (B480 - 10) / 2
                 ch_Teki1_1_YW_V2_Val0_0_0_dx(i, j) = 0

@@ -27,7 +27,7 @@ Partial Public Class Form1
 
             For ArrCount1 As Integer = 28 To 33
                 ' Slots 0 to 35 are scanned in every row.
-                For ArrCount2 As Integer = 0 To 35
+                For ArrCount2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
 
                     ' The angle is dr in degrees minus 90, rounded by CInt to whole degrees. For
                     ' example, dr = π gives 180 − 90 = 90, and dr = 0.5 gives 28.65 − 90 = −61.35,
@@ -62,7 +62,7 @@ Partial Public Class Form1
 
             ' Rows 43 to 47 use a 14 by 38 sprite, centred with offsets 7 and 19.
             For ArrCount1 As Integer = 43 To 47
-                For ArrCount2 As Integer = 0 To 35
+                For ArrCount2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
 
                     If ch_Teki1_1_V36_Val0_0_0_active(ArrCount1, ArrCount2) = 1 Then
 
@@ -86,7 +86,7 @@ Partial Public Class Form1
             ' Row 56 holds the stage boss. It is drawn last in every stage, so it appears over any
             ' enemy it overlaps.
             For ArrCount1 As Integer = 56 To 56
-                For ArrCount2 As Integer = 0 To 35
+                For ArrCount2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
 
                     If ch_Teki1_1_V36_Val0_0_0_active(ArrCount1, ArrCount2) = 1 Then
 
@@ -115,7 +115,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
 
             For ArrCount1 As Integer = 0 To 3
-                For ArrCount2 As Integer = 0 To 35
+                For ArrCount2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
 
                     If ch_Teki1_1_V36_Val0_0_0_active(ArrCount1, ArrCount2) = 1 Then
 
@@ -137,7 +137,7 @@ Partial Public Class Form1
                 Next
             Next
             For ArrCount1 As Integer = 16 To 19
-                For ArrCount2 As Integer = 0 To 35
+                For ArrCount2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
 
                     If ch_Teki1_1_V36_Val0_0_0_active(ArrCount1, ArrCount2) = 1 Then
 
@@ -161,7 +161,7 @@ Partial Public Class Form1
             ' The same rows drawn in stage 1 get a different image here, so the sprite depends on
             ' both the stage and the row.
             For ArrCount1 As Integer = 28 To 33
-                For ArrCount2 As Integer = 0 To 35
+                For ArrCount2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
 
                     If ch_Teki1_1_V36_Val0_0_0_active(ArrCount1, ArrCount2) = 1 Then
 
@@ -184,7 +184,7 @@ Partial Public Class Form1
             Next
             ' Rows 40 to 42 use a 20 by 50 sprite, centred with offsets 10 and 25.
             For ArrCount1 As Integer = 40 To 42
-                For ArrCount2 As Integer = 0 To 35
+                For ArrCount2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
 
                     If ch_Teki1_1_V36_Val0_0_0_active(ArrCount1, ArrCount2) = 1 Then
 
@@ -207,7 +207,7 @@ Partial Public Class Form1
             Next
 
             For ArrCount1 As Integer = 56 To 56
-                For ArrCount2 As Integer = 0 To 35
+                For ArrCount2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
 
                     If ch_Teki1_1_V36_Val0_0_0_active(ArrCount1, ArrCount2) = 1 Then
 
@@ -236,7 +236,7 @@ Partial Public Class Form1
             ' Rows 0 to 38 share one loop, and the image is chosen by row below. Row 39 is not
             ' drawn in this stage.
             For ArrCount1 As Integer = 0 To 38
-                For ArrCount2 As Integer = 0 To 35
+                For ArrCount2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
 
                     If ch_Teki1_1_V36_Val0_0_0_active(ArrCount1, ArrCount2) = 1 Then
 
@@ -265,7 +265,7 @@ Partial Public Class Form1
 
             ' Rows 40 to 45 use a 20 by 48 sprite, centred with offsets 10 and 24.
             For ArrCount1 As Integer = 40 To 45
-                For ArrCount2 As Integer = 0 To 35
+                For ArrCount2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
 
                     If ch_Teki1_1_V36_Val0_0_0_active(ArrCount1, ArrCount2) = 1 Then
 
@@ -288,7 +288,7 @@ Partial Public Class Form1
             Next
 
             For ArrCount1 As Integer = 56 To 56
-                For ArrCount2 As Integer = 0 To 35
+                For ArrCount2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
 
                     If ch_Teki1_1_V36_Val0_0_0_active(ArrCount1, ArrCount2) = 1 Then
 
@@ -316,7 +316,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
 
             For ArrCount1 As Integer = 0 To 12
-                For ArrCount2 As Integer = 0 To 35
+                For ArrCount2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
 
                     If ch_Teki1_1_V36_Val0_0_0_active(ArrCount1, ArrCount2) = 1 Then
 
@@ -339,7 +339,7 @@ Partial Public Class Form1
             Next
 
             For ArrCount1 As Integer = 16 To 31
-                For ArrCount2 As Integer = 0 To 35
+                For ArrCount2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
 
                     If ch_Teki1_1_V36_Val0_0_0_active(ArrCount1, ArrCount2) = 1 Then
 
@@ -365,7 +365,7 @@ Partial Public Class Form1
             Next
 
             For ArrCount1 As Integer = 56 To 56
-                For ArrCount2 As Integer = 0 To 35
+                For ArrCount2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
 
                     If ch_Teki1_1_V36_Val0_0_0_active(ArrCount1, ArrCount2) = 1 Then
 
@@ -393,7 +393,7 @@ Partial Public Class Form1
 
             ' Stage 5 draws only rows 13 to 19 and the boss.
             For ArrCount1 As Integer = 13 To 19
-                For ArrCount2 As Integer = 0 To 35
+                For ArrCount2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
 
                     If ch_Teki1_1_V36_Val0_0_0_active(ArrCount1, ArrCount2) = 1 Then
 
@@ -420,7 +420,7 @@ Partial Public Class Form1
             Next
 
             For ArrCount1 As Integer = 56 To 56
-                For ArrCount2 As Integer = 0 To 35
+                For ArrCount2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
 
                     If ch_Teki1_1_V36_Val0_0_0_active(ArrCount1, ArrCount2) = 1 Then
 

@@ -19,7 +19,7 @@ Partial Public Class Form1
 			Dim g As Graphics
 			Dim mat As Matrix
 			For ct1 As Integer = 28 To 33
-				For ct2 As Integer = 0 To 35
+				For ct2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 					' Only slots whose active flag is exactly 1 are drawn. Any other value is
 					' skipped.
 					If (ch_Teki1_1_V36_Val0_0_1_active(ct1, ct2) = 1) Then
@@ -47,7 +47,7 @@ Partial Public Class Form1
 				Next ct2
 			Next ct1
 			For ct1 As Integer = 43 To 47
-				For ct2 As Integer = 0 To 35
+				For ct2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 					If (ch_Teki1_1_V36_Val0_0_1_active(ct1, ct2) = 1) Then
 						mat = New Matrix()
 						mat.RotateAt(CInt(-90.0# + ch_Teki1_1_V36_Val0_0_1_dr(ct1, ct2) * 180.0# / Math.PI), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2)), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2))))
@@ -67,7 +67,7 @@ Partial Public Class Form1
 			' Row 56 holds the boss in every stage. Only the image and size chosen for it change
 			' from stage to stage.
 			For ct1 As Integer = 56 To 56
-				For ct2 As Integer = 0 To 35
+				For ct2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 					If (ch_Teki1_1_V36_Val0_0_1_active(ct1, ct2) = 1) Then
 						mat = New Matrix()
 						mat.RotateAt(CInt(-90.0# + ch_Teki1_1_V36_Val0_0_1_dr(ct1, ct2) * 180.0# / Math.PI), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2)), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2))))
@@ -84,7 +84,7 @@ Partial Public Class Form1
 			Dim g As Graphics
 			Dim mat As Matrix
 			For ct1 As Integer = 0 To 3
-				For ct2 As Integer = 0 To 35
+				For ct2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 					If (ch_Teki1_1_V36_Val0_0_1_active(ct1, ct2) = 1) Then
 						mat = New Matrix()
 						mat.RotateAt(CInt(-90.0# + ch_Teki1_1_V36_Val0_0_1_dr(ct1, ct2) * 180.0# / Math.PI), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2)), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2))))
@@ -97,7 +97,7 @@ Partial Public Class Form1
 				Next ct2
 			Next ct1
 			For ct1 As Integer = 16 To 19
-				For ct2 As Integer = 0 To 35
+				For ct2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 					If (ch_Teki1_1_V36_Val0_0_1_active(ct1, ct2) = 1) Then
 						mat = New Matrix()
 						mat.RotateAt(CInt(-90.0# + ch_Teki1_1_V36_Val0_0_1_dr(ct1, ct2) * 180.0# / Math.PI), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2)), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2))))
@@ -110,7 +110,7 @@ Partial Public Class Form1
 				Next ct2
 			Next ct1
 			For ct1 As Integer = 28 To 33
-				For ct2 As Integer = 0 To 35
+				For ct2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 					If (ch_Teki1_1_V36_Val0_0_1_active(ct1, ct2) = 1) Then
 						mat = New Matrix()
 						mat.RotateAt(CInt(-90.0# + ch_Teki1_1_V36_Val0_0_1_dr(ct1, ct2) * 180.0# / Math.PI), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2)), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2))))
@@ -123,7 +123,7 @@ Partial Public Class Form1
 				Next ct2
 			Next ct1
 			For ct1 As Integer = 40 To 42
-				For ct2 As Integer = 0 To 35
+				For ct2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 					If (ch_Teki1_1_V36_Val0_0_1_active(ct1, ct2) = 1) Then
 						mat = New Matrix()
 						mat.RotateAt(CInt(-90.0# + ch_Teki1_1_V36_Val0_0_1_dr(ct1, ct2) * 180.0# / Math.PI), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2)), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2))))
@@ -138,7 +138,7 @@ Partial Public Class Form1
 				Next ct2
 			Next ct1
 			For ct1 As Integer = 56 To 56
-				For ct2 As Integer = 0 To 35
+				For ct2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 					If (ch_Teki1_1_V36_Val0_0_1_active(ct1, ct2) = 1) Then
 						mat = New Matrix()
 						mat.RotateAt(CInt(-90.0# + ch_Teki1_1_V36_Val0_0_1_dr(ct1, ct2) * 180.0# / Math.PI), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2)), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2))))
@@ -155,7 +155,7 @@ Partial Public Class Form1
 			Dim g As Graphics
 			Dim mat As Matrix
 			For ct1 As Integer = 0 To 38
-				For ct2 As Integer = 0 To 35
+				For ct2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 					If (ch_Teki1_1_V36_Val0_0_1_active(ct1, ct2) = 1) Then
 						mat = New Matrix()
 						mat.RotateAt(CInt(-90.0# + ch_Teki1_1_V36_Val0_0_1_dr(ct1, ct2) * 180.0# / Math.PI), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2)), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2))))
@@ -175,7 +175,7 @@ Partial Public Class Form1
 				Next ct2
 			Next ct1
 			For ct1 As Integer = 40 To 45
-				For ct2 As Integer = 0 To 35
+				For ct2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 					If (ch_Teki1_1_V36_Val0_0_1_active(ct1, ct2) = 1) Then
 						mat = New Matrix()
 						mat.RotateAt(CInt(-90.0# + ch_Teki1_1_V36_Val0_0_1_dr(ct1, ct2) * 180.0# / Math.PI), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2)), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2))))
@@ -189,7 +189,7 @@ Partial Public Class Form1
 				Next ct2
 			Next ct1
 			For ct1 As Integer = 56 To 56
-				For ct2 As Integer = 0 To 35
+				For ct2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 					If (ch_Teki1_1_V36_Val0_0_1_active(ct1, ct2) = 1) Then
 						mat = New Matrix()
 						mat.RotateAt(CInt(-90.0# + ch_Teki1_1_V36_Val0_0_1_dr(ct1, ct2) * 180.0# / Math.PI), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2)), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2))))
@@ -206,7 +206,7 @@ Partial Public Class Form1
 			Dim g As Graphics
 			Dim mat As Matrix
 			For ct1 As Integer = 0 To 12
-				For ct2 As Integer = 0 To 35
+				For ct2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 					If (ch_Teki1_1_V36_Val0_0_1_active(ct1, ct2) = 1) Then
 						mat = New Matrix()
 						mat.RotateAt(CInt(-90.0# + ch_Teki1_1_V36_Val0_0_1_dr(ct1, ct2) * 180.0# / Math.PI), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2)), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2))))
@@ -219,7 +219,7 @@ Partial Public Class Form1
 				Next ct2
 			Next ct1
 			For ct1 As Integer = 16 To 31
-				For ct2 As Integer = 0 To 35
+				For ct2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 					If (ch_Teki1_1_V36_Val0_0_1_active(ct1, ct2) = 1) Then
 						mat = New Matrix()
 						mat.RotateAt(CInt(-90.0# + ch_Teki1_1_V36_Val0_0_1_dr(ct1, ct2) * 180.0# / Math.PI), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2)), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2))))
@@ -237,7 +237,7 @@ Partial Public Class Form1
 				Next ct2
 			Next ct1
 			For ct1 As Integer = 56 To 56
-				For ct2 As Integer = 0 To 35
+				For ct2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 					If (ch_Teki1_1_V36_Val0_0_1_active(ct1, ct2) = 1) Then
 						mat = New Matrix()
 						mat.RotateAt(CInt(-90.0# + ch_Teki1_1_V36_Val0_0_1_dr(ct1, ct2) * 180.0# / Math.PI), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2)), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2))))
@@ -254,7 +254,7 @@ Partial Public Class Form1
 			Dim g As Graphics
 			Dim mat As Matrix
 			For ct1 As Integer = 13 To 19
-				For ct2 As Integer = 0 To 35
+				For ct2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 					If (ch_Teki1_1_V36_Val0_0_1_active(ct1, ct2) = 1) Then
 						mat = New Matrix()
 						mat.RotateAt(CInt(-90.0# + ch_Teki1_1_V36_Val0_0_1_dr(ct1, ct2) * 180.0# / Math.PI), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2)), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2))))
@@ -274,7 +274,7 @@ Partial Public Class Form1
 				Next ct2
 			Next ct1
 			For ct1 As Integer = 56 To 56
-				For ct2 As Integer = 0 To 35
+				For ct2 As Integer = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 					If (ch_Teki1_1_V36_Val0_0_1_active(ct1, ct2) = 1) Then
 						mat = New Matrix()
 						mat.RotateAt(CInt(-90.0# + ch_Teki1_1_V36_Val0_0_1_dr(ct1, ct2) * 180.0# / Math.PI), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(ct1, ct2)), CInt(ch_Teki1_1_V36_Val0_0_1_y(ct1, ct2))))
@@ -295,8 +295,8 @@ Partial Public Class Form1
 	''' A table that is still Nothing throws NullReferenceException.
 	''' </summary>
 	Private Sub InitTeki1_1_Hou_C_V1_Val0_0_0()
-		For ct1 As Integer = 0 To 64
-			For ct2 As Integer = 0 To 19
+		For ct1 As Integer = 0 To ch_Teki1_1_MAX
+			For ct2 As Integer = 0 To ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX
 				' Every slot of every row starts at the same point. B270 + 2550 is Integer
 				' addition and overflows if B270 is above Integer.MaxValue - 2550.
 				ch_Teki1_1_Hou_C_V1_Val0_0_0_x(ct1, ct2) = B270 + 2550

@@ -25,8 +25,8 @@ Partial Public Class Form1
 	''' </summary>
 	Private Sub MoveTeki1_1_YW_V2_Val0_0_0()
 		Dim i0, i1 As Integer
-		For i0 = 0 To 64
-			For i1 = 0 To 39
+		For i0 = 0 To ch_Teki1_1_MAX
+			For i1 = 0 To ch_Teki1_1_YW_V2_Val0_0_0_MAX
 				If ch_Teki1_1_YW_V2_Val0_0_0_active(i0, i1) = 1 Then
 					If m_Back_No = 4 Then
 						If 32 <= i0 And i0 <= 35 Then
@@ -185,7 +185,7 @@ Partial Public Class Form1
 		'敵を表示する 
 		If m_Back_No = 4 Then
 			For i0 = 32 To 35
-				For i1 = 0 To 39
+				For i1 = 0 To ch_Teki1_1_YW_V2_Val0_0_0_MAX
 					If ch_Teki1_1_YW_V2_Val0_0_0_active(i0, i1) = 1 Then
 						Dim m As New System.Drawing.Drawing2D.Matrix
 						' Rotation is zero when dr is 90°, so the unrotated source image matches
@@ -209,7 +209,7 @@ Partial Public Class Form1
 		End If
 		If m_Back_No = 5 Then
 			For i0 = 13 To 15
-				For i1 = 0 To 39
+				For i1 = 0 To ch_Teki1_1_YW_V2_Val0_0_0_MAX
 					If ch_Teki1_1_YW_V2_Val0_0_0_active(i0, i1) = 1 Then
 						Dim m As New System.Drawing.Drawing2D.Matrix
 						m.RotateAt(CInt(-90 + ch_Teki1_1_YW_V2_Val0_0_0_dr(i0, i1) * 180 / Pi), New Point(ch_Teki1_1_YW_V2_Val0_0_0_x(i0, i1), ch_Teki1_1_YW_V2_Val0_0_0_y(i0, i1)))
@@ -224,7 +224,7 @@ Partial Public Class Form1
 				
 			Next i0
 			For i0 = 26 To 35
-				For i1 = 0 To 39
+				For i1 = 0 To ch_Teki1_1_YW_V2_Val0_0_0_MAX
 					If ch_Teki1_1_YW_V2_Val0_0_0_active(i0, i1) = 1 Then
 						Dim m As New System.Drawing.Drawing2D.Matrix
 						m.RotateAt(CInt(-90 + ch_Teki1_1_YW_V2_Val0_0_0_dr(i0, i1) * 180 / Pi), New Point(ch_Teki1_1_YW_V2_Val0_0_0_x(i0, i1), ch_Teki1_1_YW_V2_Val0_0_0_y(i0, i1)))
@@ -248,7 +248,7 @@ Partial Public Class Form1
 				
 			Next i0
 			For i0 = 44 To 47
-				For i1 = 0 To 39
+				For i1 = 0 To ch_Teki1_1_YW_V2_Val0_0_0_MAX
 					If ch_Teki1_1_YW_V2_Val0_0_0_active(i0, i1) = 1 Then
 						Dim m As New System.Drawing.Drawing2D.Matrix
 						m.RotateAt(CInt(-90 + ch_Teki1_1_YW_V2_Val0_0_0_dr(i0, i1) * 180 / Pi), New Point(ch_Teki1_1_YW_V2_Val0_0_0_x(i0, i1), ch_Teki1_1_YW_V2_Val0_0_0_y(i0, i1)))
@@ -400,8 +400,8 @@ Partial Public Class Form1
 	''' </summary>
 	Private Sub MoveTeki1_1_YW_V2_Val1_0_0()
 		Dim i0, i1 As Integer
-		For i0 = 0 To 64
-			For i1 = 0 To 39
+		For i0 = 0 To ch_Teki1_1_MAX
+			For i1 = 0 To ch_Teki1_1_YW_V2_Val1_0_0_MAX
 				If ch_Teki1_1_YW_V2_Val1_0_0_active(i0, i1) = 1 Then
 					If m_Back_No = 5 Then
 						If 26 <= i0 And i0 <= 35 Then

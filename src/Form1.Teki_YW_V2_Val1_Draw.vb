@@ -17,7 +17,7 @@ Partial Public Class Form1
 
         ' Only rows 26 to 35 are drawn; other rows are never shown here.
         For n = 26 To 35
-            For n1 = 0 To 39
+            For n1 = 0 To ch_Teki1_1_YW_V2_Val1_0_0_MAX
                 If ch_Teki1_1_YW_V2_Val1_0_0_active(n, n1) = 1 Then
           ' A new matrix for each object keeps rotations from adding up between sprites.
           m = New System.Drawing.Drawing2D.Matrix
@@ -65,8 +65,8 @@ Partial Public Class Form1
     '■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■
     Private Sub InitTeki1_1_BW_V2_Val0_0_0()
         ' Every array must already be sized at least 65 by 40 (cnt at least 65), or this throws.
-        For i = 0 To 64
-            For i1 = 0 To 39
+        For i = 0 To ch_Teki1_1_MAX
+            For i1 = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                 ch_Teki1_1_BW_V2_Val0_0_0_x(i, i1) = B270 + 2550
                 ' Division with / is floating point, so when B480 is 480, y is 235.0.
                 ch_Teki1_1_BW_V2_Val0_0_0_y(i, i1) = (B480 - 10) / 2
