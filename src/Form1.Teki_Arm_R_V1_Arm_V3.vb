@@ -80,7 +80,7 @@ Partial Public Class Form1
         ch_Teki1_1_Arm_R_V1_Val0_0_0_cnt(Kazu0) = ch_Teki1_1_Arm_R_V1_Val0_0_0_cnt(Kazu0) + 1
         If m_Back_No = 5 Then
             If ((Kazu0 >= 44) And (Kazu0 <= 47)) Then
-                For i = 0 To 19
+                For i = 0 To ch_Teki1_1_Arm_R_V1_Val0_0_0_MAX
                     SetPtn5Teki1_1_Arm_R_V1_Val0_0_0(Kazu0, i)
                 Next
                 ' The reset comes after the loop, so the match at 95 (slot 19) still fires before

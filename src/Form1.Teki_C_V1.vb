@@ -27,7 +27,7 @@ Partial Public Class Form1
             If (Kazu0 >= 0 And Kazu0 <= 15) Or (Kazu0 >= 28 And Kazu0 <= 36) Then
                 ' Every one of the 20 bullet slots of this enemy is offered on each call. This is
                 ' the same slot count that Move and Draw scan.
-                For n As Integer = 0 To 19 Step 1
+                For n As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
                     SetPtn5Teki1_1_C_V1_Val0_0_0(Kazu0, n)
                 Next
                 ' The counter was already raised at the top, so listed indices run 1 to 94 and
@@ -45,7 +45,7 @@ Partial Public Class Form1
             ' Index 56 is shared by backgrounds 2 to 5, and each background draws it with its own
             ' PicBoss sprite.
             If (Kazu0 >= 0 And Kazu0 <= 3) Or (Kazu0 >= 10 And Kazu0 <= 15) Or Kazu0 = 56 Then
-                For n As Integer = 0 To 19 Step 1
+                For n As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
                     SetPtn5Teki1_1_C_V1_Val0_0_0(Kazu0, n)
                 Next
                 If ch_Teki1_1_C_V1_Val0_0_0_cnt(Kazu0) >= 95 Then
@@ -59,7 +59,7 @@ Partial Public Class Form1
 
             ' This must match the background 3 ranges in Draw: 13 to 25, 39 and 56.
             If (Kazu0 >= 13 And Kazu0 <= 25) Or Kazu0 = 39 Or Kazu0 = 56 Then
-                For n As Integer = 0 To 19 Step 1
+                For n As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
                     SetPtn5Teki1_1_C_V1_Val0_0_0(Kazu0, n)
                 Next
                 If ch_Teki1_1_C_V1_Val0_0_0_cnt(Kazu0) >= 95 Then
@@ -73,7 +73,7 @@ Partial Public Class Form1
 
             ' This must match the background 4 ranges in Draw: 0 to 3, 16 to 27 and 56.
             If (Kazu0 >= 0 And Kazu0 <= 3) Or (Kazu0 >= 16 And Kazu0 <= 27) Or Kazu0 = 56 Then
-                For n As Integer = 0 To 19 Step 1
+                For n As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
                     SetPtn5Teki1_1_C_V1_Val0_0_0(Kazu0, n)
                 Next
                 If ch_Teki1_1_C_V1_Val0_0_0_cnt(Kazu0) >= 95 Then
@@ -87,7 +87,7 @@ Partial Public Class Form1
 
             ' This must match the background 5 ranges in Draw: 0 to 3, 16 to 25 and 56.
             If (Kazu0 >= 0 And Kazu0 <= 3) Or (Kazu0 >= 16 And Kazu0 <= 25) Or Kazu0 = 56 Then
-                For n As Integer = 0 To 19 Step 1
+                For n As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
                     SetPtn5Teki1_1_C_V1_Val0_0_0(Kazu0, n)
                 Next
                 If ch_Teki1_1_C_V1_Val0_0_0_cnt(Kazu0) >= 95 Then

@@ -126,7 +126,7 @@ Partial Public Class Form1
 
         If m_Back_No = 1 Then
             If (Kazu0 >= 16 And Kazu0 <= 27) Or (Kazu0 >= 37 And Kazu0 <= 42) Then
-                For i As Integer = 0 To 19
+                For i As Integer = 0 To ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX
                     SetPtn5Teki1_1_Hou_C_V1_Val0_0_0(Kazu0, i)
                 Next i
                 ' 20 + 3*25 = 95 = 5*19, so slot 19 spawns on the same call that resets the cycle.
@@ -138,7 +138,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 2 Then
             If (Kazu0 >= 20 And Kazu0 <= 27) Or (Kazu0 >= 34 And Kazu0 <= 42) Then
-                For i As Integer = 0 To 19
+                For i As Integer = 0 To ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX
                     SetPtn5Teki1_1_Hou_C_V1_Val0_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_Hou_C_V1_Val0_0_0_cnt(Kazu0) >= 20 + (3 * 25) Then
@@ -148,7 +148,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 3 Then
             If (Kazu0 >= 0 And Kazu0 <= 38) Or (Kazu0 >= 40 And Kazu0 <= 45) Then
-                For i As Integer = 0 To 19
+                For i As Integer = 0 To ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX
                     SetPtn5Teki1_1_Hou_C_V1_Val0_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_Hou_C_V1_Val0_0_0_cnt(Kazu0) >= 20 + (3 * 25) Then
@@ -158,7 +158,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 4 Then
             If (Kazu0 >= 4 And Kazu0 <= 6) Or (Kazu0 >= 28 And Kazu0 <= 31) Then
-                For i As Integer = 0 To 19
+                For i As Integer = 0 To ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX
                     SetPtn5Teki1_1_Hou_C_V1_Val0_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_Hou_C_V1_Val0_0_0_cnt(Kazu0) >= 20 + (3 * 25) Then
@@ -168,7 +168,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 5 Then
             If (Kazu0 >= 4 And Kazu0 <= 12) Then
-                For i As Integer = 0 To 19
+                For i As Integer = 0 To ch_Teki1_1_Hou_C_V1_Val0_0_0_MAX
                     SetPtn5Teki1_1_Hou_C_V1_Val0_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_Hou_C_V1_Val0_0_0_cnt(Kazu0) >= 20 + (3 * 25) Then

@@ -200,7 +200,7 @@ Partial Public Class Form1
             ' turret that passes here but has no block there is activated with its old position
             ' and angle.
             If (Kazu0 >= 16 And Kazu0 <= 19) Or (Kazu0 >= 34 And Kazu0 <= 36) Or (Kazu0 >= 43 And Kazu0 <= 47) Then
-                For i = 0 To 19
+                For i = 0 To ch_Teki1_1_Hou_L_V1_Val0_0_0_MAX
                     SetPtn5Teki1_1_Hou_L_V1_Val0_0_0(Kazu0, i)
                 Next i
                 ' The reset comes after the pattern loop so that the shot due at 95 still fires.
@@ -212,7 +212,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 2 Then
             If (Kazu0 >= 40 And Kazu0 <= 42) Or (Kazu0 >= 43 And Kazu0 <= 46) Then
-                For i = 0 To 19
+                For i = 0 To ch_Teki1_1_Hou_L_V1_Val0_0_0_MAX
                     SetPtn5Teki1_1_Hou_L_V1_Val0_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_Hou_L_V1_Val0_0_0_cnt(Kazu0) >= 95 Then
@@ -222,7 +222,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 3 Then
             If (Kazu0 >= 10 And Kazu0 <= 25) Or Kazu0 = 39 Then
-                For i = 0 To 19
+                For i = 0 To ch_Teki1_1_Hou_L_V1_Val0_0_0_MAX
                     SetPtn5Teki1_1_Hou_L_V1_Val0_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_Hou_L_V1_Val0_0_0_cnt(Kazu0) >= 95 Then
@@ -232,7 +232,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 4 Then
             If (Kazu0 >= 7 And Kazu0 <= 9) Or (Kazu0 >= 28 And Kazu0 <= 31) Then
-                For i = 0 To 19
+                For i = 0 To ch_Teki1_1_Hou_L_V1_Val0_0_0_MAX
                     SetPtn5Teki1_1_Hou_L_V1_Val0_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_Hou_L_V1_Val0_0_0_cnt(Kazu0) >= 95 Then
@@ -242,7 +242,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 5 Then
             If (Kazu0 >= 26 And Kazu0 <= 29) Or (Kazu0 >= 36 And Kazu0 <= 39) Or (Kazu0 >= 44 And Kazu0 <= 54) Then
-                For i = 0 To 19
+                For i = 0 To ch_Teki1_1_Hou_L_V1_Val0_0_0_MAX
                     SetPtn5Teki1_1_Hou_L_V1_Val0_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_Hou_L_V1_Val0_0_0_cnt(Kazu0) >= 95 Then

@@ -168,7 +168,7 @@ Partial Public Class Form1
             ' stage. Otherwise a bullet is activated without a start point or heading being set
             ' for it.
             If (Kazu0 >= 16 And Kazu0 <= 19) Or (Kazu0 >= 34 And Kazu0 <= 36) Or (Kazu0 >= 43 And Kazu0 <= 47) Then
-                For j As Integer = 0 To 19
+                For j As Integer = 0 To ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX
                     SetPtn5Teki1_1_Hou_R_V1_Val0_0_0(Kazu0, j)
                 Next
                 ' The reset comes after the loop, so slot 19 still fires at 95. The cycle then
@@ -180,7 +180,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 2 Then
             If (Kazu0 >= 40 And Kazu0 <= 42) Or (Kazu0 >= 43 And Kazu0 <= 46) Then
-                For j As Integer = 0 To 19
+                For j As Integer = 0 To ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX
                     SetPtn5Teki1_1_Hou_R_V1_Val0_0_0(Kazu0, j)
                 Next
                 If ch_Teki1_1_Hou_R_V1_Val0_0_0_cnt(Kazu0) >= 95 Then
@@ -190,7 +190,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 3 Then
             If Kazu0 = 39 Or (Kazu0 >= 10 And Kazu0 <= 25) Then
-                For j As Integer = 0 To 19
+                For j As Integer = 0 To ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX
                     SetPtn5Teki1_1_Hou_R_V1_Val0_0_0(Kazu0, j)
                 Next
                 If ch_Teki1_1_Hou_R_V1_Val0_0_0_cnt(Kazu0) >= 95 Then
@@ -200,7 +200,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 4 Then
             If (Kazu0 >= 10 And Kazu0 <= 12) Or (Kazu0 >= 28 And Kazu0 <= 31) Then
-                For j As Integer = 0 To 19
+                For j As Integer = 0 To ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX
                     SetPtn5Teki1_1_Hou_R_V1_Val0_0_0(Kazu0, j)
                 Next
                 If ch_Teki1_1_Hou_R_V1_Val0_0_0_cnt(Kazu0) >= 95 Then
@@ -212,7 +212,7 @@ Partial Public Class Form1
             ' The ranges 44 to 53 here cover two groups in the launch routine: 44 to 47 and 48 to
             ' 53.
             If (Kazu0 >= 26 And Kazu0 <= 29) Or (Kazu0 >= 40 And Kazu0 <= 43) Or (Kazu0 >= 44 And Kazu0 <= 53) Or Kazu0 = 55 Then
-                For j As Integer = 0 To 19
+                For j As Integer = 0 To ch_Teki1_1_Hou_R_V1_Val0_0_0_MAX
                     SetPtn5Teki1_1_Hou_R_V1_Val0_0_0(Kazu0, j)
                 Next
                 If ch_Teki1_1_Hou_R_V1_Val0_0_0_cnt(Kazu0) >= 95 Then

@@ -347,7 +347,7 @@ Partial Public Class Form1
         If m_Back_No = 5 Then
             If Kazu0 >= 44 And Kazu0 <= 47 Then
                 Dim Kazu1 As Integer
-                For Kazu1 = 0 To 19
+                For Kazu1 = 0 To ch_Teki1_1_Arm_L_V1_Val0_0_0_MAX
                     SetPtn5Teki1_1_Arm_L_V1_Val0_0_0(Kazu0, Kazu1)
                 Next Kazu1
                 ' The wrap comes after the patterns have run, so the tick that reaches 95 still

@@ -91,7 +91,7 @@ Partial Public Class Form1
 		If m_Back_No = 5 Then	'Bakuhatuen1_1_0_MAX: Teki1_1_Setuno_L_V1_Val0_0_0: PutTeki1_1_Setuno_L_V1_Val0_0_0: 
 			If Kazu0 >= 44 And Kazu0 <= 47 Then
 				'等間隔で
-				For i = 0 To 19
+				For i = 0 To ch_Teki1_1_Setuno_L_V1_Val0_0_0_MAX
 					'5つ5つ逐次
 					SetPtn5Teki1_1_Setuno_L_V1_Val0_0_0(Kazu0, i)
 				Next
@@ -296,7 +296,7 @@ Partial Public Class Form1
 		If m_Back_No = 5 Then	'V1: Bakuhatuen1_1_0: Teki1_1_Setuno_R_V1_Val0_0_0:
 			If Kazu0 >= 44 And Kazu0 <= 47 Then
 				'等間隔で
-				For i = 0 To 19
+				For i = 0 To ch_Teki1_1_Setuno_R_V1_Val0_0_0_MAX
 					'5つ5つ逐次
 					SetPtn5Teki1_1_Setuno_R_V1_Val0_0_0(Kazu0, i)
 				Next

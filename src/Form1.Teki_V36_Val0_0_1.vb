@@ -44,7 +44,7 @@ Partial Public Class Form1
                 ' The counter must go up before the loop. The first call after a reset makes it 1,
                 ' so bullet 0 waits until tick 2.
                 ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) = ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) + 1
-                For i3 = 0 To 36 - 1
+                For i3 = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
                     Call Put_Ptn_Teki1_1_V36_Val0_0_0(Kazu0, i3)
                 Next i3
                 ' The reset comes after the loop. At 72 bullet 35 (2 + 2*35) still fires, and then
@@ -59,7 +59,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
             If Kazu0 >= 0 And Kazu0 <= 3 Or Kazu0 >= 16 And Kazu0 <= 19 Or Kazu0 >= 28 And Kazu0 <= 33 Or Kazu0 >= 40 And Kazu0 <= 42 Or Kazu0 >= 56 And Kazu0 <= 56 Then
                 ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) = ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) + 1
-                For i2 = 0 To 36 - 1
+                For i2 = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
                     Call Put_Ptn_Teki1_1_V36_Val0_0_0(Kazu0, i2)
                 Next i2
                 If ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) >= 3 * 24 Then
@@ -70,7 +70,7 @@ Partial Public Class Form1
         If m_Back_No = 3 Then
             If Kazu0 >= 0 And Kazu0 <= 38 Or Kazu0 >= 40 And Kazu0 <= 45 Or Kazu0 >= 56 And Kazu0 <= 56 Then
                 ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) = ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) + 1
-                For i0 = 0 To 36 - 1
+                For i0 = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
                     Call Put_Ptn_Teki1_1_V36_Val0_0_0(Kazu0, i0)
                 Next i0
                 If ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) >= 3 * 24 Then
@@ -81,7 +81,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             If Kazu0 >= 0 And Kazu0 <= 12 Or Kazu0 >= 16 And Kazu0 <= 27 Or Kazu0 >= 28 And Kazu0 <= 31 Or Kazu0 >= 56 And Kazu0 <= 56 Then
                 ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) = ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) + 1
-                For i1 = 0 To 36 - 1
+                For i1 = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
                     Call Put_Ptn_Teki1_1_V36_Val0_0_0(Kazu0, i1)
                 Next i1
                 If ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) >= 3 * 24 Then
@@ -92,7 +92,7 @@ Partial Public Class Form1
         If m_Back_No = 5 Then
             If Kazu0 >= 13 And Kazu0 <= 19 Or Kazu0 >= 56 And Kazu0 <= 56 Then
                 ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) = ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) + 1
-                For i4 = 0 To 36 - 1
+                For i4 = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
                     Call Put_Ptn_Teki1_1_V36_Val0_0_0(Kazu0, i4)
                 Next i4
                 If ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) >= 3 * 24 Then
@@ -109,8 +109,8 @@ Partial Public Class Form1
     Private Sub MoveTeki1_1_V36_Val0_0_0()
         Dim i1 As Integer
         Dim i2 As Integer
-        For i1 = 0 To 65 - 1
-            For i2 = 0 To 36 - 1
+        For i1 = 0 To ch_Teki1_1_MAX
+            For i2 = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
                 If ch_Teki1_1_V36_Val0_0_0_active(i1, i2) = 1 Then
                     ' dx and dy are whole pixels per tick along angle dr in radians. A bullet at
                     ' 360 degrees with speed 15 moves 15 in x and 0 in y.
@@ -160,8 +160,8 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_V36_Val0_0_1()
         Dim i1 As Integer
         Dim i2 As Integer
-        For i1 = 0 To 65 - 1
-            For i2 = 0 To 36 - 1
+        For i1 = 0 To ch_Teki1_1_MAX
+            For i2 = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
                 ch_Teki1_1_V36_Val0_0_1_x(i1, i2) = B270 + 2550
                 ch_Teki1_1_V36_Val0_0_1_y(i1, i2) = (B480 - 10) / 2
                 ch_Teki1_1_V36_Val0_0_1_dx(i1, i2) = 0
@@ -405,8 +405,8 @@ Partial Public Class Form1
     Private Sub MoveTeki1_1_V36_Val0_0_1()
         Dim i1 As Integer
         Dim i2 As Integer
-        For i1 = 0 To 65 - 1
-            For i2 = 0 To 36 - 1
+        For i1 = 0 To ch_Teki1_1_MAX
+            For i2 = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
                 If ch_Teki1_1_V36_Val0_0_1_active(i1, i2) = 1 Then
                     ch_Teki1_1_V36_Val0_0_1_x(i1, i2) = ch_Teki1_1_V36_Val0_0_1_x(i1, i2) + ch_Teki1_1_V36_Val0_0_1_dx(i1, i2) * System.Math.Cos(ch_Teki1_1_V36_Val0_0_1_dr(i1, i2))
                     ch_Teki1_1_V36_Val0_0_1_y(i1, i2) = ch_Teki1_1_V36_Val0_0_1_y(i1, i2) + ch_Teki1_1_V36_Val0_0_1_dy(i1, i2) * System.Math.Sin(ch_Teki1_1_V36_Val0_0_1_dr(i1, i2))

@@ -273,9 +273,9 @@ Partial Public Class Form1
 	Private Sub InitTeki1_1_YW_V2_Val1_0_0()
 		Dim i0, i1 As Integer
 		Dim Kazu0, Kazu1 As Integer
-		For i0 = 0 To 64
+		For i0 = 0 To ch_Teki1_1_MAX
 			Kazu0 = i0
-			For i1 = 0 To 39
+			For i1 = 0 To ch_Teki1_1_YW_V2_Val1_0_0_MAX
 				Kazu1 = i1
 				'敵の発生する位置 
 				ch_Teki1_1_YW_V2_Val1_0_0_x(Kazu0, Kazu1) = B270 + 2550
