@@ -271,12 +271,9 @@ Partial Public Class Form1
 	''' Frees every child slot and resets each parent's spawn counter.
 	''' </summary>
 	Private Sub InitTeki1_1_YW_V2_Val1_0_0()
-		Dim i0, i1 As Integer
 		Dim Kazu0, Kazu1 As Integer
-		For i0 = 0 To ch_Teki1_1_MAX
-			Kazu0 = i0
-			For i1 = 0 To ch_Teki1_1_YW_V2_Val1_0_0_MAX
-				Kazu1 = i1
+		For Kazu0 = 0 To ch_Teki1_1_MAX
+			For Kazu1 = 0 To ch_Teki1_1_YW_V2_Val1_0_0_MAX
 				'敵の発生する位置 
 				ch_Teki1_1_YW_V2_Val1_0_0_x(Kazu0, Kazu1) = B270 + 2550
 				ch_Teki1_1_YW_V2_Val1_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
@@ -293,9 +290,9 @@ Partial Public Class Form1
 				ch_Teki1_1_YW_V2_Val1_0_0_bonbon_cnt(Kazu0, Kazu1) = 0
 				'敵の表示有無→敵のアクティブ 
 				ch_Teki1_1_YW_V2_Val1_0_0_active(Kazu0, Kazu1) = 0
-			Next i1
+			Next Kazu1
 			ch_Teki1_1_YW_V2_Val1_0_0_cnt(Kazu0) = 0
-		Next i0
+		Next Kazu0
 		
 	End Sub
 	
@@ -303,32 +300,29 @@ Partial Public Class Form1
 	''' Spawns only into an inactive slot; a call for a child still on screen does nothing.
 	''' </summary>
 	Private Sub PutTeki1_1_YW_V2_Val1_0_0(ByVal Kazu0 As Integer, ByVal Kazu1 As Integer)
-		Dim i0, i1 As Integer
-		i0 = Kazu0
-		i1 = Kazu1
 		'タイプ５の場合 
 		If ch_Teki1_1_YW_V2_Val1_0_0_active(Kazu0, Kazu1) = 0 Then 
 			If m_Back_No = 5 Then 
-				If 26 <= i0 And i0 <= 29 Then 
-					If 0 <= i1 And i1 <= 19 Then 
+				If 26 <= Kazu0 And Kazu0 <= 29 Then 
+					If 0 <= Kazu1 And Kazu1 <= 19 Then 
 						' Offsets from the parent: the left group starts at Px−68, Py−34 and the
 						' right group at Px+98, Py−34.
 						ch_Teki1_1_YW_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 72 + 4
 						ch_Teki1_1_YW_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 65 + 31
 					End If
-					If 20 <= i1 And i1 <= 39 Then 
+					If 20 <= Kazu1 And Kazu1 <= 39 Then 
 						ch_Teki1_1_YW_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 72 + 170
 						ch_Teki1_1_YW_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 65 + 31
 					End If
 				End If 
-				If 30 <= i0 And i0 <= 35 Then 
-					If 0 <= i1 And i1 <= 19 Then 
+				If 30 <= Kazu0 And Kazu0 <= 35 Then 
+					If 0 <= Kazu1 And Kazu1 <= 19 Then 
 						' For parents 30 to 35 the left group starts at Px−31, the right at Px+61,
 						' both at Py−26.
 						ch_Teki1_1_YW_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 35 + 4
 						ch_Teki1_1_YW_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 55 + 29
 					End If
-					If 20 <= i1 And i1 <= 39 Then 
+					If 20 <= Kazu1 And Kazu1 <= 39 Then 
 						ch_Teki1_1_YW_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 35 + 96
 						ch_Teki1_1_YW_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 55 + 29
 					End If
