@@ -489,13 +489,13 @@ Partial Public Class Form1
                             Gh_17.Dispose()
                             matrix3.Dispose()
 
-                            Dim Gh_SpBakuhatuen1_1_0_MAX_2, Gh_SpBakuhatuen1_1_0_MAX_3 As Graphics
-                            Gh_SpBakuhatuen1_1_0_MAX_2 = Graphics.FromImage(CanvasWork)
-                            Gh_SpBakuhatuen1_1_0_MAX_2.DrawImage(PicSzak6.Image, ch_Teki1_1_Px(i) - 25 - 40 - ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 - 33, 80, 80)
-                            Gh_SpBakuhatuen1_1_0_MAX_2.Dispose()
-                            Gh_SpBakuhatuen1_1_0_MAX_3 = Graphics.FromImage(CanvasWork)
-                            Gh_SpBakuhatuen1_1_0_MAX_3.DrawImage(PicSzak6.Image, ch_Teki1_1_Px(i) - 25 + 40 + ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 - 33, 80, 80)
-                            Gh_SpBakuhatuen1_1_0_MAX_3.Dispose()
+                            Dim Gh_Left, Gh_Right As Graphics
+                            Gh_Left = Graphics.FromImage(CanvasWork)
+                            Gh_Left.DrawImage(PicSzak6.Image, ch_Teki1_1_Px(i) - 25 - 40 - ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 - 33, 80, 80)
+                            Gh_Left.Dispose()
+                            Gh_Right = Graphics.FromImage(CanvasWork)
+                            Gh_Right.DrawImage(PicSzak6.Image, ch_Teki1_1_Px(i) - 25 + 40 + ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 25 - 33, 80, 80)
+                            Gh_Right.Dispose()
 
 
                             Dim Gh_13_1 As Graphics

@@ -14,19 +14,19 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Draw_Text_2dCg1_1_1(ByVal CanvasWork As Bitmap, ByVal ImageCg As Image, ByVal Suu200 As Integer)
         If m_GameTime >= 1 + Suu200 And m_GameTime <= 36 + Suu200 Then
-            Dim Metrix As New System.Drawing.Drawing2D.Matrix()
+            Dim mtx As New System.Drawing.Drawing2D.Matrix()
             ' The image turns 10 degrees per tick about (270+WG, 360). The last growing frame, at
             ' offset 35, is turned 350 degrees; the hold phase then draws it upright.
-            Metrix.RotateAt(10 * (m_GameTime - (1 + Suu200)), New Point(270 + WG, 360))
+            mtx.RotateAt(10 * (m_GameTime - (1 + Suu200)), New Point(270 + WG, 360))
             Dim g As System.Drawing.Graphics
             g = System.Drawing.Graphics.FromImage(CanvasWork)
-            g.Transform = Metrix
+            g.Transform = mtx
             ' The size grows 6.6 by 2.2 per tick, with the left and top edges pulled back by half
             ' of that, so the centre stays at (270+WG, 360). At offset 35 this gives 231 by 77 at
             ' about (154.5+WG, 321.5), just short of the 240 by 80 hold frame.
             g.DrawImage(ImageCg, CSng(270 + WG - 3.3 * (m_GameTime - (1 + Suu200))), CSng(360 - 1.1 * (m_GameTime - (1 + Suu200))), CSng(6.6 * (m_GameTime - (1 + Suu200))), CSng(2.2 * (m_GameTime - (1 + Suu200))))
             g.Dispose()
-            Metrix.Dispose()
+            mtx.Dispose()
         End If
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
             Dim Ga As Graphics
@@ -37,17 +37,17 @@ Partial Public Class Form1
             Ga.Dispose()
         End If
         If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then
-            Dim Metrix As New System.Drawing.Drawing2D.Matrix()
+            Dim mtx As New System.Drawing.Drawing2D.Matrix()
             ' The image now turns the other way while shrinking.
-            Metrix.RotateAt(-10 * (m_GameTime - (164 + Suu200)), New Point(270 + WG, 360))
+            mtx.RotateAt(-10 * (m_GameTime - (164 + Suu200)), New Point(270 + WG, 360))
             Dim g As System.Drawing.Graphics
             g = System.Drawing.Graphics.FromImage(CanvasWork)
-            g.Transform = Metrix
+            g.Transform = mtx
             ' At offset 36, the last tick of the window, this is 2.4 by 0.8 pixels. It never
             ' reaches zero or a negative size.
             g.DrawImage(ImageCg, CSng(150 + WG + 3.3 * (m_GameTime - (164 + Suu200))), CSng(320 + 1.1 * (m_GameTime - (164 + Suu200))), CSng(240 - 6.6 * (m_GameTime - (164 + Suu200))), CSng(80 - 2.2 * (m_GameTime - (164 + Suu200))))
             g.Dispose()
-            Metrix.Dispose()
+            mtx.Dispose()
         End If
     End Sub
     ''' <summary>
@@ -56,14 +56,14 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Draw_Text_2dCg1_1_2(ByVal CanvasWork As Bitmap, ByVal ImageCg As Image, ByVal SuuY As Integer, ByVal Suu200 As Integer)
         If m_GameTime >= 1 + Suu200 And m_GameTime <= 36 + Suu200 Then
-            Dim Metrix As New System.Drawing.Drawing2D.Matrix()
-            Metrix.RotateAt(10 * (m_GameTime - (1 + Suu200)), New Point(270 + WG, 360 + SuuY))
+            Dim mtx As New System.Drawing.Drawing2D.Matrix()
+            mtx.RotateAt(10 * (m_GameTime - (1 + Suu200)), New Point(270 + WG, 360 + SuuY))
             Dim g As System.Drawing.Graphics
             g = System.Drawing.Graphics.FromImage(CanvasWork)
-            g.Transform = Metrix
+            g.Transform = mtx
             g.DrawImage(ImageCg, CSng(270 + WG - 3.3 * (m_GameTime - (1 + Suu200))), CSng(360 - 1.1 * (m_GameTime - (1 + Suu200)) + SuuY), CSng(6.6 * (m_GameTime - (1 + Suu200))), CSng(2.2 * (m_GameTime - (1 + Suu200))))
             g.Dispose()
-            Metrix.Dispose()
+            mtx.Dispose()
         End If
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
             Dim Ga As Graphics
@@ -73,13 +73,13 @@ Partial Public Class Form1
         End If
         If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then
             Dim g As System.Drawing.Graphics
-            Dim Metrix As New System.Drawing.Drawing2D.Matrix()
-            Metrix.RotateAt(-10 * (m_GameTime - (164 + Suu200)), New Point(270 + WG, 360 + SuuY))
+            Dim mtx As New System.Drawing.Drawing2D.Matrix()
+            mtx.RotateAt(-10 * (m_GameTime - (164 + Suu200)), New Point(270 + WG, 360 + SuuY))
             g = System.Drawing.Graphics.FromImage(CanvasWork)
-            g.Transform = Metrix
+            g.Transform = mtx
             g.DrawImage(ImageCg, CSng(150 + WG + 3.3 * (m_GameTime - (164 + Suu200))), CSng(320 + 1.1 * (m_GameTime - (164 + Suu200)) + SuuY), CSng(240 - 6.6 * (m_GameTime - (164 + Suu200))), CSng(80 - 2.2 * (m_GameTime - (164 + Suu200))))
             g.Dispose()
-            Metrix.Dispose()
+            mtx.Dispose()
         End If
     End Sub
 
@@ -97,15 +97,15 @@ Partial Public Class Form1
         End If
 
         If m_GameTime >= -1200 And m_GameTime <= -1164 Then
-            Dim Metrix As New System.Drawing.Drawing2D.Matrix()
+            Dim mtx As New System.Drawing.Drawing2D.Matrix()
             ' The offset runs from 0 to 36, so the final frame has turned a full 360 degrees. At
             ' that point the image is 540 by 720, centred on (640, 360).
-            Metrix.RotateAt(10 * (m_GameTime + 1200), New Point(640, 360))
+            mtx.RotateAt(10 * (m_GameTime + 1200), New Point(640, 360))
             g = System.Drawing.Graphics.FromImage(CanvasWork)
-            g.Transform = Metrix
+            g.Transform = mtx
             g.DrawImage(Img00, CSng(640 - 7.5 * ((m_GameTime + 1200))), 360 - 10 * ((m_GameTime + 1200)), 15 * ((m_GameTime + 1200)), 20 * ((m_GameTime + 1200)))
             g.Dispose()
-            Metrix.Dispose()
+            mtx.Dispose()
         End If
 
         If m_GameTime >= -1163 And m_GameTime <= -1100 Then
