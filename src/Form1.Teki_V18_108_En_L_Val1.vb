@@ -168,7 +168,7 @@ Partial Public Class Form1
                         m.RotateAt(CInt(-90.0 + ch_Teki1_1_V18_108_En_L_Val0_0_0_dr(j0, j1) * 180.0 / Math.PI), New Point(ch_Teki1_1_V18_108_En_L_Val0_0_0_x(j0, j1), ch_Teki1_1_V18_108_En_L_Val0_0_0_y(j0, j1)))
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = m
-                        g.DrawImage(PicBoss04_Val06.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_L_Val0_0_0_x(j0, j1) - 11, ch_Teki1_1_V18_108_En_L_Val0_0_0_y(j0, j1) - 22), New Size(22, 44)), New Rectangle(New Point(0, 0), New Size(22, 44)), GraphicsUnit.Pixel)
+                        g.DrawImage(PicBoss05_Val06.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_L_Val0_0_0_x(j0, j1) - 11, ch_Teki1_1_V18_108_En_L_Val0_0_0_y(j0, j1) - 22), New Size(22, 44)), New Rectangle(New Point(0, 0), New Size(22, 44)), GraphicsUnit.Pixel)
                         g.Dispose()
                         m.Dispose()
                     End If

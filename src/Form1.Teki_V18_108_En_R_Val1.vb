@@ -188,7 +188,7 @@ Partial Public Class Form1
                         RotImg = Graphics.FromImage(CanvasWork)
                         RotImg.Transform = RotMatrix
 
-                        RotImg.DrawImage(PicBoss04_Val06.Image, New Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 22 / 2), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 44 / 2)), New Size(22, 44)), New Rectangle(New System.Drawing.Point(0, 0), New Size(22, 44)), GraphicsUnit.Pixel)
+                        RotImg.DrawImage(PicBoss05_Val06.Image, New Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 22 / 2), CInt(ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 44 / 2)), New Size(22, 44)), New Rectangle(New System.Drawing.Point(0, 0), New Size(22, 44)), GraphicsUnit.Pixel)
                         RotImg.Dispose()
                         RotMatrix.Dispose()
 

@@ -170,4 +170,20 @@ Public Class PlayTests
             Assert.Equal(Color.Red.ToArgb(), f.CanvasWork.GetPixel(425, 65).ToArgb())
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Stage5BossBulletsUseTheStage5Sprite()
+        Using f = NewPlay(5)
+            DirectCast(Member(f, "PicBoss05_Val06"), PictureBox).Image = Red(22, 44)
+            For Each side In {"L", "R"}
+                Graphics.FromImage(f.CanvasWork).Clear(Color.Black)
+                Member(f, $"ch_Teki1_1_V18_108_En_{side}_Val0_0_0_active")(56, 0) = 1
+                Member(f, $"ch_Teki1_1_V18_108_En_{side}_Val0_0_0_x")(56, 0) = 400
+                Member(f, $"ch_Teki1_1_V18_108_En_{side}_Val0_0_0_y")(56, 0) = 300
+                Member(f, $"ch_Teki1_1_V18_108_En_{side}_Val0_0_0_dr")(56, 0) = Math.PI / 2
+                Run(f, $"DrawTeki1_1_V18_108_En_{side}_Val0_0_0", f.CanvasWork)
+                Assert.True(f.CanvasWork.GetPixel(400, 300).ToArgb() = Color.Red.ToArgb(), side)
+            Next
+        End Using
+    End Sub
 End Class
